@@ -1,0 +1,60 @@
+Partial Class Form1
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents KryptonSplitContainer7 As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents optmatchgrid As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents opttotgrid As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents KryptonSplitContainer8 As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents matchgridall As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents totgridall As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents KryptonButton10 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Optiongrid As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents KryptonPage25 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonPage26 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents rightgroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents leftgroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents KryptonButton12 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton11 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton13 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Leftlist As System.Windows.Forms.ListBox
+    Friend WithEvents rightlist As System.Windows.Forms.ListBox
+    Friend WithEvents KryptonPage19 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonSplitContainer9 As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents tracknav As ComponentFactory.Krypton.Navigator.KryptonNavigator
+    Friend WithEvents KryptonPage27 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonSplitContainer10 As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents currGridView_totals As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents KryptonPage28 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonSplitContainer11 As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents currGridView_wash As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents KryptonPage29 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonSplitContainer12 As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents allGridView As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents allGridView_tot As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents btnrefresh As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonCheckSet2 As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents KryptonCheckButton3 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents KryptonCheckButton2 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents KryptonCheckButton1 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents KryptonCheckButton4 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents KryptonPage11 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonCheckButton5 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents marketgrid As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents KryptonButton14 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents taxComboBox As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents KryptonLabel40 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents taxTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonButton15 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonTextBox20 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonLabel41 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel42 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents tradesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class Form1
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KryptonPage30 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonPage31 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonLabel43 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel44 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents StyleComboBox As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents KryptonComboBox3 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents KryptonLabel45 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonSplitContainer13 As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents KryptonButton16 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents expireoptpage As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonButton17 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents optexpiregrid As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents btnmatched_save As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KryptonContextMenuItem1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents KryptonContextMenuCheckButton1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuCheckButton
+    Friend WithEvents KryptonContextMenuRadioButton1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuRadioButton
+    Friend WithEvents KryptonContextMenuLinkLabel1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuLinkLabel
+    Friend WithEvents KryptonContextMenuLinkLabel2 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuLinkLabel
+    Friend WithEvents KryptonComboBox5 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents KryptonLabel46 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents currGridView As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents debugpage As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents debugtxt As ComponentFactory.Krypton.Toolkit.KryptonRichTextBox
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ProgressBar2 As System.Windows.Forms.ProgressBar
+    Friend WithEvents KryptonPanel3 As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents KryptonLabel39 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel38 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonCheckBox1 As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents KryptonLinkLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLinkLabel
+    Friend WithEvents KryptonPage35 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonSplitContainer14 As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents KryptonLabel47 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonButton19 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton18 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents splitgrid As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents col1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents KryptonNavigator3 As ComponentFactory.Krypton.Navigator.KryptonNavigator
+    Friend WithEvents KryptonPage36 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonPage37 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonPage32 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonHeaderGroup2 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents KryptonButton21 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton20 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonGroup4 As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents KryptonTextBox24 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonLabel51 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class Form1
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents KryptonLabel82 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents CombineSameDayTradesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KryptonPage42 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents mtmNavigator As ComponentFactory.Krypton.Navigator.KryptonNavigator
+    Friend WithEvents KryptonPage43 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonSplitContainer17 As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents KryptonLabel85 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonButton37 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents mtmGrid As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents KryptonPage46 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonButton39 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonLabel84 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents mtmyeartxt As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonLabel83 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLinkLabel8 As ComponentFactory.Krypton.Toolkit.KryptonLinkLabel
+    Friend WithEvents MTMReportingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShortSalesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KryptonPage41 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonCheckBox3 As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents KryptonCheckBox2 As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents KryptonLabel86 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonButton36 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonLabel87 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel88 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents KryptonButton38 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Precisiontxt As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonLabel89 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents schdNametxt As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents schdnamelbl As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents schdssntxt As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents schdssnlbl As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel90 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents AxOneWay1 As AxOneWayX.AxOneWay
+    Friend WithEvents ConverST3OldToST3NewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KryptonPage44 As ComponentFactory.Krypton.Navigator.KryptonPage
+    Friend WithEvents KryptonHeaderGroup3 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents assignopt As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents ButtonSpecHeaderGroup2 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents KryptonLabel91 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel92 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel93 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonGroup6 As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents assignstock As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents KryptonButton40 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonTextBox47 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonTextBox46 As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonLabel96 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel95 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonComboBox10 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents KryptonComboBox9 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+
+End Class
