@@ -1,0 +1,11 @@
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.ST2008_1.Form1
+        End Sub
+
+    End Class
+
+End Namespace
