@@ -436,6 +436,18 @@ namespace AxOneWayX
         }
         
         /// <summary>
+        /// Where there is no COM (Mono), no ActiveX window is made: the host stays without a
+        /// handle, ocx stays null, and every member throws InvalidActiveXStateException.
+        /// </summary>
+        protected override void CreateHandle()
+        {
+            if ((Type.GetType("Mono.Runtime") == null))
+            {
+                base.CreateHandle();
+            }
+        }
+        
+        /// <summary>
         /// Any failure here is caught, and the control then runs with no event sink rather than
         /// failing to load.
         /// </summary>

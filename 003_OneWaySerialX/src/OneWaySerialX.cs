@@ -26,6 +26,24 @@ namespace OneWaySerialX
         void SetSubComponent([In] bool IsSubComponent);
     }
 
+    [ComImport, Guid("43069875-41D8-4F25-B191-FA8CECD7C569"), CoClass(typeof(OneWaySerialClass))]
+    public interface OneWaySerial : IOneWaySerial, IOneWaySerialEvents_Event
+    {
+    }
+
+    /// <summary>
+    /// The control raises no events, so the interface and its event form have no members.
+    /// </summary>
+    [ComImport, Guid("6FE8E257-D31B-4582-A7B4-3738C486869F"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable)]
+    public interface IOneWaySerialEvents
+    {
+    }
+
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden), ComEventInterface(typeof(IOneWaySerialEvents), typeof(IOneWaySerialEvents_EventProvider))]
+    public interface IOneWaySerialEvents_Event
+    {
+    }
+
     [Guid("7A933DFE-7FA3-4840-9FFC-2F720D6C5D21")]
     public enum TxSerialAction
     {
