@@ -28,7 +28,7 @@ Partial Public Class Form1
             ' A "NIL" setting means no database has been chosen yet, so a sample file is created
             ' in My Documents.
             dbFile = myDocumentsFolder & "\st_sample.std"
-            create_new_file(dbFile) ' create new file will be called without port names or records
+            create_new_file(dbFile) ' create new file makes the tables with the Sample Portfolio and no records
 
             ' Saving the path here sends every later launch down the Else branch.
             My.Settings.dbfile = dbFile
@@ -38,6 +38,8 @@ Partial Public Class Form1
             curr_port_index = 0
             My.Settings.Save()
             Me.Text = "Simply Track ( " & dbFile & " )"
+            populate_portcombo(curr_port_index)
+            curr_port_name = get_port_name_fromindex(curr_port_index)
 
         Else
             ' even though the setting has db file check if the db exists else create new
