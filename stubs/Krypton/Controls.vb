@@ -1,0 +1,115 @@
+' Small stand-in for the Krypton toolkit, written for this program: the simple controls. Each is
+' its Windows Forms counterpart with the Krypton members the forms set; styles are kept, not drawn.
+
+Namespace ComponentFactory.Krypton.Toolkit
+
+    Public Class KryptonForm
+        Inherits Form
+    End Class
+
+    Public Class KryptonLabel
+        Inherits Label
+
+        Public Sub New()
+            AutoSize = True
+            Values = New ContentValues(Me)
+        End Sub
+
+        Public ReadOnly Property Values As ContentValues
+        Public Property LabelStyle As LabelStyle
+        Public ReadOnly Property StateCommon As New PaletteContent
+    End Class
+
+    Public Class KryptonLinkLabel
+        Inherits LinkLabel
+
+        Public Sub New()
+            AutoSize = True
+            Values = New ContentValues(Me)
+        End Sub
+
+        Public ReadOnly Property Values As ContentValues
+        Public Property LabelStyle As LabelStyle
+    End Class
+
+    Public Class KryptonButton
+        Inherits Button
+
+        Public Sub New()
+            TextImageRelation = TextImageRelation.ImageBeforeText
+            Values = New ButtonValues(Me)
+        End Sub
+
+        Public ReadOnly Property Values As ButtonValues
+        Public Property ButtonStyle As ButtonStyle
+        Public ReadOnly Property StateCommon As New PaletteTriple
+        Public ReadOnly Property StateNormal As New PaletteTriple
+    End Class
+
+    Public Class KryptonCheckBox
+        Inherits CheckBox
+
+        Public Sub New()
+            AutoSize = True
+            Values = New ContentValues(Me)
+        End Sub
+
+        Public ReadOnly Property Values As ContentValues
+        Public Property LabelStyle As LabelStyle
+    End Class
+
+    Public Class KryptonRadioButton
+        Inherits RadioButton
+
+        Public Sub New()
+            AutoSize = True
+            Values = New ContentValues(Me)
+        End Sub
+
+        Public ReadOnly Property Values As ContentValues
+        Public Property LabelStyle As LabelStyle
+        Public ReadOnly Property StateCommon As New PaletteContent
+    End Class
+
+    ''' <summary>A toggle button; a KryptonCheckSet makes a group of them one choice.</summary>
+    Public Class KryptonCheckButton
+        Inherits CheckBox
+
+        Public Sub New()
+            Appearance = Appearance.Button
+            TextAlign = ContentAlignment.MiddleCenter
+            TextImageRelation = TextImageRelation.ImageBeforeText
+            Values = New ButtonValues(Me)
+        End Sub
+
+        Public ReadOnly Property Values As ButtonValues
+    End Class
+
+    Public Class KryptonTextBox
+        Inherits TextBox
+    End Class
+
+    Public Class KryptonComboBox
+        Inherits ComboBox
+    End Class
+
+    Public Class KryptonRichTextBox
+        Inherits RichTextBox
+    End Class
+
+    Public Class KryptonDataGridView
+        Inherits DataGridView
+
+        Public ReadOnly Property GridStyles As New DataGridViewStyles
+        Public ReadOnly Property StateCommon As New PaletteDataGridView
+        Public Property Palette As KryptonPalette
+        Public Property PaletteMode As PaletteMode
+    End Class
+
+    Public Class DataGridViewStyles
+        Public Style As DataGridViewStyle
+        Public StyleBackground As PaletteBackStyle
+        Public StyleColumn, StyleDataCells, StyleRow As GridStyle
+    End Class
+
+End Namespace
