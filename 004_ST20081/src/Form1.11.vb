@@ -389,7 +389,7 @@ Partial Public Class Form1
             tempstock.Fee = rowView("Fee")
             openstock_lst.Add(tempstock)
         Next
-        myopentrades = ObjToAdo.objtoado.Converter.ConvertToDataTable(openstock_lst, GetType(SimplyTrackimp.transactions), "open_trades")
+        myopentrades = stwash.ConvertToDataTable(openstock_lst, GetType(SimplyTrackimp.transactions), "open_trades")
         umstockgrid.DataSource = myopentrades
 
         Dim srcView As DataView = New DataView(optportfolio, "Action = 'Open Long'", "Buy Lot", DataViewRowState.CurrentRows)
@@ -431,7 +431,7 @@ Partial Public Class Form1
             myoptlst.Add(tempopt)
         Next
 
-        myopenopttrades = ObjToAdo.objtoado.Converter.ConvertToDataTable(myoptlst, GetType(SimplyTrackimp.opttrans), "open_opt_trades")
+        myopenopttrades = stwash.ConvertToDataTable(myoptlst, GetType(SimplyTrackimp.opttrans), "open_opt_trades")
         umoptgrid.DataSource = myopenopttrades
         format_matched_grids(matchgrid)
         format_matched_grids(optmatchgrid)

@@ -35,7 +35,7 @@ Partial Public Class Form1
             Dim s As Reports
             Dim t As Reports
             Dim u As Reports
-            Dim v As Reports
+            Dim v As DataTable
             Dim v2 As Reports
             Dim v3 As Reports
             Dim v5 As DataTable

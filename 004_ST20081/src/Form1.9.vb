@@ -225,7 +225,7 @@ Partial Public Class Form1
 
         If ltrades IsNot Nothing Then
             Dim dttrans As DataTable = New DataTable()
-            dttrans = ObjToAdo.objtoado.Converter.ConvertToDataTable(ltrades, GetType(transactions), "trans")
+            dttrans = stwash.ConvertToDataTable(ltrades, GetType(transactions), "trans")
             ' Remove throws when no table of that name is in the collection. The empty catch makes
             ' the removal optional.
             Try
@@ -270,7 +270,7 @@ Partial Public Class Form1
 
         If lopttrades IsNot Nothing Then
             Dim dtoptions As DataTable = New DataTable()
-            dtoptions = ObjToAdo.objtoado.Converter.ConvertToDataTable(lopttrades, GetType(opttrans), "opttrans")
+            dtoptions = stwash.ConvertToDataTable(lopttrades, GetType(opttrans), "opttrans")
             'put prepared lopttrades into option gridview
             Try
                 tds.Tables.Remove("opttrans")
@@ -318,12 +318,12 @@ Partial Public Class Form1
             Dim dt_opt As DataTable = New DataTable()
             ' Add empty schema for opt trades into DB
             Dim list_opt As List(Of opttrans) = New List(Of opttrans)()
-            dt_opt = ObjToAdo.objtoado.Converter.ConvertToDataTable(list_opt, GetType(opttrans), "opttrans")
+            dt_opt = stwash.ConvertToDataTable(list_opt, GetType(opttrans), "opttrans")
             tds.Tables.Add(dt_opt)
             'add empty schema for stock trande into DB
             Dim dt_trade As DataTable = New DataTable()
             Dim list_trade As List(Of transactions) = New List(Of transactions)()
-            dt_trade = ObjToAdo.objtoado.Converter.ConvertToDataTable(list_opt, GetType(opttrans), "trans")
+            dt_trade = stwash.ConvertToDataTable(list_opt, GetType(opttrans), "trans")
             tds.Tables.Add(dt_trade)
 
         Catch ex As Exception

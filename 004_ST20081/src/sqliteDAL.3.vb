@@ -31,7 +31,7 @@ Partial Public Class sqliteDAL
         Dim reader As DbDataReader
 
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             ' Table names cannot be bound as parameters, so tname goes into the SQL text as given
             ' and must name an existing table.
@@ -70,7 +70,7 @@ Partial Public Class sqliteDAL
         Dim reader As DbDataReader
 
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             ' max() over a portfolio with no lots yields NULL, and NULL + 1 stays NULL. Example:
             ' lots 1, 2 and 5 give 6.
@@ -112,7 +112,7 @@ Partial Public Class sqliteDAL
 
 
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             qstring = "Delete from [Opt_Trans] where [port_id] = @port_id"
 
@@ -141,7 +141,7 @@ Partial Public Class sqliteDAL
 
 
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             qstring = "Delete from [Stock_Trans] where [port_id] = @port_id"
 
@@ -211,7 +211,7 @@ Partial Public Class sqliteDAL
         ' Each of the four steps opens its own connection and commits on its own. If a later step
         ' fails, the earlier updates stay applied and False is returned.
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             If is_opt Then
                 ' Example: a lot holding Qty 100 with commission 10, reduced by a match of 40
@@ -241,7 +241,7 @@ Partial Public Class sqliteDAL
             Return False
         End Try
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             If is_opt Then
                 qstring = "Update [Opt_Trans] set [Qty] = [Qty] -  @qty , [commision] = [commision]  - @comm" & _
@@ -269,7 +269,7 @@ Partial Public Class sqliteDAL
         Try
 
 
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             If Not is_opt Then
                 ' This deletes every lot in the portfolio whose Qty is exactly 0, not only the two
@@ -300,7 +300,7 @@ Partial Public Class sqliteDAL
             qstring = "Delete from [Matched] where [port_id] = @port_id and is_option= 0 and [seq_num] = @seq_num"
         End If
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             command = sqliteConnection.CreateCommand()
 
@@ -349,7 +349,7 @@ Partial Public Class sqliteDAL
             action = row.Cells(5).Value
         End If
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             If is_opt Then
                 qstring = "Update [Opt_Trans] set [Qty] = [Qty] -  @qty , [commision] = [commision]  - @comm" & _
@@ -377,7 +377,7 @@ Partial Public Class sqliteDAL
         Try
 
 
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             If Not is_opt Then
                 ' As in del_matched_trades, every zero-quantity lot in the portfolio is purged,
@@ -409,7 +409,7 @@ Partial Public Class sqliteDAL
             qstring = "Delete from [Matched] where [port_id] = @port_id and [Sell_lot] = @lot_num and [Action] like  ""Open%"" "
         End If
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             command = sqliteConnection.CreateCommand()
 
@@ -441,7 +441,7 @@ Partial Public Class sqliteDAL
         Try
 
 
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             ' The backup always holds the whole matched table for all portfolios and replaces
             ' whatever the previous backup held.
@@ -470,7 +470,7 @@ Partial Public Class sqliteDAL
         ' portfolio's existing matched rows.
         If updflag Then
             Try
-                sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+                sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
                 sqliteConnection.Open()
                 qstring = "Delete from [matched] where [port_id] = @port_id"
 
@@ -491,7 +491,7 @@ Partial Public Class sqliteDAL
 
 
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             ' All inserts share one transaction. If any row fails, Commit is never reached, and
             ' closing the connection in the catch discards the rows already inserted.
@@ -587,7 +587,7 @@ Partial Public Class sqliteDAL
         Catch e9 As Exception
             sqliteConnection.Close()
             Try
-                sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+                sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
                 sqliteConnection.Open()
                 ' Copies every backed-up row into matched. The delete above removed only this
                 ' portfolio's rows, and the uncommitted inserts were discarded when the connection
@@ -612,7 +612,7 @@ Partial Public Class sqliteDAL
 
 
         Try
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             qstring = "Delete from [matched_back]"
 
@@ -644,7 +644,7 @@ Partial Public Class sqliteDAL
 
             Dim command As DbCommand
             ' open connection
-            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=<db-password>"
+            sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             sqliteConnection.Open()
             command = sqliteConnection.CreateCommand()
 

@@ -1194,7 +1194,7 @@ Public Class stwash
     ''' <summary>
     ''' Convert List(Of T) to a DataTable.
     ''' </summary>
-    Private Shared Function ConvertToDataTable(ByVal list As IList, ByVal aType As Type, ByVal mytab As String) As DataTable
+    Friend Shared Function ConvertToDataTable(ByVal list As IList, ByVal aType As Type, ByVal mytab As String) As DataTable
         Try
             Dim table As New DataTable(mytab)
             table.CaseSensitive = False
