@@ -48,6 +48,7 @@ Partial Public Class sqliteDAL
             ' Only the first matching row is read.
             If (reader.Read()) Then
                 Dim ans As String = reader.GetString(0)
+                reader.Close()
                 sqliteConnection.Close()
                 Return ans
             End If
@@ -87,6 +88,7 @@ Partial Public Class sqliteDAL
             ' value here rather than as an empty result.
             If (reader.Read()) Then
                 Dim ans As Int64 = reader.GetInt64(0)
+                reader.Close()
                 sqliteConnection.Close()
                 ' A value beyond the Integer range makes CInt throw, which ends in the 0 returned
                 ' by the catch.
@@ -95,7 +97,8 @@ Partial Public Class sqliteDAL
             sqliteConnection.Close()
             Return 0
         Catch e As Exception
-
+            ' A portfolio with no lots gives NULL, and GetInt64 throws with the reader still open.
+            If reader IsNot Nothing Then reader.Close()
             sqliteConnection.Close()
             Return 0
         End Try

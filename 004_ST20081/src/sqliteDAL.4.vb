@@ -276,6 +276,7 @@ Partial Public Class sqliteDAL
             Dim reader As DbDataReader = mycmd.ExecuteReader()
             reader.Read()
             tot = reader.GetInt64(0)
+            reader.Close()
             myConnection.Close()
 
             get_tab_count = tot
@@ -305,6 +306,7 @@ Partial Public Class sqliteDAL
             Dim reader As DbDataReader = mycmd.ExecuteReader()
             reader.Read()
             tot = reader(0)
+            reader.Close()
             myConnection.Close()
 
             get_curr_price = tot

@@ -737,6 +737,7 @@ Partial Public Class sqliteDAL
             dreader.Read()  ''  only one value
 
             dreaderno = dreader.GetInt64(0)
+            dreader.Close()
             sqliteconb.Close()
             If dreaderno = 0 Then
                 sqliteconb.Close()

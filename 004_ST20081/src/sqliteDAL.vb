@@ -735,6 +735,7 @@ Partial Public Class sqliteDAL
       Dim dr As DbDataReader = myComm.ExecuteReader()
       dr.Read()
       cnt = dr.GetInt64(0)
+      dr.Close()
 
       myConn.Close()
 
@@ -780,6 +781,7 @@ Partial Public Class sqliteDAL
       Dim dr As DbDataReader = myComm.ExecuteReader()
       dr.Read()
       cnt = dr.GetInt64(0)
+      dr.Close()
 
       myConn.Close()
 
@@ -823,6 +825,7 @@ Partial Public Class sqliteDAL
       Dim dr As DbDataReader = myComm.ExecuteReader()
       dr.Read()
       cnt = dr.GetInt64(0)
+      dr.Close()
 
       myConn.Close()
 
@@ -896,11 +899,13 @@ Partial Public Class sqliteDAL
         cnt = dr.GetInt64(0)
       Else
         ' first time creation
+        dr.Close()
 
         myConn.Close()
         get_max_port_id = 0
         Exit Function
       End If
+      dr.Close()
       myConn.Close()
 
       ' CInt throws for values above Int32.MaxValue, and the Catch below then returns 0.
