@@ -281,7 +281,6 @@ Partial Class Form1
         'TransactionsBindingSource
         '
         Me.TransactionsBindingSource.DataSource = GetType(ST2008_1.SimplyTrackimp.transactions)
-        Me.TransactionsBindingSource.Sort = "Price"
         '
         'Form1
         '
