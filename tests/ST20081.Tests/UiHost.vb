@@ -1,0 +1,108 @@
+Imports System.IO
+Imports System.Threading
+Imports ST2008_1
+
+''' <summary>
+''' Starts the program as it starts itself (its Main, in an application domain of its own, so that it is the
+''' entry assembly) and runs each test's steps in that domain, the window's work on the window's thread.
+''' Message boxes are answered (Answers, else OK) and their texts kept in Messages; other modal windows are
+''' handed to OnDialog.
+''' </summary>
+Public Module UiHost
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+    Public OnDialog As Action(Of Form)
+    Private program As AppDomain
+
+    ''' <summary>
+    ''' In the test runner's domain: runs the test again in the program's domain and returns True. There it
+    ''' returns False, and the test goes on with its steps. Usage: If Elsewhere(AddressOf MyTest) Then Return
+    ''' </summary>
+    Public Function Elsewhere(ByVal test As CrossAppDomainDelegate) As Boolean
+        If AppDomain.CurrentDomain.FriendlyName = "ST20081" Then
+            Messages.Clear()
+            Answers.Clear()
+            OnDialog = Nothing
+            Return False
+        End If
+        SyncLock GetType(UiHost)
+            If program Is Nothing Then StartProgram()
+        End SyncLock
+        program.DoCallBack(AddressOf New Steps(test).Go)
+        Return True
+    End Function
+
+    Private Sub StartProgram()
+        Dim home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
+        If home.Contains("st20081-tests") AndAlso Directory.Exists(home) Then Directory.Delete(home, True)
+        Directory.CreateDirectory(home)
+        Dim bin As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim setup As New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = Path.Combine(bin, "ST20081.Tests.dll.config")}
+        program = AppDomain.CreateDomain("ST20081", Nothing, setup)
+        Dim ui As New Thread(Sub() program.ExecuteAssembly(Path.Combine(bin, "ST20081.exe")))
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        program.DoCallBack(AddressOf WaitForWindow)
+    End Sub
+
+    Private Sub WaitForWindow()
+        Dim limit As Date = Now.AddSeconds(60)
+        Do Until MainForm() IsNot Nothing AndAlso MainForm().IsHandleCreated AndAlso MainForm().Visible
+            If Now > limit Then Throw New TimeoutException("the main window did not open")
+            Thread.Sleep(100)
+        Loop
+        Thread.Sleep(500)
+        Run(Sub()
+                Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+                AddHandler t.Tick, AddressOf AnswerDialogs
+                t.Start()
+            End Sub)
+    End Sub
+
+    ''' <summary>The program's main window (in the program's domain).</summary>
+    Public Function MainForm() As Form1
+        Return TryCast(Application.OpenForms("Form1"), Form1)
+    End Function
+
+    ''' <summary>Runs the action on the window's thread and waits for it; its exception reaches the caller.</summary>
+    Public Sub Run(ByVal action As Action)
+        MainForm().Invoke(action)
+    End Sub
+
+    Public Function Run(Of T)(ByVal fn As Func(Of T)) As T
+        Dim result As T
+        Run(Sub() result = fn())
+        Return result
+    End Function
+
+    Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim textField = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                SyncLock Messages
+                    Messages.Add(CStr(textField.GetValue(f)))
+                End SyncLock
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+            ElseIf f.Modal AndAlso OnDialog IsNot Nothing Then
+                OnDialog(f)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Carries a test into the program's domain; what it throws comes back as plain text.</summary>
+    <Serializable>
+    Private Class Steps
+        Private ReadOnly test As CrossAppDomainDelegate
+        Public Sub New(ByVal test As CrossAppDomainDelegate)
+            Me.test = test
+        End Sub
+        Public Sub Go()
+            Try
+                test()
+            Catch ex As Exception
+                Throw New Exception(ex.ToString())
+            End Try
+        End Sub
+    End Class
+End Module
