@@ -104,6 +104,53 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public ReadOnly Property StateCommon As New PaletteDataGridView
         Public Property Palette As KryptonPalette
         Public Property PaletteMode As PaletteMode
+
+        ''' <summary>The grid's columns; a name finds its column whatever its case, as on .NET.</summary>
+        Public Shadows ReadOnly Property Columns As KryptonDataGridViewColumns
+            Get
+                Return New KryptonDataGridViewColumns(MyBase.Columns)
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' The columns of a KryptonDataGridView. Mono's collection finds a name only in its exact case, where
+    ''' .NET's ignores case; the forms name columns in either.
+    ''' </summary>
+    Public Class KryptonDataGridViewColumns
+        Implements IEnumerable
+
+        Private ReadOnly cols As DataGridViewColumnCollection
+
+        Public Sub New(ByVal cols As DataGridViewColumnCollection)
+            Me.cols = cols
+        End Sub
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As DataGridViewColumn
+            Get
+                Return cols(index)
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal name As String) As DataGridViewColumn
+            Get
+                Return cols.Cast(Of DataGridViewColumn)().FirstOrDefault(Function(c) String.Equals(c.Name, name, StringComparison.OrdinalIgnoreCase))
+            End Get
+        End Property
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return cols.Count
+            End Get
+        End Property
+
+        Public Sub AddRange(ByVal ParamArray columns As DataGridViewColumn())
+            cols.AddRange(columns)
+        End Sub
+
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return cols.GetEnumerator()
+        End Function
     End Class
 
     Public Class DataGridViewStyles
