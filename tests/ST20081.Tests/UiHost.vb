@@ -5,12 +5,14 @@ Imports ST2008_1
 ''' <summary>
 ''' Starts the program as it starts itself (its Main, in an application domain of its own, so that it is the
 ''' entry assembly) and runs each test's steps in that domain, the window's work on the window's thread.
-''' Message boxes are answered (Answers, else OK) and their texts kept in Messages; other modal windows are
-''' handed to OnDialog.
+''' Message boxes are answered (Answers, else OK) and their texts kept in Messages; a file dialog gets the
+''' next path of Files typed in and its Open/Save button pressed (none left: Cancel); other modal windows
+''' are handed to OnDialog.
 ''' </summary>
 Public Module UiHost
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly Answers As New Queue(Of DialogResult)
+    Public ReadOnly Files As New Queue(Of String)
     Public OnDialog As Action(Of Form)
     Private program As AppDomain
 
@@ -22,6 +24,7 @@ Public Module UiHost
         If AppDomain.CurrentDomain.FriendlyName = "ST20081" Then
             Messages.Clear()
             Answers.Clear()
+            Files.Clear()
             OnDialog = Nothing
             Return False
         End If
@@ -60,6 +63,15 @@ Public Module UiHost
             End Sub)
     End Sub
 
+    ''' <summary>Makes a new data file in a folder of its own through File > New, as a user does; returns its path.</summary>
+    Public Function NewDataFile() As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), "st20081-" & Guid.NewGuid().ToString("N"), "test.std")
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        Files.Enqueue(file)
+        Run(Sub() MainForm().NewToolStripMenuItem.PerformClick())
+        Return file
+    End Function
+
     ''' <summary>The program's main window (in the program's domain).</summary>
     Public Function MainForm() As Form1
         Return TryCast(Application.OpenForms("Form1"), Form1)
@@ -84,6 +96,15 @@ Public Module UiHost
                     Messages.Add(CStr(textField.GetValue(f)))
                 End SyncLock
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+            ElseIf f.GetType().Name = "DialogForm" Then
+                Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                Dim dialog As Object = f.GetType().GetField("owner", flags).GetValue(f)
+                If Files.Count = 0 OrElse Not TypeOf dialog Is FileDialog Then
+                    f.DialogResult = DialogResult.Cancel
+                Else
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), Control).Text = Files.Dequeue()
+                    CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                End If
             ElseIf f.Modal AndAlso OnDialog IsNot Nothing Then
                 OnDialog(f)
             End If
