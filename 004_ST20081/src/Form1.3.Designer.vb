@@ -34,6 +34,8 @@ Partial Class Form1
         'mapgrid
         '
         Me.mapgrid.AllowDrop = True
+        ' One row a field of the file: Mono reads the cells of a grid's new row as empty, so the last field could not be mapped there.
+        Me.mapgrid.AllowUserToAddRows = False
         Me.mapgrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.mapgrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.Column14, Me.DataGridViewComboBoxColumn1})
         Me.mapgrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter

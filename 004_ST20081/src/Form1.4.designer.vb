@@ -365,6 +365,8 @@ Partial Class Form1
         'mapgrid2
         '
         Me.mapgrid2.AllowDrop = True
+        ' One row a field of the file: Mono reads the cells of a grid's new row as empty, so the last field could not be mapped there.
+        Me.mapgrid2.AllowUserToAddRows = False
         Me.mapgrid2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.mapgrid2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn9, Me.DataGridViewComboBoxColumn2})
         Me.mapgrid2.Dock = System.Windows.Forms.DockStyle.Fill
