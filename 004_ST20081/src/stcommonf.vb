@@ -55,14 +55,14 @@ Public Module stcommonf
     ' to older files; here they are part of the layout, so their ALTERs fail and are ignored.
     Public Const ct_matched As String = "CREATE TABLE [matched] ([Seq_Num] INTEGER, [Symbol] TEXT, [Shares] DOUBLE, " & _
         "[Cost_Basis] DOUBLE, [Sale_Proceeds] DOUBLE, [Date_Aquired] DATETIME, [Date_Sold] DATETIME, [Gain_or_Loss] DOUBLE, " & _
-        "[Action] TEXT, [type] INTEGER, [Purchase_Price] DOUBLE, [Sold_Price] DOUBLE, [Bbroker_Cost] DOUBLE, " & _
+        "[Action] TEXT, [Type] INTEGER, [Purchase_Price] DOUBLE, [Sold_Price] DOUBLE, [Bbroker_Cost] DOUBLE, " & _
         "[Sbroker_Cost] DOUBLE, [Buy_Lot] INTEGER, [Sell_Lot] INTEGER, [Is_Option] INTEGER, [option_type] TEXT, " & _
         "[dtexpire] DATETIME, [strike] DOUBLE, [Fee] DOUBLE, [port_id] INTEGER, [is_expired] INTEGER, " & _
         "[mtmflag] INTEGER, [orig_GL] DOUBLE)"
 
     Public Const ct_matched_back As String = "CREATE TABLE [matched_back] ([Seq_Num] INTEGER, [Symbol] TEXT, [Shares] DOUBLE, " & _
         "[Cost_Basis] DOUBLE, [Sale_Proceeds] DOUBLE, [Date_Aquired] DATETIME, [Date_Sold] DATETIME, [Gain_or_Loss] DOUBLE, " & _
-        "[Action] TEXT, [type] INTEGER, [Purchase_Price] DOUBLE, [Sold_Price] DOUBLE, [Bbroker_Cost] DOUBLE, " & _
+        "[Action] TEXT, [Type] INTEGER, [Purchase_Price] DOUBLE, [Sold_Price] DOUBLE, [Bbroker_Cost] DOUBLE, " & _
         "[Sbroker_Cost] DOUBLE, [Buy_Lot] INTEGER, [Sell_Lot] INTEGER, [Is_Option] INTEGER, [option_type] TEXT, " & _
         "[dtexpire] DATETIME, [strike] DOUBLE, [Fee] DOUBLE, [port_id] INTEGER, [is_expired] INTEGER, " & _
         "[mtmflag] INTEGER, [orig_GL] DOUBLE)"

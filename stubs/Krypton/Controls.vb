@@ -111,6 +111,26 @@ Namespace ComponentFactory.Krypton.Toolkit
                 Return New KryptonDataGridViewColumns(MyBase.Columns)
             End Get
         End Property
+
+        ''' <summary>
+        ''' The bound list. While binding, Mono gives each new column's cells to every row but the new-row
+        ''' line and then sizes the columns over all rows, which throws when they size to their cells
+        ''' (AllCells); here they are sized once the binding is done, as .NET does.
+        ''' </summary>
+        Public Shadows Property DataSource As Object
+            Get
+                Return MyBase.DataSource
+            End Get
+            Set(ByVal value As Object)
+                Dim mode As DataGridViewAutoSizeColumnsMode = AutoSizeColumnsMode
+                AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+                Try
+                    MyBase.DataSource = value
+                Finally
+                    AutoSizeColumnsMode = mode
+                End Try
+            End Set
+        End Property
     End Class
 
     ''' <summary>
