@@ -1765,6 +1765,12 @@ NextRecord:
         Dim mydc As DataColumn
         Dim cnt As Integer
 
+        ' Jet's OLE DB provider is Windows only, and under Mono an OleDb object ends the process
+        ' when it is collected, so there saveascsv_m1 (Excel) is the only way.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Return False
+        End If
+
         'For Excel 2003 and earlier, use the following 
         'I generally recommend importing mixed data (text and other 
         'data types) as textonly, so I set ImportMixedTypes to Text. 
