@@ -46,6 +46,12 @@ Namespace ComponentFactory.Krypton.Toolkit
             Panel.Bounds = PanelBounds()
         End Sub
 
+        ''' <summary>A size set while layout is suspended (the designer's ResumeLayout(False)) still reaches the Panel.</summary>
+        Protected Overrides Sub OnSizeChanged(ByVal e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            Panel.Bounds = PanelBounds()
+        End Sub
+
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
             ControlPaint.DrawBorder(e.Graphics, ClientRectangle, SystemColors.ControlDark, ButtonBorderStyle.Solid)
