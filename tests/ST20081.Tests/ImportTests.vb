@@ -44,14 +44,15 @@ Public Class ImportTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Import page, step 1: the file type, the broker layout and the file, then Next.</summary>
+    ''' <summary>Import page, step 1: the file type, the broker layout, the file through Open, then Next.</summary>
     Private Shared Sub ImportStep1(ByVal ftype As Integer, ByVal btype As Integer, ByVal file As String)
+        Files.Enqueue(file)
         Run(Sub()
                 Dim f As Form1 = MainForm()
                 Click(f.btmimport)
                 f.ftypecombo.SelectedIndex = ftype
                 f.btypecombo.SelectedIndex = btype
-                f.KryptonTextBox2.Text = file
+                f.KryptonButton7.PerformClick()
                 f.btnnext.PerformClick()
             End Sub)
     End Sub
@@ -108,5 +109,69 @@ Public Class ImportTests
         Assert.Equal({"AAPL", "AAPL", "MSFT"}, rows.Select(Function(r) CStr(r("Symbol"))).ToArray())
         Assert.Equal(#2/10/2020#, CDate(rows(1)("Tdate")))
         Assert.Equal(320.25, CDbl(rows(1)("Price")))
+    End Sub
+
+    <Fact>
+    Public Sub Imports_a_matched_trades_file()
+        If Elsewhere(AddressOf Imports_a_matched_trades_file) Then Return
+        NewDataFile()
+        Dim csv As String = TempFile("matched.csv", "Symbol,Shares,Bought,Sold,Cost,Proceeds",
+            "IBM,100,01/15/2019,03/02/2020,12050,13025", "XYZ,50,05/05/2020,02/01/2020,5000,4000")
+        ImportStep1(1, 14, csv)     ' CSV file, Matched Trades
+        Assert.Equal({"Symbol", "IBM", "XYZ"}, Run(Function() Enumerable.Range(0, 3).Select(Function(c) CStr(MainForm().mapgrid2.Rows(0).Cells(c).Value)).ToArray()))
+        Map(MainForm().mapgrid2, "Symbol", "Quantity", "Buy Date", "Sell date", "Buy Amount", "Sell Amount")
+        Run(Sub() MainForm().btnnext.PerformClick())
+        Assert.Equal(4, GridRows(MainForm().transgrid))
+        Run(Sub() MainForm().btnnext.PerformClick())    ' Accept
+        Assert.Equal({"BOUGHT", "SOLD", "SOLD", "BOUGHT"}, StockRows().Select(Function(r) CStr(r("Action"))).ToArray())
+        Dim matched As DataRow() = sqliteDAL.GetMatchedTransaction(stcommonf.curr_port_index, stcommonf.dbFile, 0).Select("", "Seq_Num")
+        Assert.Equal({"Closed Long", "Closed Short"}, matched.Select(Function(r) CStr(r("Action"))).ToArray())
+        Assert.Equal({975.0, -1000.0}, matched.Select(Function(r) CDbl(r("Gain or Loss"))).ToArray())
+    End Sub
+
+    ''' <summary>An investment statement as a broker's OFX 1 (SGML) file holds it, one tag a line; trades are inserted into its list.</summary>
+    Private Shared Function Ofx(ByVal ParamArray trades As String()) As String
+        Return TempFile("stmt.qfx", "OFXHEADER:100", "DATA:OFXSGML", "VERSION:102", "", "<OFX>", "<INVSTMTMSGSRSV1><INVSTMTTRNRS><INVSTMTRS><INVTRANLIST>",
+            String.Join(vbCrLf, trades), "</INVTRANLIST></INVSTMTRS></INVSTMTTRNRS></INVSTMTMSGSRSV1><SECLISTMSGSRSV1><SECLIST>",
+            "<STOCKINFO><SECINFO><SECID><UNIQUEID>459200101", "<UNIQUEIDTYPE>CUSIP", "</SECID><SECNAME>IBM CORP", "<TICKER>IBM", "</SECINFO></STOCKINFO>",
+            "<OPTINFO><SECINFO><SECID><UNIQUEID>IBM200320C130", "<UNIQUEIDTYPE>OTHER", "</SECID><SECNAME>IBM MAR 20 2020 130 CALL", "<TICKER>IBM", "</SECINFO>",
+            "<OPTTYPE>CALL", "<STRIKEPRICE>130.00", "<DTEXPIRE>20200320", "<SHPERCTRCT>100", "</OPTINFO>", "</SECLIST></SECLISTMSGSRSV1></OFX>")
+    End Function
+
+    <Fact>
+    Public Sub Imports_an_ofx_file_of_stock_and_option_trades()
+        If Elsewhere(AddressOf Imports_an_ofx_file_of_stock_and_option_trades) Then Return
+        NewDataFile()
+        Dim file As String = Ofx("<BUYSTOCK><INVBUY><INVTRAN><FITID>1<DTTRADE>20200115093000.000[-5:EST]</INVTRAN><SECID><UNIQUEID>459200101<UNIQUEIDTYPE>CUSIP</SECID>" &
+            "<UNITS>100<UNITPRICE>120.5<COMMISSION>7.95<TOTAL>-12057.95</INVBUY><BUYTYPE>BUY</BUYSTOCK>",
+            "<SELLOPT><INVSELL><INVTRAN><FITID>2<DTTRADE>20200302100000</INVTRAN><SECID><UNIQUEID>IBM200320C130<UNIQUEIDTYPE>OTHER</SECID>" &
+            "<UNITS>-2<UNITPRICE>1.5<COMMISSION>1.30<FEES>0.04<TOTAL>298.66</INVSELL><OPTSELLTYPE>SELLTOOPEN<SHPERCTRCT>100</SELLOPT>")
+        ImportStep1(3, 6, file)     ' OFX/QFX file
+        Assert.Equal("OFX file import is success", Run(Function() MainForm().helptext.Text))
+        Assert.Equal(1, GridRows(MainForm().transgrid))
+        Assert.Equal(1, GridRows(MainForm().Optiongrid))
+        Run(Sub() MainForm().btnnext.PerformClick())    ' Accept
+        Dim stock As DataRow = StockRows().Single()
+        Assert.Equal({"IBM", "BOUGHT", "100", "120.5", "7.95"}, {stock("Symbol"), stock("Action"), stock("Qty"), stock("Price"), stock("Commision")}.Select(Function(v) CStr(v)).ToArray())
+        Dim opt As DataRow = sqliteDAL.GetoptTransaction(stcommonf.curr_port_index, stcommonf.dbFile).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal({"IBM", "SHORT", "2", "CALL", "130", "0.04"}, {opt("Symbol"), opt("Action"), opt("Qty"), opt("option_type"), opt("strike"), opt("Fee")}.Select(Function(v) CStr(v)).ToArray())
+        Assert.Equal(#3/20/2020#, CDate(opt("dtexpire")))
+    End Sub
+
+    <Fact>
+    Public Sub Imports_a_txf_file_as_matched_trades()
+        If Elsewhere(AddressOf Imports_a_txf_file_as_matched_trades) Then Return
+        NewDataFile()
+        Dim txf As String = TempFile("tax.txf", "V042", "AMy tax program", "D01/15/2021", "^", "TD", "N321", "C1", "L1", "P100 IBM", "D01/15/2019", "D03/02/2020",
+            "$12050.00", "$13,025.00", "^", "TD", "N323", "C1", "L1", "P10 XYZ", "DVARIOUS", "D06/01/2020", "$900", "$1000", "^")
+        ImportStep1(5, 6, txf)      ' TXF file
+        Assert.Equal("TXF file import is success", Run(Function() MainForm().helptext.Text))
+        Assert.Equal(4, GridRows(MainForm().transgrid))
+        Run(Sub() MainForm().btnnext.PerformClick())    ' Accept
+        Assert.Equal({"BOUGHT", "SOLD", "BOUGHT", "SOLD"}, StockRows().Select(Function(r) CStr(r("Action"))).ToArray())
+        Dim matched As DataRow() = sqliteDAL.GetMatchedTransaction(stcommonf.curr_port_index, stcommonf.dbFile, 0).Select("", "Seq_Num")
+        Assert.Equal({"IBM", "XYZ"}, matched.Select(Function(r) CStr(r("Symbol"))).ToArray())
+        Assert.Equal({975.0, 100.0}, matched.Select(Function(r) CDbl(r("Gain or Loss"))).ToArray())
+        Assert.Equal(#6/1/2020#, CDate(matched(1)("Date Aquired")))
     End Sub
 End Class
