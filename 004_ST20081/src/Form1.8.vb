@@ -140,7 +140,8 @@ Partial Public Class Form1
                         If acctlist IsNot Nothing Then
                             For Each acct As String In acctlist
                                 onlineacctComboBox.Items.Add(acct.ToString)
-                                binfo.acctnum = acct.ToString
+                                ' The account shown (index 0) is the one downloaded until another is picked.
+                                binfo.acctnum = onlineacctComboBox.Items(0).ToString
                                 onlineacctComboBox.SelectedIndex = 0
 
                             Next

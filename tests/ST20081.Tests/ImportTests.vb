@@ -39,9 +39,9 @@ Public Class ImportTests
         Return file
     End Function
 
-    ''' <summary>A user's click on a control (the check buttons of the left bar have no PerformClick).</summary>
-    Private Shared Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    ''' <summary>What a user's action raises: Click (the check buttons of the left bar have no PerformClick), SelectionChangeCommitted ...</summary>
+    Private Shared Sub UserEvent(ByVal c As Control, Optional ByVal name As String = "Click")
+        c.GetType().GetMethod("On" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Import page, step 1: the file type, the broker layout, the file through Open, then Next.</summary>
@@ -49,7 +49,7 @@ Public Class ImportTests
         Files.Enqueue(file)
         Run(Sub()
                 Dim f As Form1 = MainForm()
-                Click(f.btmimport)
+                UserEvent(f.btmimport)
                 f.ftypecombo.SelectedIndex = ftype
                 f.btypecombo.SelectedIndex = btype
                 f.KryptonButton7.PerformClick()
@@ -173,5 +173,65 @@ Public Class ImportTests
         Assert.Equal({"IBM", "XYZ"}, matched.Select(Function(r) CStr(r("Symbol"))).ToArray())
         Assert.Equal({975.0, 100.0}, matched.Select(Function(r) CDbl(r("Gain or Loss"))).ToArray())
         Assert.Equal(#6/1/2020#, CDate(matched(1)("Date Aquired")))
+    End Sub
+
+    ''' <summary>Starts the stand-in broker OFX server (stubs/OfxServer, built beside the tests) on a free port of 127.0.0.1.</summary>
+    Private Shared Function StartOfxServer(ByVal data As String, ByRef url As String) As Process
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
+        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "OfxServer.exe")
+        Dim server As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ """ & data & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        server.StandardOutput.ReadLine()    ' it says so once it listens
+        url = "http://127.0.0.1:" & port & "/"
+        Return server
+    End Function
+
+    <Fact>
+    Public Sub Downloads_trades_from_the_brokers_ofx_server()
+        If Elsewhere(AddressOf Downloads_trades_from_the_brokers_ofx_server) Then Return
+        NewDataFile()
+        Dim url As String = Nothing
+        Dim server As Process = StartOfxServer(TempFile("ofxdata.txt", "user,jdoe,secret,ACC-1,ACC-2", "trade,ACC-1,20191225,BUY,OLD,1,1,0",
+            "trade,ACC-1,20200115,BUY,IBM,100,120.5,7.95", "trade,ACC-2,20200116,BUY,MSFT,5,160,1", "trade,ACC-1,20200302,SELL,IBM,100,130.25,7.95",
+            "trade,ACC-1,20200303,SELLTOOPEN,IBM,2,1.5,1.3,CALL,130,20200320"), url)
+        Try
+            Run(Sub()
+                    Dim f As Form1 = MainForm()
+                    UserEvent(f.btmimport)
+                    f.KryptonRadioButton2.PerformClick()    ' Download trades
+                    f.onlinebrkComboBox.SelectedIndex = f.onlinebrkComboBox.FindStringExact("Schwab")
+                    UserEvent(f.onlinebrkComboBox, "SelectionChangeCommitted")
+                    ' The broker's address, as the program reads it, points at the stand-in.
+                    Dim binfo As Reflection.FieldInfo = GetType(Form1).GetField("binfo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    Dim broker As OFX.Broker_info_type = binfo.GetValue(f)
+                    broker.Burl = url
+                    binfo.SetValue(f, broker)
+                    f.KryptonTextBox16.Text = "jdoe"
+                    f.KryptonTextBox17.Text = "wrong"
+                    f.btnnext.PerformClick()
+                End Sub)
+            Assert.Equal("Invalid user ID or password Error code:15500", Run(Function() MainForm().helptext.Text))
+            Assert.Equal(0, Run(Function() MainForm().Impnav.SelectedIndex))
+            Run(Sub()
+                    MainForm().KryptonTextBox17.Text = "secret"
+                    MainForm().btnnext.PerformClick()
+                End Sub)
+            Assert.Equal({"ACC-1", "ACC-2"}, Run(Function() MainForm().onlineacctComboBox.Items.Cast(Of String)().ToArray()))
+            Assert.Equal("ACC-1", Run(Function() MainForm().onlineacctComboBox.Text))
+            Run(Sub()
+                    MainForm().DateTimePicker1.Value = #1/1/2020#
+                    MainForm().DateTimePicker2.Value = #12/31/2020#
+                    MainForm().btnnext.PerformClick()
+                End Sub)
+            Assert.Equal(2, GridRows(MainForm().transgrid))
+            Run(Sub() MainForm().btnnext.PerformClick())    ' Accept
+        Finally
+            server.Kill()
+        End Try
+        Assert.Equal({"IBM BOUGHT 100", "IBM SOLD 100"}, StockRows().Select(Function(r) r("Symbol") & " " & r("Action") & " " & r("Qty")).ToArray())
+        Dim opt As DataRow = sqliteDAL.GetoptTransaction(stcommonf.curr_port_index, stcommonf.dbFile).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal("IBM SHORT 2 CALL 130", opt("Symbol") & " " & opt("Action") & " " & opt("Qty") & " " & opt("option_type") & " " & opt("strike"))
     End Sub
 End Class
