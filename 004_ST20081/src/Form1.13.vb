@@ -494,7 +494,7 @@ Partial Public Class Form1
                     My.Settings.Save()
                     Me.populate_portcombo(curr_port_index)
                     curr_port_name = Me.get_port_name_fromindex(curr_port_index)
-
+                    ToolStripLabel2.Text = curr_port_name
                 End If
 
             Case 1
@@ -622,7 +622,8 @@ Partial Public Class Form1
                 ' A new file has no portfolios yet, so the current portfolio is reset to 0.
                 curr_port_index = 0
                 Me.populate_portcombo(curr_port_index)
-                
+                curr_port_name = Me.get_port_name_fromindex(curr_port_index)
+                ToolStripLabel2.Text = curr_port_name
 
             End If
             ' These lines run whether or not create_new_file succeeded. dbFile only changes on

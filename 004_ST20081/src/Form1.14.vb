@@ -250,7 +250,7 @@ Partial Public Class Form1
             populate_portcombo(curr_port_index)
 
             curr_port_name = get_port_name_fromindex(curr_port_index)
-
+            ToolStripLabel2.Text = curr_port_name
         End If
 
     End Sub

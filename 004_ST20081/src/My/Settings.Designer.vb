@@ -44,9 +44,10 @@ Namespace My
             End Get
         End Property
         
+        ' No setting is roaming: Mono saves roaming user settings but never reads them back, so the data
+        ' file would be made anew at each start.
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("NIL")>  _
         Public Property import_sequence() As String
             Get
@@ -59,7 +60,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("NIL")>  _
         Public Property dbfile() As String
             Get
@@ -72,7 +72,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property curr_port_index() As Integer
             Get
@@ -85,7 +84,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://finance.yahoo.com/d/quotes.csv?s=")>  _
         Public Property yahoo_url() As String
             Get
