@@ -52,9 +52,27 @@ Public Class ImportTests
                 UserEvent(f.btmimport)
                 f.ftypecombo.SelectedIndex = ftype
                 f.btypecombo.SelectedIndex = btype
-                f.KryptonButton7.PerformClick()
+                If IO.File.Exists(file) Then f.KryptonButton7.PerformClick() Else f.KryptonTextBox2.Text = file    ' typed, as Open takes no missing file
                 f.btnnext.PerformClick()
             End Sub)
+    End Sub
+
+    Private args As Object()
+    Private theory As String
+
+    ''' <summary>Elsewhere for a Theory: its case's values travel into the program's domain with the test object.</summary>
+    Private Function ElsewhereWith(ByVal values As Object(), <Runtime.CompilerServices.CallerMemberName> Optional ByVal name As String = Nothing) As Boolean
+        args = values
+        theory = name
+        Return Elsewhere(AddressOf Again)
+    End Function
+
+    Private Sub Again()
+        Try
+            [GetType]().GetMethod(theory).Invoke(Me, args)
+        Catch ex As Reflection.TargetInvocationException
+            Throw ex.InnerException
+        End Try
     End Sub
 
     ''' <summary>Chooses each row's field in the mapping grid's last column, as a user does.</summary>
@@ -233,5 +251,88 @@ Public Class ImportTests
         Assert.Equal({"IBM BOUGHT 100", "IBM SOLD 100"}, StockRows().Select(Function(r) r("Symbol") & " " & r("Action") & " " & r("Qty")).ToArray())
         Dim opt As DataRow = sqliteDAL.GetoptTransaction(stcommonf.curr_port_index, stcommonf.dbFile).Rows.Cast(Of DataRow)().Single()
         Assert.Equal("IBM SHORT 2 CALL 130", opt("Symbol") & " " & opt("Action") & " " & opt("Qty") & " " & opt("option_type") & " " & opt("strike"))
+    End Sub
+
+    ''' <summary>Stocks and options, OFX 1 (SGML) and OFX 2 (XML) tags, time zones, missing fees, other currencies, dates out of range.</summary>
+    <Theory>
+    <InlineData("<BUYSTOCK><INVBUY><INVTRAN><FITID>1<DTTRADE>20200115093000.000[-5:EST]</INVTRAN><SECID><UNIQUEID>459200101</SECID><UNITS>100<UNITPRICE>120.5</INVBUY><BUYTYPE>BUY</BUYSTOCK>",
+        "IBM BOUGHT 100 120.5 0 0 2020-01-15 09:30")>
+    <InlineData("<SELLSTOCK><INVSELL><INVTRAN><FITID>2</FITID><DTTRADE>20200302160000</DTTRADE></INVTRAN><SECID><UNIQUEID>459200101</UNIQUEID></SECID><UNITS>-100</UNITS>" &
+        "<UNITPRICE>130.25</UNITPRICE><COMMISSION>7.95</COMMISSION><FEES>0.12</FEES></INVSELL><SELLTYPE>SELLSHORT</SELLTYPE></SELLSTOCK>", "IBM SHORT 100 130.25 7.95 0.12 2020-03-02 16:00")>
+    <InlineData("<BUYSTOCK><INVBUY><INVTRAN><DTTRADE>20200115000000</INVTRAN><SECID><UNIQUEID>459200101</SECID><UNITS>10<UNITPRICE>10<COMMISSION>2<CURRENCY><CURRATE>1.5<CURSYM>EUR</CURRENCY></INVBUY><BUYTYPE>BUY</BUYSTOCK>",
+        "IBM BOUGHT 10 15 3 0 2020-01-15 00:00")>
+    <InlineData("<BUYSTOCK><INVBUY><INVTRAN><DTTRADE>19991231235959[-8:PST]</INVTRAN><SECID><UNIQUEID>459200101</SECID><UNITS>10<UNITPRICE>10</INVBUY><BUYTYPE>BUY</BUYSTOCK>", "")>
+    <InlineData("<SELLOPT><INVSELL><INVTRAN><DTTRADE>20200303100000.000[+1:CET]</INVTRAN><SECID><UNIQUEID>IBM200320C130</SECID><UNITS>-2<UNITPRICE>1.5<FEES>0.04</INVSELL><OPTSELLTYPE>SELLTOOPEN</SELLOPT>",
+        "IBM SHORT 2 1.5 0 0.04 2020-03-03 10:00 CALL 130 2020-03-20")>
+    <InlineData("<BUYOPT><INVBUY><INVTRAN><DTTRADE>20200310100000</INVTRAN><SECID><UNIQUEID>IBM200320C130</SECID><UNITS>2<UNITPRICE>0.5<COMMISSION>1.30</INVBUY><OPTBUYTYPE>BUYTOCLOSE</BUYOPT>",
+        "IBM COVER 2 0.5 1.3 0 2020-03-10 10:00 CALL 130 2020-03-20")>
+    Public Sub An_ofx_trade_is_read_whatever_its_form(ByVal trade As String, ByVal expected As String)
+        If ElsewhereWith({trade, expected}) Then Return
+        Dim stmt As New OFXIMP With {.OFXFILE = Ofx(trade)}
+        stmt.load_buffer()
+        Dim read As IEnumerable(Of String) = Run(Function() stmt.process_ofx_file_stock(#1/1/2000#, #12/31/2020#).Select(Function(t) String.Join(" ", t.Symbol, t.Action, t.Qty, t.Price, t.Commision, t.Fee, t.Tdate.ToString("yyyy-MM-dd HH:mm"))).Concat(
+            stmt.process_ofx_file_options(#1/1/2000#, #12/31/2020#).Select(Function(t) String.Join(" ", t.Symbol, t.Action, t.Qty, t.Price, t.Commision, t.Fee, t.Tdate.ToString("yyyy-MM-dd HH:mm"), t.option_type, t.strike, t.dtexpire.ToString("yyyy-MM-dd")))).ToList())
+        Assert.Equal(expected, String.Join(" | ", read))
+        Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>One line of a broker's CSV (or QIF) file, read with the mapping Date, Symbol, Quantity, Action, Price, Commission.</summary>
+    <Theory>
+    <InlineData("01/15/2020,IBM,100,Buy,""1,130.25"",7.95", "IBM BOUGHT 100 1130.25 7.95")>
+    <InlineData("""01/15/2020"",""IBM"",""(100)"",""Sell"",""120"",""(1.00)""", "IBM SOLD 100 120 1")>
+    <InlineData("01/15/2020,ibm ,100,YOU SOLD SHORT,120,1", "IBM SHORT 100 120 1")>
+    <InlineData("01/15/2020,XYZ JUL08 45 CALL,2,Buy,1.5,1", "XYZ BOUGHT 2 1.5 1 CALL 45")>
+    <InlineData("", "")>
+    <InlineData("Date,Symbol,Quantity,Action,Price,Commission", "")>
+    <InlineData("13/45/2020,IBM,100,Buy,120,1", "")>
+    <InlineData("01/15/2020,IBM,many,Buy,120,1", "")>
+    <InlineData("01/15/2020,IBM,100,Buy,n/a,1", "")>
+    <InlineData("01/15/2020,IBM,100,Dividend,120,1", "")>
+    <InlineData("01/15/2020,,100,Buy,120,1", "")>
+    Public Sub A_csv_line_is_read_or_skipped(ByVal line As String, ByVal expected As String)
+        If ElsewhereWith({line, expected}) Then Return
+        Dim map As New Specialized.NameValueCollection From {{"DATE", "0"}, {"SYMBOL", "1"}, {"QUANTITY", "2"}, {"ACTION", "3"}, {"PRICE", "4"}, {"COMMISION", "5"}, {"FEE", "-1"}, {"AMOUNT", "-1"}}
+        Dim file As String = TempFile("line.csv", line)
+        Dim read As List(Of SimplyTrackimp.opttrans) = Run(Function() New SimplyTrackimp.Importfile().convert_file_to_transaction(file, map, 6))
+        Assert.Equal(expected, String.Join(" | ", read.Select(Function(t) String.Join(" ", t.Symbol, t.Action, t.Qty, t.Price, t.Commision) & If(t.is_option, " " & t.option_type & " " & t.strike, ""))))
+        Assert.Empty(Messages)
+    End Sub
+
+    ''' <summary>Step 1 stops, with the reason, on a file that is not there or is not what its type says.</summary>
+    <Theory>
+    <InlineData(1, Nothing, "The file", "")>
+    <InlineData(0, "PK" & ChrW(3) & ChrW(4) & "not a workbook", "Error in converting file to Simply Track Format", "Error occured during excel file open")>
+    <InlineData(5, "V042" & vbLf & "N321" & vbLf & "P100 IBM", "No Stock Trades or Option in the File ", "Error in reading TXF file ")>
+    Public Sub Import_step_1_stops_on_a_file_that_is_not_one(ByVal ftype As Integer, ByVal content As String, ByVal help As String, ByVal message As String)
+        If ElsewhereWith({ftype, content, help, message}) Then Return
+        NewDataFile()
+        ImportStep1(ftype, 6, If(content Is Nothing, "/nowhere/trades.csv", TempFile("bad.file", content)))
+        GC.Collect()                ' an OleDb object, had one been made, would end the process here under Mono
+        GC.WaitForPendingFinalizers()
+        Assert.StartsWith(help, Run(Function() MainForm().helptext.Text))
+        If message <> "" Then Assert.StartsWith(message, Messages(1))
+        Assert.Equal(0, Run(Function() MainForm().Impnav.SelectedIndex))
+    End Sub
+
+    ''' <summary>The mapping must name quantity, price, date, symbol and an action, or the box that takes the action from the quantity's sign.</summary>
+    <Theory>
+    <InlineData("Date,Symbol,Ignore,Price,Ignore", False, "you must choose stock quantity")>
+    <InlineData("Date,Symbol,Quantity,Price,Ignore", False, "you must choose symbol, Please select symbol from drop down, If there is no action field")>
+    <InlineData("Date,Symbol,Quantity,Price,Ignore", True, "BOUGHT SOLD BOUGHT")>
+    Public Sub The_mapping_must_name_the_fields_a_trade_needs(ByVal fields As String, ByVal noActionBox As Boolean, ByVal expected As String)
+        If ElsewhereWith({fields, noActionBox, expected}) Then Return
+        NewDataFile()
+        ImportStep1(1, 6, TempFile("signed.csv", "Date,Symbol,Quantity,Price,Memo", "01/15/2020,IBM,100,120,a", "03/02/2020,IBM,-100,130,b", "03/05/2020,MSFT,50,160,c"))
+        Map(MainForm().mapgrid, fields.Split(","c))
+        Run(Sub()
+                MainForm().actionCheckBox.Checked = noActionBox
+                MainForm().btnnext.PerformClick()
+            End Sub)
+        If noActionBox Then
+            Assert.Equal(expected, String.Join(" ", CType(Run(Function() MainForm().transgrid.DataSource), DataView).Cast(Of DataRowView)().Select(Function(r) r("Action"))))
+        Else
+            Assert.StartsWith(expected, Run(Function() MainForm().helptext.Text))
+            Assert.Equal(1, Run(Function() MainForm().Impnav.SelectedIndex))
+        End If
     End Sub
 End Class
