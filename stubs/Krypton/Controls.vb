@@ -113,24 +113,37 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Property
 
         ''' <summary>
-        ''' The bound list. While binding, Mono gives each new column's cells to every row but the new-row
-        ''' line and then sizes the columns over all rows, which throws when they size to their cells
-        ''' (AllCells); here they are sized once the binding is done, as .NET does.
+        ''' The bound list. While binding (here, on a new binding context, and when its window is made), Mono
+        ''' gives each new column's cells to every row but the new-row line and then sizes the columns over all
+        ''' rows, which throws when they size to their cells (AllCells); they are sized once the binding is
+        ''' done instead, as .NET does.
         ''' </summary>
         Public Shadows Property DataSource As Object
             Get
                 Return MyBase.DataSource
             End Get
             Set(ByVal value As Object)
-                Dim mode As DataGridViewAutoSizeColumnsMode = AutoSizeColumnsMode
-                AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
-                Try
-                    MyBase.DataSource = value
-                Finally
-                    AutoSizeColumnsMode = mode
-                End Try
+                SizedAfterBinding(Sub() MyBase.DataSource = value)
             End Set
         End Property
+
+        Protected Overrides Sub OnBindingContextChanged(ByVal e As EventArgs)
+            SizedAfterBinding(Sub() MyBase.OnBindingContextChanged(e))
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            SizedAfterBinding(Sub() MyBase.OnHandleCreated(e))
+        End Sub
+
+        Private Sub SizedAfterBinding(ByVal bind As Action)
+            Dim mode As DataGridViewAutoSizeColumnsMode = AutoSizeColumnsMode
+            AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+            Try
+                bind()
+            Finally
+                AutoSizeColumnsMode = mode
+            End Try
+        End Sub
     End Class
 
     ''' <summary>
