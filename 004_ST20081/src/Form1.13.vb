@@ -480,7 +480,7 @@ Partial Public Class Form1
                     If dr <> DialogResult.Yes Then
                         Exit Sub
                     End If
-                    sqliteDAL.deleteport(dbFile, port_name, Me.get_port_index(curr_port_index))
+                    sqliteDAL.deleteport(dbFile, port_name, Me.get_port_index_fromname(port_name))
 
                 End If
                 ' New ids are one past the largest existing id, so a file whose largest port_id is

@@ -136,7 +136,7 @@ Partial Public Class Form1
             If dres <> Windows.Forms.DialogResult.Yes Then
                 Exit Sub
             End If
-            deleteport(dbFile, NewPortName, get_port_index(curr_port_index))
+            deleteport(dbFile, NewPortName, get_port_index_fromname(NewPortName))
             NewPortID = get_port_index_fromname(NewPortName)
 
         End If
@@ -187,7 +187,7 @@ Partial Public Class Form1
             If dres <> Windows.Forms.DialogResult.Yes Then
                 Exit Sub
             End If
-            deleteport(dbFile, NewPortName, get_port_index(curr_port_index))
+            deleteport(dbFile, NewPortName, get_port_index_fromname(NewPortName))
 
         End If
 
