@@ -1324,14 +1324,6 @@ Public Class SThelper
         End Try
         '' copy the left over trades as open trades
         Try
-            'build table for expired options
-            If match_type = 1 Then
-                ' For options this builds a new table, which drops every expired-option row
-                ' gathered in the first pass. found_expired is not reset here and keeps any True
-                ' set by the first pass.
-                exp_opt_trades = New DataTable("exptrades")
-                build_matched_ddl(exp_opt_trades)
-            End If
             Dim nrow2 As DataRow
             For j = 0 To sell_trades.Count - 1
                 If sell_trades(j).mapped = False Then
