@@ -404,13 +404,12 @@ Partial Public Class sqliteDAL
 
         ' Only an action that reads "OPEN LONG" after trimming and upper-casing selects the buy
         ' side. Every other value selects the sell side.
-        ' 'Open%' is in single quotes: this SQLite reads a double-quoted word as a column name only.
         If action.ToUpper.Trim = "OPEN LONG" Then
             ' SQLite LIKE ignores ASCII case, so any Action starting with "open" matches. Only
             ' opening matches tied to this lot are removed.
-            qstring = "Delete from [Matched] where [port_id] = @port_id and [Buy_lot] = @lot_num and [Action] like  'Open%' "
+            qstring = "Delete from [Matched] where [port_id] = @port_id and [Buy_lot] = @lot_num and [Action] like  ""Open%"" "
         Else
-            qstring = "Delete from [Matched] where [port_id] = @port_id and [Sell_lot] = @lot_num and [Action] like  'Open%' "
+            qstring = "Delete from [Matched] where [port_id] = @port_id and [Sell_lot] = @lot_num and [Action] like  ""Open%"" "
         End If
         Try
             sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"

@@ -286,7 +286,6 @@ Partial Public Class sqliteDAL
         ' Both sides feed gl, so bprice and sprice must both be filled even though only one side's
         ' columns are written. Example: 100 shares, sold at 12 with 5 commission and 1 fee gives
         ' sp 1194. Bought at 10 with 5 commission gives cb 1005 and gl 189.
-        ' 'Open%' is in single quotes: this SQLite reads a double-quoted word as a column name only.
         If Not is_opt Then
             If opentrade.action = "Closed Long" Then
                 ' determine if we closed a long position or a short posion
@@ -306,7 +305,7 @@ Partial Public Class sqliteDAL
                                ", Gain_or_Loss = @gl" & _
                          " where [port_id] = @port_id" & _
                          " and [Buy_lot] = @lot_num" & _
-                         " and [is_option] = 0  and [Action] like  'Open%' "
+                         " and [is_option] = 0  and [Action] like  ""Open%"" "
             Else
 
 
@@ -326,7 +325,7 @@ Partial Public Class sqliteDAL
                                  ", Gain_or_Loss = @gl" & _
                            " where [port_id] = @port_id" & _
                            " and [Sell_lot] = @lot_num" & _
-                           " and [is_option] = 0  and [Action] like  'Open%' "
+                           " and [is_option] = 0  and [Action] like  ""Open%"" "
 
 
             End If
@@ -350,7 +349,7 @@ Partial Public Class sqliteDAL
                              ", Gain_or_Loss = @gl" & _
                        " where [port_id] = @port_id" & _
                        " and [Buy_lot] = @lot_num" & _
-                       " and [is_option] = 1  and [Action] like  'Open%' "
+                       " and [is_option] = 1  and [Action] like  ""Open%"" "
             Else
 
                 sp = opentrade.sprice * opentrade.qty * 100 - (opentrade.scommi + opentrade.sfee)
@@ -367,7 +366,7 @@ Partial Public Class sqliteDAL
                              ", Gain_or_Loss = @gl" & _
                        " where [port_id] = @port_id" & _
                        " and [Sell_lot] = @lot_num" & _
-                       " and [is_option] = 1  and [Action] like  'Open%' "
+                       " and [is_option] = 1  and [Action] like  ""Open%"" "
 
             End If
         End If
