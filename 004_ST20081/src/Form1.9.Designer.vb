@@ -167,6 +167,8 @@ Partial Class Form1
         '
         'marketgrid
         '
+        ' Row 1 of the index strip is filled by code: Mono shows a new-row line's defaults, not its values.
+        Me.marketgrid.AllowUserToAddRows = False
         Me.marketgrid.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.marketgrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.marketgrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column3, Me.Column4})

@@ -36,7 +36,7 @@ Partial Public Class sqliteDAL
         Return sqliteDAL.update_market_data_fromyahoo(dbname, mysymbols, bydate, enddate)
     End Function
     ''' <summary>
-    ''' Replaces all of Market_data with a fresh download for tickers. Returns False when the
+    ''' Replaces the Market_data rows of tickers with a fresh download. Returns False when the
     ''' download returns nothing or either database step fails.
     ''' </summary>
     Public Shared Function update_market_data_fromyahoo(ByVal dbname As String, ByVal tickers As String, Optional ByVal bydate As Boolean = False, Optional ByVal enddate As Date = #1/1/2010#) As Boolean
@@ -50,11 +50,15 @@ Partial Public Class sqliteDAL
             myConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             myConnection.Open()
             ' The delete commits on its own connection before the insert transaction begins, so an
-            ' error during the inserts leaves Market_data empty. It is reached only after the
-            ' download returned a table, so a failed download keeps the old quotes.
-            Dim q As String = "Delete from [Market_data]  "
+            ' error during the inserts leaves these symbols without quotes. It is reached only after
+            ' the download returned a table, so a failed download keeps the old quotes. Only the
+            ' symbols of fdf ('IBM','^DJI') go, so index and holdings quotes stay side by side.
+            Dim q As String = "Delete from [Market_data] where instr(?, '''' || [symbol] || '''') > 0"
             mycmd = myConnection.CreateCommand
             mycmd.CommandText = q
+            Dim fparam As DbParameter = mycmd.CreateParameter
+            fparam.Value = fdf
+            mycmd.Parameters.Add(fparam)
             mycmd.ExecuteNonQuery()
             myConnection.Close()
         Catch ex As Exception
