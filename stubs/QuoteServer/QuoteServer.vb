@@ -159,8 +159,8 @@ Module Program
         Return sb.ToString
     End Function
 
-    ' The codes the program sends (GetIndexData). A value the data does not hold (ask, bid, yield,
-    ' eps, p/e, market cap), or a symbol it does not know, is N/A.
+    ' The codes the program sends (GetIndexData). A value the data does not hold (ask, bid, time of
+    ' the last trade, yield, eps, p/e, market cap), or a symbol it does not know, is N/A.
     Function quote_field(ByVal sym As String, ByVal rows As List(Of Price), ByVal code As String) As String
         If code = "s" Then Return text(sym)
         If rows.Count = 0 Then Return "N/A"
@@ -168,7 +168,6 @@ Module Program
         Select Case code
             Case "n" : Return text(last.name)
             Case "d1" : Return text(last.pdate.ToString("M/d/yyyy", inv))
-            Case "t1" : Return text("4:00pm") ' a daily row's last trade is the close
             Case "l1" : Return num(last.close)
             Case "o" : Return num(last.open)
             Case "v" : Return num(last.volume)
