@@ -87,10 +87,10 @@ Public Class ReportTests
                 Dim window As New Reports
                 window.Loadreport(ReportTable(k, "Wash_matched"), 8, 2007, 0, "1/1/2008", "12/31/2008", "", "", "")
                 window.Show()
-                Assert.Equal("Gains and losses by date range with wash   from 1/1/2008 to 12/31/2008", window.headlbl.Text)
                 Dim shown = window.reportgrid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("Symbol").Value & " " & CDbl(r.Cells("Gain_or_Loss").Value)).ToList()
+                shown.Insert(0, window.headlbl.Text)
                 window.Close()
-                Assert.Equal({"100 sh. (S) of GE 200", "100 sh. (L) of IBM -1000", "Wash Sale Adj. -IBM-100(L) 1000", "100 sh. (L) of MSFT 0"}, shown)
+                Assert.Equal({"Gains and losses by date range with wash   from 1/1/2008 to 12/31/2008", "100 sh. (S) of GE 200", "100 sh. (L) of IBM -1000", "Wash Sale Adj. -IBM-100(L) 1000", "100 sh. (L) of MSFT 0"}, shown)
             End Sub)
     End Sub
 
