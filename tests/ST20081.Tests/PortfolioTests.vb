@@ -2,8 +2,8 @@ Imports ST2008_1
 
 <Serializable>
 Public Class PortfolioTests
-    ''' <summary>The next input boxes get these texts typed in, in order, and OK pressed.</summary>
-    Friend Shared Sub TypeInto(ByVal ParamArray texts As String())
+    ''' <summary>The next input boxes get these texts typed in, in order, and OK pressed; returns those not yet typed.</summary>
+    Friend Shared Function TypeInto(ByVal ParamArray texts As String()) As Queue(Of String)
         Dim answers As New Queue(Of String)(texts)
         OnDialog = Sub(f)
                        Dim box As TextBox = f.Controls.OfType(Of TextBox)().FirstOrDefault()
@@ -11,7 +11,8 @@ Public Class PortfolioTests
                        box.Text = answers.Dequeue()
                        f.DialogResult = DialogResult.OK
                    End Sub
-    End Sub
+        Return answers
+    End Function
 
     ''' <summary>Tools > New Portfolio: the name and cash typed in, then Create portfolio.</summary>
     Private Shared Sub CreatePortfolio(ByVal name As String)

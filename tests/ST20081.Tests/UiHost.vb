@@ -89,7 +89,10 @@ Public Module UiHost
     End Function
 
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+        Dim forms As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        ' A file dialog that asks something itself (e.g. whether to overwrite) waits for that answer first.
+        Dim asking As Boolean = forms.Any(Function(x) x.GetType().Name = "MessageBoxForm")
+        For Each f As Form In forms
             If f.GetType().Name = "MessageBoxForm" Then
                 Dim textField = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 SyncLock Messages
@@ -97,13 +100,15 @@ Public Module UiHost
                 End SyncLock
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
             ElseIf f.GetType().Name = "DialogForm" Then
+                If asking Then Continue For
                 Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
                 Dim dialog As Object = f.GetType().GetField("owner", flags).GetValue(f)
                 If Files.Count = 0 OrElse Not TypeOf dialog Is FileDialog Then
                     f.DialogResult = DialogResult.Cancel
                 Else
                     CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), Control).Text = Files.Dequeue()
-                    CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                    ' Pressed after this tick, so that what the dialog asks then is answered by the next ticks.
+                    f.BeginInvoke(New MethodInvoker(AddressOf CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick))
                 End If
             ElseIf f.Modal AndAlso OnDialog IsNot Nothing Then
                 OnDialog(f)
