@@ -135,7 +135,17 @@ Namespace ComponentFactory.Krypton.Toolkit
             SizedAfterBinding(Sub() MyBase.OnHandleCreated(e))
         End Sub
 
+        ''' <summary>
+        ''' Mono begins a new row in the bound list as soon as the current cell reaches the new-row line
+        ''' (.NET waits for the first key), and when the grid is bound anew from there it keeps that row
+        ''' pending and makes no new-row line again; a binding drops such a row that nothing was typed in.
+        ''' </summary>
+        Private Shared ReadOnly newRowEditing As Reflection.FieldInfo = GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
         Private Sub SizedAfterBinding(ByVal bind As Action)
+            If newRowEditing IsNot Nothing AndAlso Not IsCurrentCellInEditMode Then
+                newRowEditing.SetValue(Me, False)
+            End If
             Dim mode As DataGridViewAutoSizeColumnsMode = AutoSizeColumnsMode
             AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
             Try
