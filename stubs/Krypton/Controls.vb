@@ -138,7 +138,8 @@ Namespace ComponentFactory.Krypton.Toolkit
         ''' <summary>
         ''' Mono begins a new row in the bound list as soon as the current cell reaches the new-row line
         ''' (.NET waits for the first key), and when the grid is bound anew from there it keeps that row
-        ''' pending and makes no new-row line again; a binding drops such a row that nothing was typed in.
+        ''' pending and makes no new-row line again; a new binding leaves such a row behind, if nothing
+        ''' was typed in it.
         ''' </summary>
         Private Shared ReadOnly newRowEditing As Reflection.FieldInfo = GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 

@@ -5,7 +5,7 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     ''' <summary>
     ''' The Values of a label, check box, radio button or button. Text and Image are the control's
-    ''' own Text and Image; ExtraText is kept and not shown.
+    ''' own Text and Image; ExtraText is shown only while Text is empty (a button labelled by it alone).
     ''' </summary>
     Public Class ContentValues
         Private ReadOnly owner As Control
@@ -14,14 +14,26 @@ Namespace ComponentFactory.Krypton.Toolkit
             Me.owner = owner
         End Sub
 
-        Public Property ExtraText As String = ""
+        Private extra As String = ""
+
+        Public Property ExtraText As String
+            Get
+                Return extra
+            End Get
+            Set(ByVal value As String)
+                extra = value
+                If owner.Text = "" Then
+                    owner.Text = value
+                End If
+            End Set
+        End Property
 
         Public Property Text As String
             Get
                 Return owner.Text
             End Get
             Set(ByVal value As String)
-                owner.Text = value
+                owner.Text = If(String.IsNullOrEmpty(value), extra, value)
             End Set
         End Property
 
