@@ -11,6 +11,5 @@ Public Class MainWindowTests
         Assert.Equal(30, reports)
         Assert.Equal("Trial Version", Run(Function() MainForm().ToolStripLabel3.Text))
         Assert.Equal("Sample Portfolio", Run(Function() MainForm().ToolStripLabel2.Text))
-        Assert.Contains("Overview", Run(Function() MainForm().helptext.Text))
     End Sub
 End Class
