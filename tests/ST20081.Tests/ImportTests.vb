@@ -57,24 +57,6 @@ Public Class ImportTests
             End Sub)
     End Sub
 
-    Private args As Object()
-    Private theory As String
-
-    ''' <summary>Elsewhere for a Theory: its case's values travel into the program's domain with the test object.</summary>
-    Private Function ElsewhereWith(ByVal values As Object(), <Runtime.CompilerServices.CallerMemberName> Optional ByVal name As String = Nothing) As Boolean
-        args = values
-        theory = name
-        Return Elsewhere(AddressOf Again)
-    End Function
-
-    Private Sub Again()
-        Try
-            [GetType]().GetMethod(theory).Invoke(Me, args)
-        Catch ex As Reflection.TargetInvocationException
-            Throw ex.InnerException
-        End Try
-    End Sub
-
     ''' <summary>Chooses each row's field in the mapping grid's last column, as a user does.</summary>
     Private Shared Sub Map(ByVal grid As DataGridView, ByVal ParamArray fields As String())
         Run(Sub()
@@ -267,7 +249,7 @@ Public Class ImportTests
     <InlineData("<BUYOPT><INVBUY><INVTRAN><DTTRADE>20200310100000</INVTRAN><SECID><UNIQUEID>IBM200320C130</SECID><UNITS>2<UNITPRICE>0.5<COMMISSION>1.30</INVBUY><OPTBUYTYPE>BUYTOCLOSE</BUYOPT>",
         "IBM COVER 2 0.5 1.3 0 2020-03-10 10:00 CALL 130 2020-03-20")>
     Public Sub An_ofx_trade_is_read_whatever_its_form(ByVal trade As String, ByVal expected As String)
-        If ElsewhereWith({trade, expected}) Then Return
+        If ElsewhereWith(Me, {trade, expected}) Then Return
         Dim stmt As New OFXIMP With {.OFXFILE = Ofx(trade)}
         stmt.load_buffer()
         Dim read As IEnumerable(Of String) = Run(Function() stmt.process_ofx_file_stock(#1/1/2000#, #12/31/2020#).Select(Function(t) String.Join(" ", t.Symbol, t.Action, t.Qty, t.Price, t.Commision, t.Fee, t.Tdate.ToString("yyyy-MM-dd HH:mm"))).Concat(
@@ -290,7 +272,7 @@ Public Class ImportTests
     <InlineData("01/15/2020,IBM,100,Dividend,120,1", "")>
     <InlineData("01/15/2020,,100,Buy,120,1", "")>
     Public Sub A_csv_line_is_read_or_skipped(ByVal line As String, ByVal expected As String)
-        If ElsewhereWith({line, expected}) Then Return
+        If ElsewhereWith(Me, {line, expected}) Then Return
         Dim map As New Specialized.NameValueCollection From {{"DATE", "0"}, {"SYMBOL", "1"}, {"QUANTITY", "2"}, {"ACTION", "3"}, {"PRICE", "4"}, {"COMMISION", "5"}, {"FEE", "-1"}, {"AMOUNT", "-1"}}
         Dim file As String = TempFile("line.csv", line)
         Dim read As List(Of SimplyTrackimp.opttrans) = Run(Function() New SimplyTrackimp.Importfile().convert_file_to_transaction(file, map, 6))
@@ -304,7 +286,7 @@ Public Class ImportTests
     <InlineData(0, "PK" & ChrW(3) & ChrW(4) & "not a workbook", "Error in converting file to Simply Track Format", "Error occured during excel file open")>
     <InlineData(5, "V042" & vbLf & "N321" & vbLf & "P100 IBM", "No Stock Trades or Option in the File ", "Error in reading TXF file ")>
     Public Sub Import_step_1_stops_on_a_file_that_is_not_one(ByVal ftype As Integer, ByVal content As String, ByVal help As String, ByVal message As String)
-        If ElsewhereWith({ftype, content, help, message}) Then Return
+        If ElsewhereWith(Me, {ftype, content, help, message}) Then Return
         NewDataFile()
         ImportStep1(ftype, 6, If(content Is Nothing, "/nowhere/trades.csv", TempFile("bad.file", content)))
         GC.Collect()                ' an OleDb object, had one been made, would end the process here under Mono
@@ -320,7 +302,7 @@ Public Class ImportTests
     <InlineData("Date,Symbol,Quantity,Price,Ignore", False, "you must choose symbol, Please select symbol from drop down, If there is no action field")>
     <InlineData("Date,Symbol,Quantity,Price,Ignore", True, "BOUGHT SOLD BOUGHT")>
     Public Sub The_mapping_must_name_the_fields_a_trade_needs(ByVal fields As String, ByVal noActionBox As Boolean, ByVal expected As String)
-        If ElsewhereWith({fields, noActionBox, expected}) Then Return
+        If ElsewhereWith(Me, {fields, noActionBox, expected}) Then Return
         NewDataFile()
         ImportStep1(1, 6, TempFile("signed.csv", "Date,Symbol,Quantity,Price,Memo", "01/15/2020,IBM,100,120,a", "03/02/2020,IBM,-100,130,b", "03/05/2020,MSFT,50,160,c"))
         Map(MainForm().mapgrid, fields.Split(","c))

@@ -32,24 +32,6 @@ Public Class MatchingTests
         Return String.Join(" ", sqliteDAL.GetTransaction(stcommonf.curr_port_index, stcommonf.dbFile).Rows.Cast(Of DataRow)().Select(Function(r) r("Lot_num") & ":" & r("Qty") & ":" & r("Commision")))
     End Function
 
-    Private args As Object()
-    Private theory As String
-
-    ''' <summary>Elsewhere for a Theory: its case's values travel into the program's domain with the test object.</summary>
-    Private Function ElsewhereWith(ByVal values As Object(), <Runtime.CompilerServices.CallerMemberName> Optional ByVal name As String = Nothing) As Boolean
-        args = values
-        theory = name
-        Return Elsewhere(AddressOf Again)
-    End Function
-
-    Private Sub Again()
-        Try
-            [GetType]().GetMethod(theory).Invoke(Me, args)
-        Catch ex As Reflection.TargetInvocationException
-            Throw ex.InnerException
-        End Try
-    End Sub
-
     <Fact>
     Public Sub Process_Trades_shows_the_matched_and_the_open_positions()
         If Elsewhere(AddressOf Process_Trades_shows_the_matched_and_the_open_positions) Then Return
@@ -233,7 +215,7 @@ Public Class MatchingTests
     <InlineData("SHORT", "CALL", "200", "0:0:0", "30000:32299:2299")>
     <InlineData("BOUGHT", "CALL", "150", "75.25:0:-75.25", "30225.75:32000:1774.25")>
     Public Sub Exercise_or_assignment_moves_the_premium_to_the_stock_trade(ByVal action As String, ByVal type As String, ByVal shares As String, ByVal optionAfter As String, ByVal stockAfter As String)
-        If ElsewhereWith({action, type, shares, optionAfter, stockAfter}) Then Return
+        If ElsewhereWith(Me, {action, type, shares, optionAfter, stockAfter}) Then Return
         NewDataFile()
         Stock(1, "IBM", 200, #3/18/2011#, "BOUGHT", 150)
         Stock(2, "IBM", 200, #4/5/2011#, "SOLD", 160)
@@ -249,7 +231,7 @@ Public Class MatchingTests
     <InlineData("LIFO", "Closed Long:100:2000:2496:2011-01-05:2011-02-01 Closed Long:50:1505:1248:2011-01-04:2011-02-01 Open Long:50:1505:0 Open Long:100:1000:0")>
     <InlineData("Highest cost", "Closed Long:100:3010:2496:2011-01-04:2011-02-01 Closed Long:50:1000:1248:2011-01-05:2011-02-01 Open Long:50:1000:0 Open Long:100:1000:0")>
     Public Sub A_sale_takes_the_lots_in_the_order_of_the_method_and_splits_the_last(ByVal method As String, ByVal expected As String)
-        If ElsewhereWith({method, expected}) Then Return
+        If ElsewhereWith(Me, {method, expected}) Then Return
         NewDataFile()
         Stock(1, "IBM", 100, #1/3/2011#, "BOUGHT", 10)
         Stock(2, "IBM", 100, #1/4/2011#, "BOUGHT", 30, 10)
@@ -267,7 +249,7 @@ Public Class MatchingTests
     <InlineData("FIFO", "SOLD", "BOUGHT", "Closed Short:60:2400:3000:2011-02-01:2011-01-03 Open Short:40:0:2000")>
     <InlineData("LIFO", "SOLD", "BOUGHT", "Open Short:100:0:5000 Open Long:60:2400:0")>
     Public Sub A_sale_before_the_purchase_is_a_short_sale(ByVal method As String, ByVal sale As String, ByVal purchase As String, ByVal expected As String)
-        If ElsewhereWith({method, sale, purchase, expected}) Then Return
+        If ElsewhereWith(Me, {method, sale, purchase, expected}) Then Return
         NewDataFile()
         Stock(1, "IBM", 100, #1/3/2011#, sale, 50)
         Stock(2, "IBM", 60, #2/1/2011#, purchase, 40)
@@ -284,7 +266,7 @@ Public Class MatchingTests
     <InlineData("LIFO", "SHORT", "PUT", "2011-03-18", "Closed Short:2:0:299:2011-03-18:2011-01-05")>
     <InlineData("FIFO", "BOUGHT", "CALL", "2039-03-18", "Open Long:2:301:0")>
     Public Sub An_option_left_open_past_its_expiry_closes_at_nothing_on_that_day(ByVal method As String, ByVal action As String, ByVal type As String, ByVal expiry As String, ByVal expected As String)
-        If ElsewhereWith({method, action, type, expiry, expected}) Then Return
+        If ElsewhereWith(Me, {method, action, type, expiry, expected}) Then Return
         NewDataFile()
         Opt(1, 2, #1/5/2011#, action, 1.5, type, CDate(expiry))
         Match(method)
@@ -304,7 +286,7 @@ Public Class MatchingTests
     <InlineData("FIFO", "2011-07-01", 2, 50, 60, True, "Closed Long:50:2500:3000:2011-01-03:2011-06-01 Open Long:100:2500:0")>
     <InlineData("FIFO", "2011-03-01", 2, 200, 30, False, "Closed Long:100:5000:3000:2011-01-03:2011-06-01 Open Short:100:0:3000")>
     Public Sub A_split_before_the_sale_scales_the_lot_it_sells(ByVal method As String, ByVal splitDate As String, ByVal ratio As Integer, ByVal sold As Double, ByVal price As Double, ByVal splits As Boolean, ByVal expected As String)
-        If ElsewhereWith({method, splitDate, ratio, sold, price, splits, expected}) Then Return
+        If ElsewhereWith(Me, {method, splitDate, ratio, sold, price, splits, expected}) Then Return
         NewDataFile()
         Stock(1, "IBM", 100, #1/3/2011#, "BOUGHT", 50)
         Stock(2, "IBM", sold, #6/1/2011#, "SOLD", price)

@@ -29,7 +29,7 @@ Public Class ReportTests
     <InlineData("Unrealized Asof Date", 3, "Cost_basis", 13000)>
     <InlineData("Unrealized with wash", 5, "Wash_Cost_Basis", 22500)>
     Public Sub Run_the_report_opens_the_Reports_window_with_the_rows_computed(ByVal report As String, ByVal rows As Integer, ByVal column As String, ByVal total As Double)
-        If ElsewhereWith({report, rows, column, total}) Then Return
+        If ElsewhereWith(Me, {report, rows, column, total}) Then Return
         SampleTrades()
         If report.StartsWith("Securities") Then
             ' Year-end 2008 mark to market of the open IBM lot at 97: 9700 - 9500.
@@ -69,7 +69,7 @@ Public Class ReportTests
     <InlineData("Generate long term TXF file with wash")>
     <InlineData("TaxAct CSV Format")>
     Public Sub Gated_report_answers_that_it_cannot_run_under_the_trial(ByVal report As String)
-        If ElsewhereWith({report}) Then Return
+        If ElsewhereWith(Me, {report}) Then Return
         NewDataFile()
         Messages.Clear()
         Choose(report)
@@ -136,7 +136,7 @@ Public Class ReportTests
     <InlineData(-31, 100, 0, 9500)>
     <InlineData(10, 60, 60, 6300)>
     Public Sub Wash_sale_within_30_days_moves_the_loss_to_the_replacement_basis(ByVal days As Integer, ByVal shares As Double, ByVal washed As Double, ByVal basis As Double)
-        If ElsewhereWith({days, shares, washed, basis}) Then Return
+        If ElsewhereWith(Me, {days, shares, washed, basis}) Then Return
         NewDataFile()
         Trade("IBM", 100, #1/2/2008#, "BOUGHT", 100)
         Trade("IBM", 100, #3/3/2008#, "SOLD", 90)
@@ -155,7 +155,7 @@ Public Class ReportTests
     <InlineData(3, "321 682|711 718|712 682")>
     <InlineData(4, "323|713|714")>
     Public Sub TXF_code_follows_the_8949_box_the_term_and_the_wash_flag(ByVal exptype As Integer, ByVal codes As String)
-        If ElsewhereWith({exptype, codes}) Then Return
+        If ElsewhereWith(Me, {exptype, codes}) Then Return
         SampleTrades()
         Dim file As String = IO.Path.Combine(IO.Path.GetDirectoryName(stcommonf.dbFile), "codes.txf")
         Dim written As New List(Of String)
@@ -179,7 +179,7 @@ Public Class ReportTests
     <InlineData(365, 200, 0)>
     <InlineData(366, 0, 200)>
     Public Sub Holding_period_over_365_days_puts_the_gain_in_the_long_term_total(ByVal days As Integer, ByVal shortterm As Double, ByVal longterm As Double)
-        If ElsewhereWith({days, shortterm, longterm}) Then Return
+        If ElsewhereWith(Me, {days, shortterm, longterm}) Then Return
         NewDataFile()
         Trade("MSFT", 100, #1/2/2007#, "BOUGHT", 10)
         Trade("MSFT", 100, #1/2/2007#.AddDays(days), "SOLD", 12)
@@ -188,24 +188,6 @@ Public Class ReportTests
             Assert.Equal({shortterm, longterm}, {CDbl(k.Rows(0)("Gain_or_Loss")), CDbl(k.Rows(0)("LT_Gain_or_Loss"))})
         Next
         Assert.Equal({shortterm / 200, longterm / 200}, Run(Function() {New streports().gen_gl_nowash_short(Ports()).Rows.Count * 1.0, New streports().gen_gl_nowash_long(Ports()).Rows.Count * 1.0}))
-    End Sub
-
-    Private args As Object()
-    Private theory As String
-
-    ''' <summary>Elsewhere for a Theory: its case's values travel into the program's domain with the test object.</summary>
-    Private Function ElsewhereWith(ByVal values As Object(), <Runtime.CompilerServices.CallerMemberName> Optional ByVal name As String = Nothing) As Boolean
-        args = values
-        theory = name
-        Return Elsewhere(AddressOf Again)
-    End Function
-
-    Private Sub Again()
-        Try
-            [GetType]().GetMethod(theory).Invoke(Me, args)
-        Catch ex As TargetInvocationException
-            Throw ex.InnerException
-        End Try
     End Sub
 
     Private Shared Sub SampleTrades()

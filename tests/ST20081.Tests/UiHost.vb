@@ -35,6 +35,12 @@ Public Module UiHost
         Return True
     End Function
 
+    ''' <summary>Elsewhere for a Theory: its case's values travel into the program's domain with the test object.
+    ''' Usage: If ElsewhereWith(Me, {a, b}) Then Return</summary>
+    Public Function ElsewhereWith(ByVal test As Object, ByVal values As Object(), <Runtime.CompilerServices.CallerMemberName> Optional ByVal name As String = Nothing) As Boolean
+        Return Elsewhere(AddressOf New TheoryCase(test, name, values).Go)
+    End Function
+
     Private Sub StartProgram()
         Dim home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
         If home.Contains("st20081-tests") AndAlso Directory.Exists(home) Then Directory.Delete(home, True)
@@ -115,6 +121,23 @@ Public Module UiHost
             End If
         Next
     End Sub
+
+    <Serializable>
+    Private Class TheoryCase
+        Private ReadOnly test As Object, name As String, values As Object()
+        Public Sub New(ByVal test As Object, ByVal name As String, ByVal values As Object())
+            Me.test = test
+            Me.name = name
+            Me.values = values
+        End Sub
+        Public Sub Go()
+            Try
+                test.GetType().GetMethod(name).Invoke(test, values)
+            Catch ex As Reflection.TargetInvocationException
+                Throw ex.InnerException
+            End Try
+        End Sub
+    End Class
 
     ''' <summary>Carries a test into the program's domain; what it throws comes back as plain text.</summary>
     <Serializable>
