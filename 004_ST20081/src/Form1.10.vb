@@ -526,7 +526,14 @@ Partial Public Class Form1
     ''' stay where they are. Both rows must have at least as many cells as firstRow.
     ''' </summary>
     Public Sub MoveUp(ByRef firstRow As DataGridViewRow, ByRef nextRow As DataGridViewRow)
+        ' The rows are taken by their index for each cell: Mono makes a bound grid's rows anew when its
+        ' sorted list moves an item.
+        Dim grid As DataGridView = firstRow.DataGridView
+        Dim first As Integer = firstRow.Index
+        Dim second As Integer = nextRow.Index
         For i As Integer = 0 To firstRow.Cells.Count - 1
+            firstRow = grid.Rows(first)
+            nextRow = grid.Rows(second)
             If firstRow.Cells.Item(i).ReadOnly = False Then
                 Dim tempValue As Object = firstRow.Cells.Item(i).Value
                 Dim secondValue As Object = nextRow.Cells.Item(i).Value

@@ -114,7 +114,7 @@ Partial Public Class sqliteDAL
             ' gives (1000 + 3600) / 400 = 11.5. Commission, fee, mapped and mapleft are summed,
             ' and every merged row gets lot_num '1'. If a group's quantities sum to zero, SQLite
             ' returns NULL for the division, so price is NULL.
-            sqlcommand = "create temp table combine_mytemp as select '1' as lot_num,[Symbol], sum([Qty]) as Qty ,[Tdate],[Action] ,sum([Qty]*[price])/sum([Qty]) as price ,sum([Commision]) as Commision,sum([Fee]) as Fee ,[TYPE] ,[NAME] ,[port_id] ,sum([mapped]) as mapped , sum([mapleft] ) as mapleft from Stock_Trans_Back    where port_id = " & port_id & " group by lot_num, [Symbol]  ,[Tdate],[Action],[TYPE] ,[NAME] ,[port_id]"
+            sqlcommand = "create temp table combine_mytemp as select '1' as lot_num,[Symbol], sum([Qty]) as Qty ,[Tdate],[Action] ,sum([Qty]*[price])/sum([Qty]) as price ,sum([Commision]) as Commision,sum([Fee]) as Fee ,[TYPE] ,[NAME] ,[port_id] ,sum([mapped]) as mapped , sum([mapleft] ) as mapleft from Stock_Trans_Back    where port_id = " & port_id & " group by [Symbol]  ,[Tdate],[Action],[TYPE] ,[NAME] ,[port_id]"
             mycmd = myconnection.CreateCommand
             mycmd.CommandText = sqlcommand
             mycmd.ExecuteNonQuery()
