@@ -16,7 +16,7 @@ Public Class TransactionTests
         Assert.Equal("IBM 100 03/15/2008 Bought 12.5 5 0", Join(stock, "Symbol", "Qty", "Tdate", "Action", "price", "Commision", "Fee"))
         Dim opt As DataRow = sqliteDAL.GetoptTransaction(CInt(port("port_id")), file).Rows(0)
         Assert.Equal("IBM CALL 01/16/2009 120 2 03/17/2008 Bought 3.5 1 100 IBMAX", Join(opt, "Symbol", "option_type", "dtexpire", "strike", "Qty", "Tdate", "Action", "price", "Commision", "multiplier", "usym"))
-        Click(MainForm().btntrans)
+        Run(Sub() MainForm().SaveToolStripButton.PerformClick())      ' the Record tool button shows the trades
         Assert.Equal({"IBM", "IBM"}, Run(Function() {MainForm().transgrid(1, 0).Value, MainForm().Optiongrid(1, 0).Value}))
     End Sub
 
@@ -102,8 +102,8 @@ Public Class TransactionTests
         Assert.Equal("Successfully combined same day trades  ", Messages.Last())
         Dim rows As DataRowCollection = sqliteDAL.GetTransaction(curr_port_index, dbFile).Rows
         ' bought 100 at 10 and 300 at 12 the same day: 400 at (1000 + 3600) / 400, their commissions summed
-        Assert.Equal({"IBM 400 03/15/2008 BOUGHT 11.5 10", "IBM 50 03/15/2008 SOLD 11 5", "IBM 20 03/16/2008 BOUGHT 13 5"},
-                     rows.Cast(Of DataRow)().Select(Function(r) Join(r, "Symbol", "Qty", "Tdate", "Action", "price", "Commision")).OrderBy(Function(t) t.Substring(19)))
+        Assert.Equal({"IBM 20 03/16/2008 BOUGHT 13 5", "IBM 400 03/15/2008 BOUGHT 11.5 10", "IBM 50 03/15/2008 SOLD 11 5"},
+                     rows.Cast(Of DataRow)().Select(Function(r) Join(r, "Symbol", "Qty", "Tdate", "Action", "price", "Commision")).OrderBy(Function(t) t, StringComparer.Ordinal))
         Assert.Equal(4, Run(Function() MainForm().transgrid.Rows.Count))
     End Sub
 
