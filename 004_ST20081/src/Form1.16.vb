@@ -225,6 +225,7 @@ Partial Public Class Form1
                                 If Date.Today >= CDate("05/01/2012") Then
                                     MessageBox.Show("Sorry, Your Registration Expired , Please contact support@vendor.example, Program reset to Trial version")
                                     Me.Close()
+                                    Exit Sub
                                 End If
                             Case Else
                                 MessageBox.Show("You cannot run wash sale report under trial version, Please purchase the product ")
@@ -355,6 +356,7 @@ Partial Public Class Form1
                                 If Date.Today >= CDate("05/01/2009") Then
                                     MessageBox.Show("Sorry, Your Registration Expired , Please contact support@vendor.example, Program reset to Trial version")
                                     Me.Close()
+                                    Exit Sub
                                 End If
                             Case Else
                                 MessageBox.Show("You cannot run wash sale report under trial version, Please purchase the product ")
@@ -411,6 +413,7 @@ Partial Public Class Form1
                                 If Date.Today >= CDate("05/01/2012") Then
                                     MessageBox.Show("Sorry, Your Registration Expired , Please contact support@vendor.example, Program reset to Trial version")
                                     Me.Close()
+                                    Exit Sub
                                 End If
                             Case Else
                                 MessageBox.Show("You cannot run wash sale report under trial version, Please purchase the product ")
@@ -512,6 +515,7 @@ Partial Public Class Form1
                                 If Date.Today >= CDate("05/01/2009") Then
                                     MessageBox.Show("Sorry, Your Registration Expired , Please contact support@vendor.example, Program reset to Trial version")
                                     Me.Close()
+                                    Exit Sub
                                 End If
                             Case Else
                                 MessageBox.Show("You cannot run wash sale report under trial version, Please purchase the product ")
@@ -549,6 +553,7 @@ Partial Public Class Form1
                                 If Date.Today >= CDate("05/01/2009") Then
                                     MessageBox.Show("Sorry, Your Registration Expired , Please contact support@vendor.example, Program reset to Trial version")
                                     Me.Close()
+                                    Exit Sub
                                 End If
                             Case Else
                                 MessageBox.Show("You cannot run wash sale report under trial version, Please purchase the product ")
@@ -611,6 +616,7 @@ Partial Public Class Form1
                                 If Date.Today >= CDate("05/01/2009") Then
                                     MessageBox.Show("Sorry, Your Registration Expired , Please contact support@vendor.example, Program reset to Trial version")
                                     Me.Close()
+                                    Exit Sub
                                 End If
                             Case Else
                                 MessageBox.Show("You cannot run wash sale report under trial version, Please purchase the product ")
@@ -654,6 +660,7 @@ Partial Public Class Form1
                                 If Date.Today >= CDate("05/01/2009") Then
                                     MessageBox.Show("Sorry, Your Registration Expired , Please contact support@vendor.example, Program reset to Trial version")
                                     Me.Close()
+                                    Exit Sub
                                 End If
                             Case Else
                                 MessageBox.Show("You cannot run wash sale report under trial version, Please purchase the product ")

@@ -77,6 +77,29 @@ Public Class ReportTests
         Assert.False(Run(Function() MainForm().taxTextBox.Visible Or MainForm().KryptonTextBox20.Visible))
     End Sub
 
+    ''' <summary>Run on a gated export or report under the expired trial: the expiry message, then nothing built or written.</summary>
+    <Theory>
+    <InlineData("Generate short term TXF file")>
+    <InlineData("TaxAct CSV Format")>
+    <InlineData("Short term schedule D-1 with wash")>
+    Public Sub Run_on_a_gated_job_under_the_expired_trial_writes_and_builds_nothing(ByVal report As String)
+        If ElsewhereWith(Me, {report}) Then Return
+        SampleTrades()
+        Dim file As String = IO.Path.Combine(IO.Path.GetDirectoryName(stcommonf.dbFile), "gated.txt")
+        Choose(report)
+        Dim keepOpen As FormClosingEventHandler = Sub(s, e) e.Cancel = True   ' the test host lives in this window
+        Run(Sub()
+                MainForm().taxTextBox.Text = "2008"
+                MainForm().KryptonTextBox20.Text = file
+                AddHandler MainForm().FormClosing, keepOpen
+                MainForm().KryptonButton13.PerformClick()
+                RemoveHandler MainForm().FormClosing, keepOpen
+            End Sub)
+        Assert.Contains("Sorry, Your Registration Expired , Please contact support@vendor.example, Program reset to Trial version", Messages)
+        Assert.False(IO.File.Exists(file))
+        Assert.Empty(Run(Function() Application.OpenForms.OfType(Of Reports)().ToList()))
+    End Sub
+
     ''' <summary>Gains and losses by date range with wash, as its handler runs it once past the licence check.</summary>
     <Fact>
     Public Sub Wash_sale_report_behind_the_licence_check_disallows_the_loss_repurchased_within_30_days()
