@@ -799,7 +799,7 @@ Partial Public Class sqliteDAL
                         " where seq_num in " & _
                         " (select seq_num " & _
                         " from shorttmp123 ) " & _
-                        " and port_id = " & port_id
+                        " and is_option <> 1 and port_id = " & port_id
 
                 dcmd = sqliteconb.CreateCommand()
                 dcmd.CommandText = sqlstr
@@ -827,7 +827,7 @@ Partial Public Class sqliteDAL
                         " where seq_num in " & _
                         " (select seq_num " & _
                         " from shorttmp124 ) " & _
-                        " and port_id = " & port_id
+                        " and is_option = 1 and port_id = " & port_id
 
                 dcmd = sqliteconb.CreateCommand()
                 dcmd.CommandText = sqlstr

@@ -194,7 +194,7 @@ Partial Public Class sqliteDAL
     End Function
     ''' <summary>
     ''' Flips a closed stock or option trade between Closed Long and Closed Short. The row is found
-    ''' by port_id and the seq_num in cell 0.
+    ''' by port_id, the seq_num in cell 0 and is_opt.
     ''' </summary>
     Public Shared Function convert_longto_short(ByVal row As DataGridViewRow, ByVal dbname As String, ByVal is_opt As Boolean, ByVal port_id As Integer) As Boolean
 
@@ -209,14 +209,14 @@ Partial Public Class sqliteDAL
             "set Action = 'Closed Short' " & _
             " where Action = 'Closed Long' " & _
             " and port_id = @port_id" & _
-            " and seq_num = @seq_num"
+            " and seq_num = @seq_num and is_option = @is_opt"
 
         Else
             mysql = " update matched  " & _
             "set Action = 'Closed Long' " & _
             " where Action = 'Closed Short' " & _
             " and port_id = @port_id" & _
-            " and seq_num = @seq_num"
+            " and seq_num = @seq_num and is_option = @is_opt"
         End If
 
         Dim conn As New SQLiteConnection
@@ -232,6 +232,7 @@ Partial Public Class sqliteDAL
             cmd.CommandText = mysql
             cmd.Parameters.Add(New SQLiteParameter("@port_id", port_id))
             cmd.Parameters.Add(New SQLiteParameter("@seq_num", seq_num))
+            cmd.Parameters.Add(New SQLiteParameter("@is_opt", If(is_opt, 1, 0)))
             cmd.ExecuteNonQuery()
             trans.Commit()
 
@@ -282,6 +283,10 @@ Partial Public Class sqliteDAL
         Dim cb As Double
         Dim sp As Double
         Dim gl As Double
+
+        ' The closing trade that the trades/tradesopt window records next takes this lot number.
+        buy_lot = get_max_trx_id(opentrade.dbname, If(is_opt, "Opt_Trans", "Stock_Trans"), opentrade.port_id)
+        sell_lot = buy_lot
 
         ' Both sides feed gl, so bprice and sprice must both be filled even though only one side's
         ' columns are written. Example: 100 shares, sold at 12 with 5 commission and 1 fee gives

@@ -175,6 +175,74 @@ Public Class MatchingTests
         Assert.Equal("Sold 2 2.5 CALL 150 2039-03-18", String.Join(" ", sale("Action"), sale("Qty"), sale("price"), sale("option_type"), sale("strike"), CDate(sale("dtexpire")).ToString("yyyy-MM-dd")))
     End Sub
 
+    ''' <summary>IBM sold short 1/5/2011 and covered 2/5/2011, an IBM put sold and bought back on 1/5/2011: both matched rows Closed Short, Seq_Num 1.</summary>
+    Private Shared Sub ShortStockAndOption()
+        NewDataFile()
+        Stock(1, "IBM", 100, #1/5/2011#, "SHORT", 25)
+        Stock(2, "IBM", 100, #2/5/2011#, "COVER", 20)
+        Opt(1, 2, #1/5/2011#, "SHORT", 1.5, "PUT", #3/18/2039#)
+        Opt(2, 2, #1/5/2011#, "COVER", 1, "PUT", #3/18/2039#)
+        Match()
+        Run(Sub() MainForm().KryptonButton10.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub Same_day_conversion_of_an_option_short_leaves_the_stock_row_of_the_same_number()
+        If Elsewhere(AddressOf Same_day_conversion_of_an_option_short_leaves_the_stock_row_of_the_same_number) Then Return
+        ShortStockAndOption()
+        Run(Sub()
+                MainForm().ShortSalesToolStripMenuItem.PerformClick()
+                MainForm().KryptonButton36.PerformClick()
+            End Sub)
+        Assert.Equal("Closed Short:100:2000:2500:2011-02-05:2011-01-05", Held(0))
+        Assert.StartsWith("Closed Long:2:", Held(1))
+    End Sub
+
+    <Fact>
+    Public Sub Converting_a_stock_row_leaves_the_option_row_of_the_same_number()
+        If Elsewhere(AddressOf Converting_a_stock_row_leaves_the_option_row_of_the_same_number) Then Return
+        ShortStockAndOption()
+        Run(Sub()
+                Dim f As Form1 = MainForm()
+                f.matchnav1.SelectedIndex = 1
+                f.matchgrid.Rows(0).Selected = True
+                f.ConvertShortToLongOrShortToLongToolStripMenuItem.PerformClick()
+            End Sub)
+        Assert.StartsWith("Closed Long:100:", Held(0))
+        Assert.StartsWith("Closed Short:2:", Held(1))
+    End Sub
+
+    <Fact>
+    Public Sub A_trade_closed_by_Close_This_Trade_carries_the_closing_lot_that_Delete_Selected_takes_off()
+        If Elsewhere(AddressOf A_trade_closed_by_Close_This_Trade_carries_the_closing_lot_that_Delete_Selected_takes_off) Then Return
+        NewDataFile()
+        Stock(1, "IBM", 100, #1/5/2011#, "BOUGHT", 20, 5)
+        Stock(2, "MSFT", 50, #1/6/2011#, "BOUGHT", 30)
+        Match()
+        Run(Sub()
+                Dim f As Form1 = MainForm()
+                f.Matchnav.SelectedIndex = 3
+                f.Matchnav2.SelectedIndex = 0
+            End Sub)
+        Run(Sub()
+                MainForm().umstockgrid.Rows(0).Selected = True
+                MainForm().CloseThisTradeToolStripMenuItem.PerformClick()
+            End Sub)
+        Run(Sub()
+                Dim d As trades = CType(Application.OpenForms("trades"), trades)
+                d.sprisetxt.Text = "30"
+                d.KryptonButton34.PerformClick()
+            End Sub)
+        Run(Sub()
+                Dim f As Form1 = MainForm()
+                f.KryptonButton10.PerformClick()
+                f.matchnav1.SelectedIndex = 1
+                f.matchgrid.Rows(0).Selected = True
+                f.ToolStripMenuItem2.PerformClick()
+            End Sub)
+        Assert.Equal("2:50:0", Lots())
+    End Sub
+
     ''' <summary>Matches the stock and the expired option, then Option Exercise/Assign with the rows shown, the stock quantity typed.</summary>
     Private Shared Sub Exercise(ByVal shares As String)
         Match()
