@@ -129,6 +129,18 @@ Public Class ImportTests
         Assert.Equal({975.0, -1000.0}, matched.Select(Function(r) CDbl(r("Gain or Loss"))).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub Imports_a_matched_trades_files_option_line_at_per_share_prices()
+        If Elsewhere(AddressOf Imports_a_matched_trades_files_option_line_at_per_share_prices) Then Return
+        NewDataFile()
+        ImportStep1(1, 14, TempFile("matched.csv", "Symbol,Contracts,Bought,Sold,Cost,Proceeds", "SPY DEC23 450 PUT,2,10/02/2023,11/01/2023,1230.00,610.00"))
+        Map(MainForm().mapgrid2, "Symbol", "Quantity", "Buy Date", "Sell date", "Buy Amount", "Sell Amount")
+        Run(Sub() MainForm().btnnext.PerformClick())
+        Run(Sub() MainForm().btnnext.PerformClick())    ' Accept
+        Dim opts As DataRow() = sqliteDAL.GetoptTransaction(stcommonf.curr_port_index, stcommonf.dbFile).Select("", "Lot_num")
+        Assert.Equal({"BOUGHT 6.15 0", "SOLD 3.05 0"}, opts.Select(Function(r) r("Action") & " " & r("Price") & " " & r("Commision")).ToArray())
+    End Sub
+
     ''' <summary>An investment statement as a broker's OFX 1 (SGML) file holds it, one tag a line; trades are inserted into its list.</summary>
     Private Shared Function Ofx(ByVal ParamArray trades As String()) As String
         Return TempFile("stmt.qfx", "OFXHEADER:100", "DATA:OFXSGML", "VERSION:102", "", "<OFX>", "<INVSTMTMSGSRSV1><INVSTMTTRNRS><INVSTMTRS><INVTRANLIST>",

@@ -898,14 +898,14 @@ NextRecord:
 
                     If arr.GetUpperBound(0) >= 5 And Not (nvc("BUY PRICE") Is Nothing) And Not (nvc("BUY PRICE") = "-1") Then
                         ' hascomm only records here whether a price column was read. Without one,
-                        ' the price is amount ÷ quantity, so a BUY AMOUNT of 1010 on 100 shares
-                        ' gives 10.10.
+                        ' the price is amount ÷ quantity (× multiplier for an option), so a BUY
+                        ' AMOUNT of 1010 on 100 shares gives 10.10, and 1230 on 2 contracts 6.15.
                         buyline.Price = CDbl(arr(nvc("BUY PRICE")))
                         hascomm = True
                     End If
 
                     If Not hascomm Then
-                        buyline.Price = CDbl(arr(nvc("BUY AMOUNT"))) / buyline.Qty
+                        buyline.Price = CDbl(arr(nvc("BUY AMOUNT"))) / If(buyline.is_option, buyline.Qty * buyline.multiplier, buyline.Qty)
 
                     End If
                     If buyline.Price < 0 Then buyline.Price = buyline.Price * -1
@@ -920,7 +920,7 @@ NextRecord:
                     If Not hascomm Then
                         ' The sell price also divides by the buy quantity; the two quantities are
                         ' always equal.
-                        sellline.Price = CDbl(arr(nvc("SELL AMOUNT"))) / buyline.Qty
+                        sellline.Price = CDbl(arr(nvc("SELL AMOUNT"))) / If(buyline.is_option, buyline.Qty * buyline.multiplier, buyline.Qty)
 
                     End If
                     If sellline.Price < 0 Then sellline.Price = sellline.Price * -1
