@@ -383,7 +383,7 @@ finish:
 
         Ntotaltrans = ofxobj1.process_ofx_file_stock(start_ddate, end_ddate)
         Ototaltrans = ofxobj1.process_ofx_file_options(start_ddate, end_ddate)
-        If Ototaltrans Is Nothing And Ntotaltrans Is Nothing Then
+        If Ototaltrans.Count = 0 And Ntotaltrans.Count = 0 Then
             fill_error("No Stock Trades or Option in the File ")
             Return False
         End If
@@ -677,9 +677,9 @@ label1:
             ' get_ofx_statement must leave the downloaded statement at that path.
             Ntotaltrans = ofxobj1.process_ofx_file_stock(sdate, edate)
             Ototaltrans = ofxobj1.process_ofx_file_options(sdate, edate)
-            ' Fails only when both lists are Nothing. If just one is Nothing it is still passed on
+            ' Fails only when both lists are empty. If just one is empty it is still passed on
             ' to attached_to_grid.
-            If Ototaltrans Is Nothing And Ntotaltrans Is Nothing Then
+            If Ototaltrans.Count = 0 And Ntotaltrans.Count = 0 Then
                 fill_error("No Stock Trades or Option in the File ")
                 Return False
             End If
