@@ -1,8 +1,8 @@
 ' Stand-in for Microsoft Excel's interop assembly (Microsoft.Office.Interop.Excel): Excel, the host
 ' program, is not here. It holds only the members the import wizard calls (Importfile.saveascsv_m1)
 ' and hands the reading of the workbook on to ExcelDataReader. Open reads the active sheet of an
-' .xls/.xlsx file (or a CSV file, which Excel opens too), SaveAs with format 6 (xlCSV) writes it as
-' CSV; selecting and auto-fitting change nothing in what is saved.
+' .xls/.xlsx file and, as Excel does, refuses a file that is not a workbook; SaveAs with format 6
+' (xlCSV) writes it as CSV; selecting and auto-fitting change nothing in what is saved.
 Imports System.Collections.Generic
 Imports System.IO
 Imports System.Text
@@ -71,14 +71,7 @@ Namespace Microsoft.Office.Interop.Excel
             Dim rows As New List(Of Object())
             Using stream As FileStream = File.Open(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 Dim config As New ExcelReaderConfiguration With {.LeaveOpen = True}
-                Dim reader As IExcelDataReader
-                Try
-                    reader = ExcelReaderFactory.CreateReader(stream, config)
-                Catch ex As ExcelDataReader.Exceptions.HeaderException
-                    stream.Position = 0
-                    reader = ExcelReaderFactory.CreateCsvReader(stream, config)
-                End Try
-                Using reader
+                Using reader As IExcelDataReader = ExcelReaderFactory.CreateReader(stream, config)
                     Do
                         If reader.IsActiveSheet Then Exit Do
                         If Not reader.NextResult() Then

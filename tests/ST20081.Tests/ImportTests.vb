@@ -298,6 +298,7 @@ Public Class ImportTests
     <InlineData(0, "PK" & ChrW(3) & ChrW(4) & "not a workbook", "Error in converting file to Simply Track Format", "Error occured during excel file open")>
     <InlineData(5, "V042" & vbLf & "N321" & vbLf & "P100 IBM", "No Stock Trades or Option in the File ", "Error in reading TXF file ")>
     <InlineData(3, "Date,Symbol,Quantity" & vbLf & "01/15/2020,IBM,100", "No Stock Trades or Option in the File ", "Error in processing OFX file ")>
+    <InlineData(0, "Date,Symbol,Quantity" & vbLf & "01/15/2020,IBM,100", "Error in converting file to Simply Track Format", "Error occured during excel file open")>
     Public Sub Import_step_1_stops_on_a_file_that_is_not_one(ByVal ftype As Integer, ByVal content As String, ByVal help As String, ByVal message As String)
         If ElsewhereWith(Me, {ftype, content, help, message}) Then Return
         NewDataFile()
