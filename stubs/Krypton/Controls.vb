@@ -181,7 +181,7 @@ Namespace ComponentFactory.Krypton.Toolkit
             GetType(DataGridView).GetMethod("RemoveEditingRow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Me, Nothing)
             added = Rows(manager.List.IndexOf(item))
             OnDefaultValuesNeeded(New DataGridViewRowEventArgs(added))
-            defaults = CellValues(added)
+            defaults = ItemValues(added)
             GetType(DataGridView).GetMethod("PrepareEditingRow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Me, {False, False})
             MyBase.SetCurrentCellAddressCore(col, added.Index, True, False, False)
         End Sub
@@ -222,7 +222,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         Private Function EndAdded() As Boolean
             If Not EndEdit() Then Return False
             Dim item As IEditableObject = CType(added.DataBoundItem, IEditableObject)
-            Dim typed As Boolean = Not CellValues(added).SequenceEqual(defaults)
+            Dim typed As Boolean = Not ItemValues(added).SequenceEqual(defaults)
             added = Nothing
             MyBase.SetCurrentCellAddressCore(-1, -1, False, False, False)
             If typed Then item.EndEdit() Else item.CancelEdit()
@@ -234,8 +234,9 @@ Namespace ComponentFactory.Krypton.Toolkit
             Return CType(BindingContext(DataSource, DataMember), CurrencyManager).List
         End Function
 
-        Private Shared Function CellValues(ByVal row As DataGridViewRow) As String()
-            Return row.Cells.Cast(Of DataGridViewCell)().Select(Function(c) Convert.ToString(c.Value)).ToArray()
+        ''' <summary>The values of a row's item (Mono's cells show what DefaultValuesNeeded gave them only once the row is ended).</summary>
+        Private Shared Function ItemValues(ByVal row As DataGridViewRow) As String()
+            Return TypeDescriptor.GetProperties(row.DataBoundItem).Cast(Of PropertyDescriptor)().Select(Function(p) Convert.ToString(p.GetValue(row.DataBoundItem))).ToArray()
         End Function
 
         ''' <summary>

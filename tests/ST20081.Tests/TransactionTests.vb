@@ -138,6 +138,25 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
+    Public Sub Deleting_the_last_trade_saves_no_empty_trade()
+        If Elsewhere(AddressOf Deleting_the_last_trade_saves_no_empty_trade) Then Return
+        NewDataFile()
+        RecordStock("IBM", "100", "10", "03/15/2008")
+        RecordStock("MSFT", "50", "30", "03/16/2008")
+        Click(MainForm().btntrans)
+        Run(Sub()
+                Dim f As Form1 = MainForm()
+                f.transgrid.CurrentCell = f.transgrid(1, 1)
+                f.ToolStripMenuItem9.PerformClick()
+                ' the current cell is now on the new-row line; clicking Save Trades takes the focus from the grid
+                f.btnsavetrans.Focus()
+                f.btnsavetrans.PerformClick()
+            End Sub)
+        Dim rows As DataRowCollection = sqliteDAL.GetTransaction(curr_port_index, dbFile).Rows
+        Assert.Equal({"IBM 100 BOUGHT 10"}, rows.Cast(Of DataRow)().Select(Function(r) Join(r, "Symbol", "Qty", "Action", "price")))
+    End Sub
+
+    <Fact>
     Public Sub Move_up_puts_a_trade_before_the_one_above_it_in_the_saved_order()
         If Elsewhere(AddressOf Move_up_puts_a_trade_before_the_one_above_it_in_the_saved_order) Then Return
         NewDataFile()
