@@ -7,8 +7,7 @@ namespace AxOneWaySerialX
     
     
     /// <summary>
-    /// Wraps the serial control for a Windows Forms form. Every member throws
-    /// InvalidActiveXStateException until the control is live and its interface has been obtained.
+    /// Wraps the serial control for a Windows Forms form.
     /// </summary>
     [DesignTimeVisibleAttribute(true)]
     [AxHost.ClsidAttribute("{88da27e7-f2f8-4b2a-999a-494d973b1451}")]
@@ -26,77 +25,9 @@ namespace AxOneWaySerialX
         {
         }
         
-        public virtual int GenerateSerial()
-        {
-            if ((this.ocx == null))
-            {
-                throw new AxHost.InvalidActiveXStateException("GenerateSerial", AxHost.ActiveXInvokeKind.MethodInvoke);
-            }
-            int returnValue = this.ocx.GenerateSerial();
-            return returnValue;
-        }
-        
-        public virtual int DrawTextBiDiModeFlagsReadingOnly()
-        {
-            if ((this.ocx == null))
-            {
-                throw new AxHost.InvalidActiveXStateException("DrawTextBiDiModeFlagsReadingOnly", AxHost.ActiveXInvokeKind.MethodInvoke);
-            }
-            int returnValue = this.ocx.DrawTextBiDiModeFlagsReadingOnly();
-            return returnValue;
-        }
-        
-        public virtual void InitiateAction()
-        {
-            if ((this.ocx == null))
-            {
-                throw new AxHost.InvalidActiveXStateException("InitiateAction", AxHost.ActiveXInvokeKind.MethodInvoke);
-            }
-            this.ocx.InitiateAction();
-        }
-        
-        public virtual bool IsRightToLeft()
-        {
-            if ((this.ocx == null))
-            {
-                throw new AxHost.InvalidActiveXStateException("IsRightToLeft", AxHost.ActiveXInvokeKind.MethodInvoke);
-            }
-            bool returnValue = this.ocx.IsRightToLeft();
-            return returnValue;
-        }
-        
-        public virtual bool UseRightToLeftReading()
-        {
-            if ((this.ocx == null))
-            {
-                throw new AxHost.InvalidActiveXStateException("UseRightToLeftReading", AxHost.ActiveXInvokeKind.MethodInvoke);
-            }
-            bool returnValue = this.ocx.UseRightToLeftReading();
-            return returnValue;
-        }
-        
-        public virtual bool UseRightToLeftScrollBar()
-        {
-            if ((this.ocx == null))
-            {
-                throw new AxHost.InvalidActiveXStateException("UseRightToLeftScrollBar", AxHost.ActiveXInvokeKind.MethodInvoke);
-            }
-            bool returnValue = this.ocx.UseRightToLeftScrollBar();
-            return returnValue;
-        }
-        
-        public virtual void SetSubComponent(bool isSubComponent)
-        {
-            if ((this.ocx == null))
-            {
-                throw new AxHost.InvalidActiveXStateException("SetSubComponent", AxHost.ActiveXInvokeKind.MethodInvoke);
-            }
-            this.ocx.SetSubComponent(isSubComponent);
-        }
-        
         /// <summary>
         /// Where there is no COM (Mono), no ActiveX window is made: the host stays without a
-        /// handle, ocx stays null, and every member throws InvalidActiveXStateException.
+        /// handle and ocx stays null.
         /// </summary>
         protected override void CreateHandle()
         {
@@ -104,6 +35,19 @@ namespace AxOneWaySerialX
             {
                 base.CreateHandle();
             }
+        }
+        
+        /// <summary>
+        /// Windows Forms offers the characters typed on a form to each of its controls as
+        /// mnemonics. Where there is no COM (Mono), no control takes one (AxHost's would throw).
+        /// </summary>
+        protected override bool ProcessMnemonic(char charCode)
+        {
+            if ((Type.GetType("Mono.Runtime") == null))
+            {
+                return base.ProcessMnemonic(charCode);
+            }
+            return false;
         }
         
         protected override void CreateSink()

@@ -448,6 +448,19 @@ namespace AxOneWayX
         }
         
         /// <summary>
+        /// Windows Forms offers the characters typed on a form to each of its controls as
+        /// mnemonics. Where there is no COM (Mono), no control takes one (AxHost's would throw).
+        /// </summary>
+        protected override bool ProcessMnemonic(char charCode)
+        {
+            if ((Type.GetType("Mono.Runtime") == null))
+            {
+                return base.ProcessMnemonic(charCode);
+            }
+            return false;
+        }
+        
+        /// <summary>
         /// Any failure here is caught, and the control then runs with no event sink rather than
         /// failing to load.
         /// </summary>

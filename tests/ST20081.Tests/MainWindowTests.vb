@@ -12,4 +12,17 @@ Public Class MainWindowTests
         Assert.Equal("Trial Version", Run(Function() MainForm().ToolStripLabel3.Text))
         Assert.Equal("Sample Portfolio", Run(Function() MainForm().ToolStripLabel2.Text))
     End Sub
+
+    ''' <summary>A letter and an Alt+letter typed on the Account Setup button, as Mono's message loop hands them to the focused control.</summary>
+    <Fact>
+    Public Sub Typed_keys_leave_the_window_open_and_working()
+        If Elsewhere(AddressOf Typed_keys_leave_the_window_open_and_working) Then Return
+        Run(Sub()
+                Dim button As Control = MainForm().btnsetup
+                For Each key As Message In {Message.Create(button.Handle, &H102, New IntPtr(AscW("a")), IntPtr.Zero), Message.Create(button.Handle, &H106, New IntPtr(AscW("x")), IntPtr.Zero)}
+                    button.PreProcessMessage(key)
+                Next
+            End Sub)
+        Assert.True(Run(Function() MainForm().Visible And MainForm().btnsetup.Enabled))
+    End Sub
 End Class
