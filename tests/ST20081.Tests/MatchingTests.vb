@@ -49,20 +49,6 @@ Public Class MatchingTests
     End Sub
 
     <Fact>
-    Public Sub Expire_and_Accept_closes_an_expired_option()
-        If Elsewhere(AddressOf Expire_and_Accept_closes_an_expired_option) Then Return
-        NewDataFile()
-        Opt(1, 2, #1/5/2011#, "BOUGHT", 1.5, "CALL", #3/18/2011#)
-        Match()
-        Run(Sub() MainForm().KryptonButton10.PerformClick())
-        Assert.Equal(1, Run(Function() MainForm().Matchnav.SelectedIndex))
-        Assert.Equal(-301D, Run(Function() MainForm().optexpiregrid.Rows(0).Cells("Gain or Loss").Value))
-        Run(Sub() MainForm().KryptonButton16.PerformClick())
-        Assert.Equal("Closed Long:2:301:0:2011-01-05:2011-03-18", Held(1))
-        Assert.Equal(1, Run(Function() MainForm().optmatchgrid.Rows.Count - 1))
-    End Sub
-
-    <Fact>
     Public Sub Deleting_a_matched_row_and_an_open_row_takes_their_shares_off_the_trades()
         If Elsewhere(AddressOf Deleting_a_matched_row_and_an_open_row_takes_their_shares_off_the_trades) Then Return
         NewDataFile()
@@ -261,21 +247,6 @@ Public Class MatchingTests
         Return String.Join(":", r("Cost Basis"), r("Sale Proceeds"), r("Gain or Loss"))
     End Function
 
-    <Fact>
-    Public Sub Exercise_of_a_call_moves_its_premium_into_the_cost_of_the_shares()
-        If Elsewhere(AddressOf Exercise_of_a_call_moves_its_premium_into_the_cost_of_the_shares) Then Return
-        NewDataFile()
-        Stock(1, "IBM", 200, #3/18/2011#, "BOUGHT", 150)
-        Stock(2, "IBM", 200, #4/5/2011#, "SOLD", 160)
-        Opt(1, 2, #1/5/2011#, "BOUGHT", 1.5, "CALL", #3/18/2011#)
-        Exercise("200")
-        Assert.Equal("0:0:0", Gains(1))
-        Assert.Equal("30301:32000:1699", Gains(0))
-        Assert.Equal(30301.0, Run(Function() MainForm().assignstock.Rows(0).Cells("Cost Basis").Value))
-        Run(Sub() MainForm().KryptonButton41.PerformClick())
-        Assert.StartsWith("Option Exercise and Assignment", Run(Function() MainForm().OverviewRichTextBox.Text))
-    End Sub
-
     ' Short puts take the premium off the shares' cost, short calls add it to their proceeds; fewer shares
     ' than the contracts cover move that part of it.
     <Theory>
@@ -291,6 +262,9 @@ Public Class MatchingTests
         Exercise(shares)
         Assert.Equal(optionAfter, Gains(1))
         Assert.Equal(stockAfter, Gains(0))
+        Assert.Equal(CDbl(stockAfter.Split(":"c)(0)), CDbl(Run(Function() MainForm().assignstock.Rows(0).Cells("Cost Basis").Value)))
+        Run(Sub() MainForm().KryptonButton41.PerformClick())
+        Assert.StartsWith("Option Exercise and Assignment", Run(Function() MainForm().OverviewRichTextBox.Text))
     End Sub
 
     ' Three buys of 100 (at 10, at 30 with 10 commission, at 20) and one sale of 150 at 25 with 6 commission.
@@ -338,10 +312,16 @@ Public Class MatchingTests
         NewDataFile()
         Opt(1, 2, #1/5/2011#, action, 1.5, type, CDate(expiry))
         Match(method)
-        Run(Sub()
-                MainForm().KryptonButton10.PerformClick()
-                If MainForm().Matchnav.SelectedIndex = 1 Then MainForm().KryptonButton16.PerformClick()
-            End Sub)
+        Run(Sub() MainForm().KryptonButton10.PerformClick())
+        ' An expired option shows the expiry page with its gain or loss, then Expire and Accept the matched options.
+        Dim expired As Boolean = CDate(expiry) < Today
+        Assert.Equal(If(expired, 1, 2), Run(Function() MainForm().Matchnav.SelectedIndex))
+        If expired Then
+            Assert.Equal(CDbl(expected.Split(":"c)(3)) - CDbl(expected.Split(":"c)(2)), CDbl(Run(Function() MainForm().optexpiregrid.Rows(0).Cells("Gain or Loss").Value)))
+            Run(Sub() MainForm().KryptonButton16.PerformClick())
+            Assert.Equal(2, Run(Function() MainForm().Matchnav.SelectedIndex))
+            Assert.Equal(1, Run(Function() MainForm().optmatchgrid.Rows.Count - 1))
+        End If
         Assert.Equal(expected, Held(1))
     End Sub
 
