@@ -247,7 +247,7 @@ Partial Public Class sqliteDAL
 
     ''' <summary>
     ''' Carries one open trade's buy and sell sides to close_open_trade. action decides which side
-    ''' is written.
+    ''' is written; close_lot is the lot number of the closing trade the window records.
     ''' </summary>
     Public Class open_trade
         Public lot_num As Long
@@ -268,6 +268,7 @@ Partial Public Class sqliteDAL
         Public dtexpire As Date
         Public strike As Double
         Public multiplier As Double
+        Public close_lot As Long
     End Class
     ''' <summary>
     ''' Closes a still-open trade by writing the closing side and the resulting gain or loss. Only
@@ -284,9 +285,8 @@ Partial Public Class sqliteDAL
         Dim sp As Double
         Dim gl As Double
 
-        ' The closing trade that the trades/tradesopt window records next takes this lot number.
-        buy_lot = get_max_trx_id(opentrade.dbname, If(is_opt, "Opt_Trans", "Stock_Trans"), opentrade.port_id)
-        sell_lot = buy_lot
+        buy_lot = opentrade.close_lot
+        sell_lot = opentrade.close_lot
 
         ' Both sides feed gl, so bprice and sprice must both be filled even though only one side's
         ' columns are written. Example: 100 shares, sold at 12 with 5 commission and 1 fee gives

@@ -31,9 +31,9 @@ Public Class trades
             cdata.bdate = bdate.Value
             cdata.sdate = sdate.Value
             cdata.lot_num = CLng(lottxt.Text)
-            sqliteDAL.close_open_trade(cdata, False)
-
             max = sqliteDAL.get_max_trx_id(dbFile, "Stock_Trans", curr_port_index)
+            cdata.close_lot = max
+            sqliteDAL.close_open_trade(cdata, False)
 
             ' Only the exact text "Closed Long" records a sale at the sell date and price; any
             ' other combo text records the buy side instead.

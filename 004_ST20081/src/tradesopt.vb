@@ -42,15 +42,14 @@ Public Class tradesopt
             x.dtexpire = xprntxt.Text
             x.strike = stkpricetxt.Text
 
+            ' This reads the shared database and portfolio, not the hidden boxes handed to
+            ' close_open_trade.
+            trx_id = sqliteDAL.get_max_trx_id(stcommonf.dbFile, "Opt_Trans", stcommonf.curr_port_index)
+            x.close_lot = trx_id
 
             ' This runs first, so a later exception leaves the trade closed with no transaction
             ' recorded.
             sqliteDAL.close_open_trade(x, True)
-
-
-            ' This reads the shared database and portfolio, not the hidden boxes handed to
-            ' close_open_trade.
-            trx_id = sqliteDAL.get_max_trx_id(stcommonf.dbFile, "Opt_Trans", stcommonf.curr_port_index)
 
             ' Exact match on the combo text; anything else, including typed text, takes the buy
             ' branch.

@@ -106,8 +106,8 @@ Public Class MatchingTests
     End Sub
 
     <Fact>
-    Public Sub Close_The_Trade_closes_an_open_stock_lot_and_records_its_sale()
-        If Elsewhere(AddressOf Close_The_Trade_closes_an_open_stock_lot_and_records_its_sale) Then Return
+    Public Sub Close_The_Trade_closes_an_open_stock_lot_and_records_its_sale_under_its_own_lot()
+        If Elsewhere(AddressOf Close_The_Trade_closes_an_open_stock_lot_and_records_its_sale_under_its_own_lot) Then Return
         NewDataFile()
         Stock(1, "IBM", 100, #1/5/2011#, "BOUGHT", 20, 5)
         Stock(2, "IBM", 60, #2/5/2011#, "SOLD", 25, 3)
@@ -132,6 +132,16 @@ Public Class MatchingTests
         Assert.Equal("Closed Long:60:1203:1497:2011-01-05:2011-02-05 Closed Long:40:802:1200:2011-01-05:2011-06-01", Held(0))
         Assert.Equal("1:100:5 2:60:3 3:40:0", Lots())
         Assert.Contains("Stock/MF Trade successfully Closed ", Messages)
+        ' The closed row carries the closing trade's lot: Delete Selected takes its shares off lots 1 and 3.
+        Run(Sub()
+                Dim f As Form1 = MainForm()
+                f.KryptonButton10.PerformClick()
+                f.matchnav1.SelectedIndex = 1
+                f.matchgrid.ClearSelection()
+                f.matchgrid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CDbl(r.Cells("Shares").Value) = 40).Selected = True
+                f.ToolStripMenuItem2.PerformClick()
+            End Sub)
+        Assert.Equal("1:60:3 2:60:3", Lots())
     End Sub
 
     <Fact>
@@ -196,37 +206,6 @@ Public Class MatchingTests
             End Sub)
         Assert.StartsWith("Closed Long:100:", Held(0))
         Assert.StartsWith("Closed Short:2:", Held(1))
-    End Sub
-
-    <Fact>
-    Public Sub A_trade_closed_by_Close_This_Trade_carries_the_closing_lot_that_Delete_Selected_takes_off()
-        If Elsewhere(AddressOf A_trade_closed_by_Close_This_Trade_carries_the_closing_lot_that_Delete_Selected_takes_off) Then Return
-        NewDataFile()
-        Stock(1, "IBM", 100, #1/5/2011#, "BOUGHT", 20, 5)
-        Stock(2, "MSFT", 50, #1/6/2011#, "BOUGHT", 30)
-        Match()
-        Run(Sub()
-                Dim f As Form1 = MainForm()
-                f.Matchnav.SelectedIndex = 3
-                f.Matchnav2.SelectedIndex = 0
-            End Sub)
-        Run(Sub()
-                MainForm().umstockgrid.Rows(0).Selected = True
-                MainForm().CloseThisTradeToolStripMenuItem.PerformClick()
-            End Sub)
-        Run(Sub()
-                Dim d As trades = CType(Application.OpenForms("trades"), trades)
-                d.sprisetxt.Text = "30"
-                d.KryptonButton34.PerformClick()
-            End Sub)
-        Run(Sub()
-                Dim f As Form1 = MainForm()
-                f.KryptonButton10.PerformClick()
-                f.matchnav1.SelectedIndex = 1
-                f.matchgrid.Rows(0).Selected = True
-                f.ToolStripMenuItem2.PerformClick()
-            End Sub)
-        Assert.Equal("2:50:0", Lots())
     End Sub
 
     ''' <summary>Matches the stock and the expired option, then Option Exercise/Assign with the rows shown, the stock quantity typed.</summary>
