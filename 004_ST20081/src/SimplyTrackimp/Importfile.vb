@@ -24,7 +24,7 @@ Public Class Importfile
     Const TEMP_ERRFILE_NAME As String = "temp01.err.txt"
     Const TEMP_IB_NAME As String = "temp01.IB.txt"
     Const XML_FILE_NAME As String = "temp01.xml"
-    Dim mytmpFolder As String = My.Computer.FileSystem.SpecialDirectories.Temp
+    Dim mytmpFolder As String = My.Computer.FileSystem.SpecialDirectories.Temp & System.IO.Path.DirectorySeparatorChar
     Dim bolSucess As Boolean = False
     ''' <summary>
     ''' True only after saveascsv_m1 succeeds, and never set back to False for this instance.
