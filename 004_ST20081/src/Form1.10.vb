@@ -16,7 +16,7 @@ Partial Public Class Form1
     Private Sub save_trans(ByVal updflag As Boolean)
         Try
             If tds.Tables("trans").Rows.Count > 0 Then
-                validate_imported_trades(tds.Tables("trans"), True, 1)
+                validate_imported_trades(tds.Tables("trans"), updflag, 1)
                 ' AcceptChanges runs before the insert, so every row is Unchanged by the time the
                 ' table is passed on.
                 tds.Tables("trans").AcceptChanges()
@@ -27,7 +27,7 @@ Partial Public Class Form1
         End Try
         Try
             If tds.Tables("opttrans").Rows.Count > 0 Then
-                validate_imported_trades(tds.Tables("opttrans"), True, 1)
+                validate_imported_trades(tds.Tables("opttrans"), updflag, 2)
                 tds.Tables("opttrans").AcceptChanges()
                 insoptTransaction(curr_port_index, dbFile, tds.Tables("opttrans"), updflag)
             End If

@@ -171,6 +171,22 @@ Public Class ImportTests
     End Sub
 
     <Fact>
+    Public Sub A_second_import_not_overwriting_saves_the_lots_its_review_page_shows_after_the_stored_ones()
+        If Elsewhere(AddressOf A_second_import_not_overwriting_saves_the_lots_its_review_page_shows_after_the_stored_ones) Then Return
+        NewDataFile()
+        Dim lots = Function(v As DataView) String.Join(" ", v.Cast(Of DataRowView)().Select(Function(r) r("Symbol") & r("Lot_num")))
+        Dim shown As New List(Of String)
+        For Each day As String In {"20200115100000", "20200116100000"}
+            ImportStep1(3, 6, Ofx("<BUYSTOCK><INVBUY><INVTRAN><FITID>1<DTTRADE>" & day & "</INVTRAN><SECID><UNIQUEID>459200101<UNIQUEIDTYPE>CUSIP</SECID><UNITS>100<UNITPRICE>120<COMMISSION>1<TOTAL>-12001</INVBUY><BUYTYPE>BUY</BUYSTOCK>",
+                "<SELLOPT><INVSELL><INVTRAN><FITID>2<DTTRADE>" & day & "</INVTRAN><SECID><UNIQUEID>IBM200320C130<UNIQUEIDTYPE>OTHER</SECID><UNITS>-2<UNITPRICE>1.5<COMMISSION>1<TOTAL>299</INVSELL><OPTSELLTYPE>SELLTOOPEN<SHPERCTRCT>100</SELLOPT>"))
+            shown.Add(Run(Function() lots(MainForm().transgrid.DataSource) & "/" & lots(MainForm().Optiongrid.DataSource)))
+            Run(Sub() MainForm().btnnext.PerformClick())    ' Accept, overwrite left at No
+        Next
+        Assert.Equal({"IBM0/IBM0", "IBM1/IBM1"}, shown)
+        Assert.Equal("IBM0 IBM1/IBM0 IBM1", lots(sqliteDAL.GetTransaction(stcommonf.curr_port_index, stcommonf.dbFile).DefaultView) & "/" & lots(sqliteDAL.GetoptTransaction(stcommonf.curr_port_index, stcommonf.dbFile).DefaultView))
+    End Sub
+
+    <Fact>
     Public Sub Imports_a_txf_file_as_matched_trades()
         If Elsewhere(AddressOf Imports_a_txf_file_as_matched_trades) Then Return
         NewDataFile()
