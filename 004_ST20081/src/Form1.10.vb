@@ -40,14 +40,14 @@ Partial Public Class Form1
                 delTransaction(curr_port_index, dbFile)
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Error in deleting the Stock Trades " & ex.Message)
         End Try
         Try
             If updflag = True And tds.Tables("opttrans").Rows.Count <= 0 Then
                 deloptTransaction(curr_port_index, dbFile)
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Error in deleting option Trades " & ex.Message)
         End Try
 
     End Sub
@@ -210,6 +210,7 @@ Partial Public Class Form1
         Dim ratio As Double
         ratio = 1
         Try
+            If curr_splits.Count = 0 Then
             For i = 0 To splitgrid.RowCount - 1
 
                 If UCase(sym) = UCase(splitgrid.Rows(i).Cells(0).Value) Then
@@ -221,6 +222,7 @@ Partial Public Class Form1
                 End If
 
             Next
+            End If
             For Each thissplit In curr_splits
                 If UCase(sym) = UCase(thissplit.symbol) Then
                     If thissplit.splitdate >= bdate Then
@@ -277,8 +279,8 @@ Partial Public Class Form1
                 ' Cancelling keeps the cell in edit mode until a symbol is entered.
                 e.Cancel = True
             End If
-            ' This uppercases cell 1, so Symbol is expected at column index 1.
-            transgrid.Rows(e.RowIndex).Cells(1).Value = transgrid.Rows(e.RowIndex).Cells(1).Value.ToString.ToUpper
+            ' This uppercases the Symbol cell being validated.
+            If transgrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value IsNot Nothing Then transgrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = transgrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString.ToUpper
 
         End If
 
