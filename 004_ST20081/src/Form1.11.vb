@@ -118,8 +118,8 @@ Partial Public Class Form1
             dgvr.Cells("Lot_num").Value = Optiongrid.Item(5, Optiongrid.Rows.Count - 2).Value + 1
             dgvr.Cells("Symbol").Value = Optiongrid.Item(7, Optiongrid.Rows.Count - 2).Value
             dgvr.Cells("Tdate").Value = Optiongrid.Item(6, Optiongrid.Rows.Count - 2).Value
-            dgvr.Cells("Qty").Value = Optiongrid.Item(11, Optiongrid.Rows.Count - 2).Value
-            dgvr.Cells("Commision").Value = Optiongrid.Item(11, Optiongrid.Rows.Count - 2).Value
+            dgvr.Cells("Qty").Value = Optiongrid.Item("Qty", Optiongrid.Rows.Count - 2).Value
+            dgvr.Cells("Commision").Value = Optiongrid.Item("Commision", Optiongrid.Rows.Count - 2).Value
             dgvr.Cells("Fee").Value = 0
         End If
         dgvr = Nothing
