@@ -462,7 +462,7 @@ Partial Public Class Form1
                     Next
                     ' The Action text in cell 8 is flipped only when the database call returns
                     ' True, so grid and file stay in step. Any exception stops the loop and is
-                    ' swallowed.
+                    ' shown in a message.
                     For Each gridRow As DataGridViewRow In selectedrowlist
 
                         If sqliteDAL.convert_longto_short(gridRow, dbFile, False, curr_port_index) = True Then
@@ -477,7 +477,7 @@ Partial Public Class Form1
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show("Error in converting trades " & ex.Message)
 
             End Try
 
@@ -503,7 +503,7 @@ Partial Public Class Form1
                     Next
                     ' The database row is deleted before the grid row is removed. If the delete
                     ' throws, that row stays, the rows after it are skipped, and the error is
-                    ' swallowed without a message.
+                    ' shown in a message.
                     For Each gridRow As DataGridViewRow In selectedrowlist
 
                         ' The third argument is False for stock trades here and True for options
@@ -515,7 +515,7 @@ Partial Public Class Form1
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show("Error in deleting trades " & ex.Message)
 
             End Try
 
@@ -543,7 +543,7 @@ Partial Public Class Form1
                 End If
 
             Catch ex As Exception
-                ' Only option deletions report an error; stock deletions above fail silently.
+                ' Option deletions report an error, as stock deletions above do.
                 MessageBox.Show("Error in deleting trades " & ex.Message)
             End Try
 
