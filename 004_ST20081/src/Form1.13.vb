@@ -57,10 +57,14 @@ Partial Public Class Form1
                     ' delete them.
                     For Each row As DataGridViewRow In listSelectedRows
                         ' The grid row is removed only after del_open_trades returns, so a row
-                        ' whose delete throws stays on screen. The catch then ends the loop, and
-                        ' later selected rows are left in place.
-                        sqliteDAL.del_open_trades(row, dbFile, False, curr_port_index)
-                        umstockgrid.Rows.Remove(row)
+                        ' whose delete throws stays on screen. A message is shown and the loop
+                        ' goes on with the later selected rows.
+                        Try
+                            sqliteDAL.del_open_trades(row, dbFile, False, curr_port_index)
+                            umstockgrid.Rows.Remove(row)
+                        Catch ex As Exception
+                            MessageBox.Show("Error in deleting trade " & ex.Message)
+                        End Try
 
                     Next
 
@@ -93,8 +97,12 @@ Partial Public Class Form1
                     For Each row As DataGridViewRow In listSelectedRows
                         ' Same as the stock case, except the flag is True so option trades are
                         ' deleted.
-                        sqliteDAL.del_open_trades(row, dbFile, True, curr_port_index)
-                        umoptgrid.Rows.Remove(row)
+                        Try
+                            sqliteDAL.del_open_trades(row, dbFile, True, curr_port_index)
+                            umoptgrid.Rows.Remove(row)
+                        Catch ex As Exception
+                            MessageBox.Show("Error in deleting trade " & ex.Message)
+                        End Try
 
                     Next
 
@@ -312,8 +320,10 @@ Partial Public Class Form1
     Private Function Getrtffile(ByVal strIdentifier As String) As String
         ' The resource name must be the full manifest name, including the namespace prefix. If no
         ' such resource exists the stream is Nothing and the StreamReader constructor throws.
-        Dim strmReader As StreamReader = New StreamReader(System.Reflection.Assembly.GetEntryAssembly.GetManifestResourceStream(strIdentifier))
-        Dim strReturn As String = strmReader.ReadToEnd
+        Dim strReturn As String
+        Using strmReader As StreamReader = New StreamReader(System.Reflection.Assembly.GetEntryAssembly.GetManifestResourceStream(strIdentifier))
+            strReturn = strmReader.ReadToEnd
+        End Using
         Return strReturn
     End Function
 
@@ -464,6 +474,7 @@ Partial Public Class Form1
 
     End Sub
     Private Sub crerate_newporfolio()
+        Dim created As Boolean = False
         Select Case acctnav.SelectedIndex
             Case 0  'Create simply track account setup
                 Dim port_name As String = Me.KryptonTextBox3.Text
@@ -494,6 +505,7 @@ Partial Public Class Form1
                     My.Settings.Save()
                     Me.populate_portcombo(curr_port_index)
                     curr_port_name = Me.get_port_name_fromindex(curr_port_index)
+                    created = True
                     ToolStripLabel2.Text = curr_port_name
                 End If
 
@@ -507,7 +519,9 @@ Partial Public Class Form1
         Else
             Me.acctnav.SelectedIndex = Me.acctnav.SelectedIndex + 1
         End If
-        MessageBox.Show("Portfolio  Successfully created ")
+        If created Then
+            MessageBox.Show("Portfolio  Successfully created ")
+        End If
     End Sub
 
     ''' <summary>
