@@ -14,8 +14,7 @@ Partial Public Class Form1
         Dim i As streports
         i = New streports
 
-        ' The normal path restores the cursor after the Select, and the Catch restores it when an
-        ' exception occurs.
+        ' The Finally restores the cursor on every way out of the Try, an Exit Sub included.
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor()
 
         Try
@@ -304,11 +303,12 @@ Partial Public Class Form1
                         ' The TXF exports below pass False for both.
                         k = i.gen_gl_nowash_short(h, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
                         l1 = make_report_table(k, "Matched")
-                        ' A failure inside fix_short_sales is discarded, and the report is still
-                        ' built from l1 as it stands.
+                        ' A failure inside fix_short_sales is passed on to the outer Catch, and
+                        ' no report is built from l1.
                         Try
                             fix_short_sales(l1, CDbl(taxTextBox.Text))
                         Catch ex As Exception
+                            Throw
 
                         End Try
                         am = New Reports
@@ -336,6 +336,7 @@ Partial Public Class Form1
                         Try
                             fix_short_sales(l1, CDbl(taxTextBox.Text))
                         Catch ex As Exception
+                            Throw
 
                         End Try
                         am = New Reports
@@ -394,6 +395,7 @@ Partial Public Class Form1
                             Try
                                 fix_short_sales(l3, CDbl(taxTextBox.Text))
                             Catch ex As Exception
+                                Throw
 
                             End Try
                             h5 = New Reports
@@ -442,6 +444,7 @@ Partial Public Class Form1
                             Try
                                 fix_short_sales(l5, CDbl(taxTextBox.Text))
                             Catch ex As Exception
+                                Throw
 
                             End Try
                             h11 = New Reports
@@ -570,6 +573,7 @@ Partial Public Class Form1
                         Try
                             fix_short_sales(v8, CDbl(taxTextBox.Text))
                         Catch ex As Exception
+                            Throw
 
                         End Try
                         txf1 = New TXF
@@ -862,6 +866,8 @@ Partial Public Class Form1
 
             Me.Cursor = System.Windows.Forms.Cursors.Default
 
+        Finally
+            Me.Cursor = System.Windows.Forms.Cursors.Default
         End Try
 
     End Sub
