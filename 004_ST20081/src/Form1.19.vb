@@ -292,12 +292,11 @@ Partial Public Class Form1
         Dim dataView, dataview2 As DataView
         matched2 = GetMatchedTransaction(curr_port_index, dbFile, 0)
         unmatched2 = GetMatchedTransaction(curr_port_index, dbFile, 1)
-        ' matched2 is bound directly, without the Seq_num sort. Only the unmatched table reaches
-        ' its grid sorted by Seq_num.
+        ' Both the matched and the unmatched tables reach their grids sorted by Seq_num.
         dataView = New DataView(matched2, "", "Seq_num", DataViewRowState.CurrentRows)
         dataGrdviewDataTable = dataView.ToTable("port_view", False)
 
-        Me.assignstock.DataSource = matched2
+        Me.assignstock.DataSource = dataGrdviewDataTable
         hide_matched_columns(Me.assignstock, False)
         dataview2 = New DataView(unmatched2, "", "Seq_num", DataViewRowState.CurrentRows)
         datagrdviewdatatable2 = dataview2.ToTable("optport_view", False)
