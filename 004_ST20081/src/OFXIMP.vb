@@ -231,10 +231,10 @@ Public Class OFXIMP
                 delim = "<DTTRADE>"
                 txtStr = stcommonf.sGetToken_val(sinvstmtrs.Item(i), delim)
                 ' DTTRADE is yyyyMMddHHmmss, and only the date part is used for the range check.
-                ' For example, "20080222080000" becomes "02/22/2008", which converts to midnight
-                ' of that day. A trade dated on edate therefore passes when edate is that midnight
+                ' For example, "20080222080000" is read as midnight of 22 February 2008. A trade
+                ' dated on edate therefore passes when edate is that midnight
                 ' or later.
-                di = txtStr.Substring(4, 2) & "/" & txtStr.Substring(6, 2) & "/" & txtStr.Substring(0, 4)
+                di = DateTime.ParseExact(txtStr.Substring(0, 8), "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
 
                 If di >= sdate And di <= edate Then
 
@@ -305,9 +305,9 @@ Public Class OFXIMP
                     delim = "<DTTRADE>"
                     txtStr = stcommonf.sGetToken_val(sinvstmtrs.Item(i), delim)
                     ' The full timestamp keeps the time for sorting. For example, "20080222080000"
-                    ' becomes "02/22/2008 08:00:00". A DTTRADE shorter than 14 characters throws
+                    ' becomes 22 February 2008 08:00:00. A DTTRADE shorter than 14 characters throws
                     ' here, and the outer Catch stops the loop.
-                    mytran.Tdate = txtStr.Substring(4, 2) & "/" & txtStr.Substring(6, 2) & "/" & txtStr.Substring(0, 4) & " " & txtStr.Substring(8, 2) & ":" & txtStr.Substring(10, 2) & ":" & txtStr.Substring(12, 2)
+                    mytran.Tdate = DateTime.ParseExact(txtStr.Substring(0, 14), "yyyyMMddHHmmss", System.Globalization.CultureInfo.InvariantCulture)
 
                     '  action
                     '  <BUYSTOCK> , or <SELLSTOCK>
@@ -322,12 +322,13 @@ Public Class OFXIMP
                     '  message the symbol with the cusipinfor extraction like this .
                     mycusipdet = New stk_cusipinfo
 
-                    ' If no CUSIP matches, the lookup returns Nothing and reading .symbol raises.
-                    ' The outer Catch then reports it, and trades gathered before this block are
-                    ' still returned.
+                    ' If no CUSIP matches, the lookup returns Nothing and the symbol and name are
+                    ' left unset.
                     mycusipdet = get_stock_cusip_info(cusip)
-                    mytran.Symbol = mycusipdet.symbol
-                    mytran.Name = mycusipdet.name
+                    If Not mycusipdet Is Nothing Then
+                        mytran.Symbol = mycusipdet.symbol
+                        mytran.Name = mycusipdet.name
+                    End If
 
                     '  Done
                     mytran.Type = 1
@@ -354,11 +355,11 @@ Public Class OFXIMP
                                     '   'ESH8'
                                     '  test for last 2 digitis only
 
-                                    If mytran.Name.Length >= 3 Then
+                                    If mytran.Name.Length >= 3 AndAlso tok_sym.Length > 1 Then
                                         ' The multiplier is chosen by the second space-separated
                                         ' word of the security name, not by the ticker. A code not
-                                        ' listed here, or a name shorter than 3 characters, leaves
-                                        ' the multiplier at 1.
+                                        ' listed here, or a name shorter than 3 characters or
+                                        ' without a second word, leaves the multiplier at 1.
                                         If tok_sym(1) = "NQ" Then
                                             test_tok = 20.0
                                         ElseIf tok_sym(1) = "ES" Then
@@ -475,7 +476,7 @@ Public Class OFXIMP
                 Dim mytran As SimplyTrackimp.opttrans
                 delim = "<DTTRADE>"
                 txtStr = stcommonf.sGetToken_val(sinvstmtrs.Item(i), delim)
-                di = txtStr.Substring(4, 2) & "/" & txtStr.Substring(6, 2) & "/" & txtStr.Substring(0, 4)
+                di = DateTime.ParseExact(txtStr.Substring(0, 8), "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
 
                 If di >= sdate And di <= edate Then
 
@@ -548,7 +549,7 @@ Public Class OFXIMP
 
                     delim = "<DTTRADE>"
                     txtStr = stcommonf.sGetToken_val(sinvstmtrs.Item(i), delim)
-                    mytran.Tdate = txtStr.Substring(4, 2) & "/" & txtStr.Substring(6, 2) & "/" & txtStr.Substring(0, 4) & " " & txtStr.Substring(8, 2) & ":" & txtStr.Substring(10, 2) & ":" & txtStr.Substring(12, 2)
+                    mytran.Tdate = DateTime.ParseExact(txtStr.Substring(0, 14), "yyyyMMddHHmmss", System.Globalization.CultureInfo.InvariantCulture)
 
                     '<OPTBUYTYPE>BUYTOOPEN
 
@@ -561,15 +562,20 @@ Public Class OFXIMP
                     mycusipdet = New opt_cusipinfo
 
                     ' Same as for stocks: an unknown CUSIP, or a file with no OPTINFO blocks so
-                    ' that myalloptsyms is Nothing, raises here. The outer Catch then ends the
-                    ' loop with the trades gathered so far.
-                    mycusipdet = get_opt_cusip_info(cusip)
-                    mytran.Symbol = mycusipdet.symbol
-                    mytran.Name = mycusipdet.name
-                    mytran.dtexpire = mycusipdet.dtexpire
-                    mytran.option_type = mycusipdet.option_type
-                    mytran.strike = mycusipdet.strike
-                    mytran.multiplier = mycusipdet.multiplier
+                    ' that myalloptsyms is Nothing, leaves the option details unset.
+                    If Not myalloptsyms Is Nothing Then
+                        mycusipdet = get_opt_cusip_info(cusip)
+                    Else
+                        mycusipdet = Nothing
+                    End If
+                    If Not mycusipdet Is Nothing Then
+                        mytran.Symbol = mycusipdet.symbol
+                        mytran.Name = mycusipdet.name
+                        mytran.dtexpire = mycusipdet.dtexpire
+                        mytran.option_type = mycusipdet.option_type
+                        mytran.strike = mycusipdet.strike
+                        mytran.multiplier = mycusipdet.multiplier
+                    End If
                     '  Done
                     mytran.Type = 1
 
@@ -628,7 +634,7 @@ Public Class OFXIMP
 
                 delim = "<DTTRADE>"
                 txtStr = stcommonf.sGetToken_val(sinvstmtrs.Item(i), delim)
-                di = txtStr.Substring(4, 2) & "/" & txtStr.Substring(6, 2) & "/" & txtStr.Substring(0, 4)
+                di = DateTime.ParseExact(txtStr.Substring(0, 8), "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
 
                 If di >= sdate And di <= edate Then
 
@@ -662,7 +668,7 @@ Public Class OFXIMP
 
                     delim = "<DTTRADE>"
                     txtStr = stcommonf.sGetToken_val(sinvstmtrs.Item(i), delim)
-                    mytran.Tdate = txtStr.Substring(4, 2) & "/" & txtStr.Substring(6, 2) & "/" & txtStr.Substring(0, 4) & " " & txtStr.Substring(8, 2) & ":" & txtStr.Substring(10, 2) & ":" & txtStr.Substring(12, 2)
+                    mytran.Tdate = DateTime.ParseExact(txtStr.Substring(0, 14), "yyyyMMddHHmmss", System.Globalization.CultureInfo.InvariantCulture)
 
                     '  action
                     '<OPTACTION>EXPIRE
@@ -796,8 +802,8 @@ Public Class OFXIMP
                 delim = "<DTEXPIRE>"
                 txtStr = stcommonf.sGetToken_val(sinvstmtrs.Item(i), delim)
                 ' DTEXPIRE keeps only the date part. For example, "20080419000000" becomes
-                ' "04/19/2008".
-                mydate = txtStr.Substring(4, 2) & "/" & txtStr.Substring(6, 2) & "/" & txtStr.Substring(0, 4)
+                ' 19 April 2008.
+                mydate = DateTime.ParseExact(txtStr.Substring(0, 8), "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
                 mycusipdet.dtexpire = mydate
 
                 delim = "<SHPERCTRCT>"
