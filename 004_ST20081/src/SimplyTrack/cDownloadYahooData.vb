@@ -66,12 +66,16 @@ Public Class cDownloadYahooData
         request = DirectCast(HttpWebRequest.Create(strQueryURl), HttpWebRequest)
         response = DirectCast(request.GetResponse(), HttpWebResponse)
 
-        If response.StatusCode = HttpStatusCode.OK Then
-            stream = response.GetResponseStream()
-            Dim reader = New StreamReader(stream)
-            html = reader.ReadToEnd()
+        Using response
+            If response.StatusCode = HttpStatusCode.OK Then
+                stream = response.GetResponseStream()
+                Using reader As New StreamReader(stream)
+                    html = reader.ReadToEnd()
+                End Using
+                bolSucess = True
 
-        End If
+            End If
+        End Using
         Dim result As DataTable = ParseCSV(html)
         Return result
     End Function
@@ -128,12 +132,16 @@ Public Class cDownloadYahooData
         Dim strurl As String = "http://finance.yahoo.com/q/hp?s=" & symbol & "&a=01&b=4&c=2000&d=" & Month(Today()) & "&e=" & Today.Day & "&f=" & Year(Today) & "&g=m"
         request = DirectCast(HttpWebRequest.Create(strurl), HttpWebRequest)
         response = DirectCast(request.GetResponse(), HttpWebResponse)
-        If response.StatusCode = HttpStatusCode.OK Then
-            stream = response.GetResponseStream()
-            reader = New StreamReader(stream)
-            html = reader.ReadToEnd()
+        Using response
+            If response.StatusCode = HttpStatusCode.OK Then
+                stream = response.GetResponseStream()
+                reader = New StreamReader(stream)
+                Using reader
+                    html = reader.ReadToEnd()
+                End Using
 
-        End If
+            End If
+        End Using
         
         Try
             lst = New ArrayList
@@ -189,6 +197,7 @@ Public Class cDownloadYahooData
             bolSucess = False
             Return Nothing
         End Try
+        bolSucess = True
         Return ltsplit
 
     End Function
@@ -299,14 +308,17 @@ Public Class cDownloadYahooData
 
             request = DirectCast(HttpWebRequest.Create(URL), HttpWebRequest)
             response = DirectCast(request.GetResponse(), HttpWebResponse)
-            If response.StatusCode = HttpStatusCode.OK Then
-                stream = response.GetResponseStream()
-                Dim reader1 = New StreamReader(stream)
-                html = reader1.ReadToEnd()
-                stcommonf.SaveTextToFile(html, SaveTO, "")
+            Using response
+                If response.StatusCode = HttpStatusCode.OK Then
+                    stream = response.GetResponseStream()
+                    Using reader1 As New StreamReader(stream)
+                        html = reader1.ReadToEnd()
+                    End Using
+                    stcommonf.SaveTextToFile(html, SaveTO, "")
 
 
-            End If
+                End If
+            End Using
         Catch ex As Exception
             Return False
 
@@ -316,6 +328,7 @@ Public Class cDownloadYahooData
             Return False
         End If
 
+        bolSucess = True
         Return True
     End Function
 End Class
