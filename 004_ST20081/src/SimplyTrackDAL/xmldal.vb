@@ -111,7 +111,8 @@ Public Class xmldal
     ''' </summary>
     Public Function sel_port(ByVal portID As Integer) As DataTable
         Try
-            Dim myPortTable As New DataTable("porttemp")
+            Dim myPortTable As DataTable = m_ds.Tables("portfolios").Clone
+            myPortTable.TableName = "porttemp"
             Dim foundRows() As DataRow
             foundRows = m_ds.Tables("portfolios").Select("port_id=" & portID)
             For i As Integer = 0 To foundRows.Length - 1
