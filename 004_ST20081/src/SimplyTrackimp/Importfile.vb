@@ -274,6 +274,8 @@ CheckRecordEnd:
         Catch ex As Exception
             MsgBox("Error in converting TXF FORMAT to Simply Track Format Make sure file format is currect")
             Return Nothing
+        Finally
+            file2process.Close()
         End Try
 
         Return strans
@@ -354,6 +356,11 @@ CheckRecordEnd:
         ' Reads the temp copy. Options go to opttrans and all other trades to strans, appended to
         ' what the lists already hold.
         retlist = convert_file_to_transaction(mytmpFolder + TEMP_FILE_NAME, nvc, btype)
+        If retlist Is Nothing Then
+            strans = Nothing
+            opttrans = Nothing
+            Exit Sub
+        End If
         Dim stmp As transactions
         Dim opttmp As opttrans
         For Each trans As opttrans In retlist
@@ -463,10 +470,10 @@ NextRecord:
                 If arr(nvc("SYMBOL")) = "" Then GoTo NextRecord
                 If Not IsNumeric(arr(nvc("PRICE"))) Then GoTo NextRecord
 
-                ' Format 15 dates are YYYYMMDD and are rebuilt as MM/DD/YYYY before conversion.
+                ' Format 15 dates are YYYYMMDD and are read in that order.
                 If btype = 15 Then
                     ' special case here Your Uniersal transaction is in format YYYYMMDD
-                    mydate = arr(nvc("DATE")).Substring(4, 2) + "/" + arr(nvc("DATE")).Substring(6, 2) + "/" + arr(nvc("DATE")).Substring(0, 4)
+                    mydate = DateTime.ParseExact(arr(nvc("DATE")).Substring(0, 8), "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
                 Else
                     mydate = CDate(arr(nvc("DATE")).Replace(Chr(34).ToString, String.Empty))
                 End If
@@ -754,6 +761,11 @@ NextRecord:
    ByRef strans As List(Of transactions), ByRef opttrans As List(Of opttrans))
         Dim retlist As List(Of opttrans) = New List(Of opttrans)
         retlist = convert_file_to_transaction_matched(mytmpFolder + TEMP_FILE_NAME, nvc, btype)
+        If retlist Is Nothing Then
+            strans = Nothing
+            opttrans = Nothing
+            Exit Sub
+        End If
         Dim stmp As transactions
         Dim opttmp As opttrans
         For Each trans As opttrans In retlist
@@ -1971,7 +1983,12 @@ ipass:
     ''' Excel. False tells convert_to_st to fall back to saveascsv.
     ''' </summary>
     Function saveascsv_m1(ByVal filename As String) As Boolean
-        Dim xl As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.ApplicationClass
+        Dim xl As Microsoft.Office.Interop.Excel.Application = Nothing
+        Try
+            xl = New Microsoft.Office.Interop.Excel.ApplicationClass
+        Catch ex As Exception
+            Return False
+        End Try
         If System.IO.File.Exists(mytmpFolder + TEMP_FILE_NAME) Then
             Try
                 Kill(mytmpFolder + TEMP_FILE_NAME)
