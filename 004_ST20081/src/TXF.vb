@@ -33,8 +33,9 @@ Public Class TXF
             Catch ex As Exception
             End Try
         End If
+        Dim sw As System.IO.StreamWriter = Nothing
         Try
-            Dim sw As New System.IO.StreamWriter(outfile)
+            sw = New System.IO.StreamWriter(outfile)
             ' tax_year is a string, so this comparison converts it to a number. A non-numeric year
             ' throws and ends in the error message.
             If tax_year < 2004 Then
@@ -99,6 +100,7 @@ Public Class TXF
             Return True
         Catch ex As Exception
             MessageBox.Show("Error in generating TXF file :" & ex.Message)
+            If sw IsNot Nothing Then sw.Close()
             Return False
         End Try
     End Function
@@ -120,8 +122,9 @@ Public Class TXF
             Catch ex As Exception
             End Try
         End If
+        Dim sw As System.IO.StreamWriter = Nothing
         Try
-            Dim sw As New System.IO.StreamWriter(outfile)
+            sw = New System.IO.StreamWriter(outfile)
             If tax_year < 2004 Then
                 dbox = "V039"
                 sw.WriteLine(dbox)
@@ -329,6 +332,7 @@ Public Class TXF
             Return True
         Catch ex As Exception
             MessageBox.Show("Error in generating TXF file :" & ex.Message)
+            If sw IsNot Nothing Then sw.Close()
             Return False
         End Try
     End Function
@@ -505,8 +509,9 @@ Public Class TXF
             Catch ex As Exception
             End Try
         End If
+        Dim sw As System.IO.StreamWriter = Nothing
         Try
-            Dim sw As New System.IO.StreamWriter(outfile)
+            sw = New System.IO.StreamWriter(outfile)
             If tax_year < 2004 Then
                 dbox = "V039"
                 sw.WriteLine(dbox)
@@ -619,6 +624,7 @@ Public Class TXF
             Return True
         Catch ex As Exception
             MessageBox.Show("Error in generating TXF file :" & ex.Message)
+            If sw IsNot Nothing Then sw.Close()
             Return False
         End Try
     End Function
