@@ -17,54 +17,54 @@ Public Class myWininet
     End Structure
 
     Public Declare Function InternetOpen Lib "wininet.dll" Alias "InternetOpenA" _
-        (ByVal sAgent As String, ByVal lAccessType As Long, ByVal sProxyName As _
-        String, ByVal sProxyBypass As String, ByVal lFlags As Long) As Long
+        (ByVal sAgent As String, ByVal lAccessType As Integer, ByVal sProxyName As _
+        String, ByVal sProxyBypass As String, ByVal lFlags As Integer) As IntPtr
     Public Declare Function InternetConnect Lib "wininet.dll" Alias _
-        "InternetConnectA" (ByVal hInternetSession As Long, ByVal sServerName As _
+        "InternetConnectA" (ByVal hInternetSession As IntPtr, ByVal sServerName As _
         String, ByVal nServerPort As Integer, ByVal sUsername As String, ByVal _
-        sPassword As String, ByVal lService As Long, ByVal lFlags As Long, ByVal _
-        lContext As Long) As Long
+        sPassword As String, ByVal lService As Integer, ByVal lFlags As Integer, ByVal _
+        lContext As IntPtr) As IntPtr
     Public Declare Function HttpOpenRequest Lib "wininet.dll" Alias _
-        "HttpOpenRequestA" (ByVal hHttpSession As Long, ByVal sVerb As String, _
+        "HttpOpenRequestA" (ByVal hHttpSession As IntPtr, ByVal sVerb As String, _
         ByVal sObjectName As String, ByVal sVersion As String, ByVal sReferer _
-        As String, ByVal something As Long, ByVal lFlags As Long, ByVal lContext _
-        As Long) As Long
+        As String, ByVal something As IntPtr, ByVal lFlags As Integer, ByVal lContext _
+        As IntPtr) As IntPtr
     Public Declare Function HttpSendRequest Lib "wininet.dll" Alias _
-        "HttpSendRequestA" (ByVal hHttpRequest As Long, ByVal sHeaders As String, _
-        ByVal lHeadersLength As Long, ByVal sOptional As String, ByVal _
-        lOptionalLength As Long) As Integer
+        "HttpSendRequestA" (ByVal hHttpRequest As IntPtr, ByVal sHeaders As String, _
+        ByVal lHeadersLength As Integer, ByVal sOptional As String, ByVal _
+        lOptionalLength As Integer) As Integer
     ''' <summary>
     ''' lBufferLength is in and out: the buffer size going in, the bytes written coming back.
     ''' </summary>
     Public Declare Function HttpQueryInfo Lib "wininet.dll" Alias "HttpQueryInfoA" _
-        (ByVal hHttpRequest As Long, ByVal lInfoLevel As Long, ByRef sBuffer As _
-        String, ByRef lBufferLength As Long, ByRef lIndex As Long) As Integer
+        (ByVal hHttpRequest As IntPtr, ByVal lInfoLevel As Integer, ByRef sBuffer As _
+        String, ByRef lBufferLength As Integer, ByRef lIndex As Integer) As Integer
     ''' <summary>
     ''' InternetReadFile and InternetCloseHandle have no A or W variants, so they are declared
     ''' without an alias.
     ''' </summary>
     Public Declare Function InternetReadFile Lib "wininet.dll" (ByVal hFile As _
-        Long, ByVal sBuffer As String, ByVal lNumBytesToRead As Long, ByVal _
-        lNumberOfBytesRead As Long) As Integer
+        IntPtr, ByVal sBuffer As String, ByVal lNumBytesToRead As Integer, ByRef _
+        lNumberOfBytesRead As Integer) As Integer
     ''' <summary>
     ''' InternetSetOption and InternetSetOptionStr bind the same entry point. The first passes the
     ''' buffer by reference and the second passes the string by value, so use the one that matches
     ''' how the option expects its data.
     ''' </summary>
     Public Declare Function InternetSetOption Lib "wininet.dll" Alias _
-        "InternetSetOptionA" (ByVal hInternet As Long, ByVal lOption As Long, ByRef _
-        sBuffer As String, ByVal lBufferLength As Long) As Integer
+        "InternetSetOptionA" (ByVal hInternet As IntPtr, ByVal lOption As Integer, ByRef _
+        sBuffer As Integer, ByVal lBufferLength As Integer) As Integer
     Declare Function InternetSetOptionStr Lib "wininet.dll" Alias _
-        "InternetSetOptionA" (ByVal hInternet As Long, ByVal lOption As Long, ByVal _
-        sBuffer As String, ByVal lBufferLength As Long) As Integer
+        "InternetSetOptionA" (ByVal hInternet As IntPtr, ByVal lOption As Integer, ByVal _
+        sBuffer As String, ByVal lBufferLength As Integer) As Integer
     Public Declare Function InternetCloseHandle Lib "wininet.dll" (ByVal hInet As _
-        Long) As Integer
+        IntPtr) As Integer
     Public Declare Function InternetQueryOption Lib "wininet.dll" Alias _
-        "InternetQueryOptionA" (ByVal hInternet As Long, ByVal lOption As Long, ByRef _
-        sBuffer As String, ByRef lBufferLength As Long) As Integer
+        "InternetQueryOptionA" (ByVal hInternet As IntPtr, ByVal lOption As Integer, ByRef _
+        sBuffer As String, ByRef lBufferLength As Integer) As Integer
     Public Declare Function HttpAddRequestHeaders Lib "wininet.dll" Alias _
-        "HttpAddRequestHeadersA" (ByVal hHttpRequest As Long, ByVal sHeaders As _
-        String, ByVal lHeadersLength As Long, ByVal lModifiers As Long) As Integer
+        "HttpAddRequestHeadersA" (ByVal hHttpRequest As IntPtr, ByVal sHeaders As _
+        String, ByVal lHeadersLength As Integer, ByVal lModifiers As Integer) As Integer
 
     Public Const scUserAgent As String = "http sample"
     ''' <summary>
