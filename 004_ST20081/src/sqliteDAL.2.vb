@@ -38,6 +38,7 @@ Partial Public Class sqliteDAL
         Dim mytab As DataTable
         mytab = New DataTable("trans")
         myda.Fill(mytab)
+        myconnection.Close()
         Return mytab
 
     End Function
@@ -80,17 +81,12 @@ Partial Public Class sqliteDAL
             myconnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             myconnection.Open()
             mytrans = myconnection.BeginTransaction()
-            ' Each delete commits on its own connection. If the matched delete fails, the trades
-            ' are already gone, and the method returns False without restoring them.
+            ' The two deletes share one transaction. If the matched delete fails, closing the
+            ' connection discards both deletes before returning False.
             sql = "Delete from [Stock_Trans] where [port_id] = " & port_id
             mycmd = myconnection.CreateCommand
             mycmd.CommandText = sql
             mycmd.ExecuteNonQuery()
-            mytrans.Commit()
-            myconnection.Close()
-            myconnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
-            myconnection.Open()
-            mytrans = myconnection.BeginTransaction()
             sql = "Delete from [matched] where [port_id] = " & port_id
             mycmd = myconnection.CreateCommand
             mycmd.CommandText = sql
@@ -143,7 +139,7 @@ Partial Public Class sqliteDAL
                 ' The restore uses a fresh connection because the failing one was closed above. A
                 ' failed restore shows its own message and returns before the original error is
                 ' reported.
-                sqlcommand = "Insert into [Stock_Trans] select * from  [Stock_Trans_Back] "
+                sqlcommand = "Insert into [Stock_Trans] select * from  [Stock_Trans_Back] where [port_id] = " & port_id
                 mycmd = myconnection.CreateCommand
                 mycmd.CommandText = sqlcommand
                 mycmd.ExecuteNonQuery()
@@ -203,19 +199,13 @@ Partial Public Class sqliteDAL
                 myconnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
                 myconnection.Open()
                 mytrans = myconnection.BeginTransaction()
-                ' The two deletes commit separately. If the matched delete fails, the trades are
-                ' already deleted and nothing is restored before returning False.
+                ' The two deletes share one transaction. If the matched delete fails, closing the
+                ' connection discards both deletes before returning False.
                 sql = "Delete from [Stock_Trans] where [port_id] = " & port_id
                 mycmd = myconnection.CreateCommand
                 mycmd.CommandText = sql
                 mycmd.ExecuteNonQuery()
 
-                mytrans.Commit()
-                myconnection.Close()
-
-                myconnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
-                myconnection.Open()
-                mytrans = myconnection.BeginTransaction()
                 sql = "Delete from [matched] where [port_id] = " & port_id
                 mycmd = myconnection.CreateCommand
                 mycmd.CommandText = sql
@@ -304,10 +294,10 @@ Partial Public Class sqliteDAL
 
                 Dim sqlcommand As String
 
-                sqlcommand = "Insert into [Stock_Trans] select * from  [Stock_Trans_Back] "
+                sqlcommand = "Insert into [Stock_Trans] select * from  [Stock_Trans_Back] where [port_id] = " & port_id
                 mycmd = myconnection.CreateCommand
                 mycmd.CommandText = sqlcommand
-                mycmd.ExecuteNonQuery()
+                If updflag Then mycmd.ExecuteNonQuery()
 
                 myconnection.Close()
             Catch ex1 As Exception
@@ -427,19 +417,13 @@ Partial Public Class sqliteDAL
                 myconnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
                 myconnection.Open()
                 mytrans = myconnection.BeginTransaction()
-                ' As with stock trades, the two deletes commit separately, so a failure in the
-                ' second leaves the first done.
+                ' As with stock trades, the two deletes share one transaction, so a failure in the
+                ' second discards the first.
                 sql = "Delete from [Opt_Trans] where [port_id] = " & port_id
                 mycmd = myconnection.CreateCommand
                 mycmd.CommandText = sql
                 mycmd.ExecuteNonQuery()
 
-                mytrans.Commit()
-                myconnection.Close()
-
-                myconnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
-                myconnection.Open()
-                mytrans = myconnection.BeginTransaction()
                 sql = "Delete from [matched] where [port_id] = " & port_id
                 mycmd = myconnection.CreateCommand
                 mycmd.CommandText = sql
@@ -533,10 +517,10 @@ Partial Public Class sqliteDAL
 
                 Dim sqlcommand As String
 
-                sqlcommand = "Insert into [Opt_Trans] select * from  [Opt_Trans_Back] "
+                sqlcommand = "Insert into [Opt_Trans] select * from  [Opt_Trans_Back] where [port_id] = " & port_id
                 mycmd = myconnection.CreateCommand
                 mycmd.CommandText = sqlcommand
-                mycmd.ExecuteNonQuery()
+                If updflag Then mycmd.ExecuteNonQuery()
 
                 myconnection.Close()
             Catch ex1 As Exception
@@ -683,6 +667,7 @@ Partial Public Class sqliteDAL
         Dim mytab As DataTable
         mytab = New DataTable("port_info")
         myda.Fill(mytab)
+        myconnection.Close()
         Return mytab
 
     End Function
@@ -718,6 +703,7 @@ Partial Public Class sqliteDAL
         Dim mytab As DataTable
         mytab = New DataTable("opttrans")
         myda.Fill(mytab)
+        myconnection.Close()
         Return mytab
 
     End Function
@@ -760,6 +746,7 @@ Partial Public Class sqliteDAL
         Dim mytab As DataTable
         mytab = New DataTable("opttrans")
         myda.Fill(mytab)
+        myconnection.Close()
         Return mytab
 
     End Function
