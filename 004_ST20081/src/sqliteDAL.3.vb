@@ -125,6 +125,7 @@ Partial Public Class sqliteDAL
             AddQueryParam(command, "@port_id", port_id)
             command.ExecuteNonQuery()
             sqliteConnection.Close()
+            Return True
 
         Catch e As Exception
             sqliteConnection.Close()
@@ -154,6 +155,7 @@ Partial Public Class sqliteDAL
             AddQueryParam(command, "@port_id", port_id)
             command.ExecuteNonQuery()
             sqliteConnection.Close()
+            Return True
 
         Catch e As Exception
             sqliteConnection.Close()
@@ -312,6 +314,7 @@ Partial Public Class sqliteDAL
             AddQueryParam(command, "@seq_num", seq_num)
             command.ExecuteNonQuery()
             sqliteConnection.Close()
+            Return True
 
         Catch e As Exception
             sqliteConnection.Close()
@@ -421,6 +424,7 @@ Partial Public Class sqliteDAL
             AddQueryParam(command, "@lot_num", s_lot)
             command.ExecuteNonQuery()
             sqliteConnection.Close()
+            Return True
 
         Catch e As Exception
             sqliteConnection.Close()
@@ -592,16 +596,17 @@ Partial Public Class sqliteDAL
             Try
                 sqliteConnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
                 sqliteConnection.Open()
-                ' Copies every backed-up row into matched. The delete above removed only this
-                ' portfolio's rows, and the uncommitted inserts were discarded when the connection
+                ' Copies this portfolio's backed-up rows into matched, only when the delete above
+                ' removed them. The uncommitted inserts were discarded when the connection
                 ' closed.
-                qstring = "Insert into [matched] select * from  [matched_back] "
+                qstring = "Insert into [matched] select * from  [matched_back] where [port_id] = @port_id"
 
 
                 command = sqliteConnection.CreateCommand()
 
                 command.CommandText = qstring
-                command.ExecuteNonQuery()
+                AddQueryParam(command, "@port_id", port_id)
+                If updflag Then command.ExecuteNonQuery()
                 sqliteConnection.Close()
 
             Catch e10 As Exception
@@ -643,7 +648,7 @@ Partial Public Class sqliteDAL
         Try
 
 
-            Dim sqliteConnection As New SQLiteConnection()
+            Using sqliteConnection As New SQLiteConnection()
 
             Dim command As DbCommand
             ' open connection
@@ -669,6 +674,7 @@ Partial Public Class sqliteDAL
 
             adapter.Fill(newtab)
             Return newtab
+            End Using
 
         Catch ex As Exception
 
