@@ -139,6 +139,7 @@ Partial Public Class sqliteDAL
             get_all_trades_asof = dtable
 
         Catch ex As Exception
+            If dCon IsNot Nothing Then dCon.Close()
             MessageBox.Show(" Error in (get_open_trades) reading current portfolio data from table ...", ex.Message)
             get_all_trades_asof = Nothing
         End Try
@@ -237,6 +238,7 @@ Partial Public Class sqliteDAL
             dtable = New DataTable("all_data")
             ' Fill must run on the same connection that created mytemp.
             dAdap.Fill(dtable)
+            dCon.Close()
             get_all_trades = dtable
 
         Catch ex As Exception
@@ -409,12 +411,11 @@ Partial Public Class sqliteDAL
     ''' </summary>
     Public Shared Function gl_no_wash_1099(ByVal dbname As String, ByVal queryString As String) As DataTable
 
-
+        Dim dCon As SQLite.SQLiteConnection
         Try
 
             Dim dAdap As System.Data.Common.DbDataAdapter
             Dim dcmd As System.Data.Common.DbCommand
-            Dim dCon As SQLite.SQLiteConnection
             Dim dset As DataSet
             Dim dtable As DataTable
             Dim dfact As System.Data.Common.DbProviderFactory
@@ -458,9 +459,11 @@ Partial Public Class sqliteDAL
             dset = New DataSet()
             dtable = New DataTable("all_data_1099")
             dAdap.Fill(dtable)
+            dCon.Close()
             gl_no_wash_1099 = dtable
 
         Catch ex As Exception
+            If dCon IsNot Nothing Then dCon.Close()
             MessageBox.Show(" Error in reading current portfolio data from table ...", ex.Message)
             Return Nothing
         End Try
@@ -538,6 +541,7 @@ Partial Public Class sqliteDAL
             dset = New DataSet()
             dtable = New DataTable("all_data")
             dAdap.Fill(dtable)
+            dCon.Close()
             gl_no_wash = dtable
 
         Catch ex As Exception
@@ -593,11 +597,13 @@ Partial Public Class sqliteDAL
 
                 dtableopt = New DataTable("options_match")
                 da.Fill(dtableopt)
+                dCon.Close()
                 Return dtableopt
             Else
 
                 dtable = New DataTable("trans_match")
                 da.Fill(dtable)
+                dCon.Close()
                 Return dtable
 
             End If
