@@ -6,9 +6,9 @@ Partial Public Class sqliteDAL
     Shared Function get_split_info(ByVal dbname As String, ByVal port_id As Integer) As DataTable
 
 
+        Dim cn As New SQLiteConnection()
         Try
 
-            Dim cn As New SQLiteConnection()
             cn.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             cn.Open()
 
@@ -46,6 +46,8 @@ Partial Public Class sqliteDAL
             ' Any failure returns Nothing rather than an empty table. A portfolio with no splits
             ' gives an empty table.
             Return Nothing
+        Finally
+            cn.Close()
         End Try
 
     End Function
@@ -183,6 +185,8 @@ Partial Public Class sqliteDAL
         Catch ex As Exception
             MessageBox.Show("Error in generating MTM records " & ex.Message)
             Return Nothing
+        Finally
+            cn.Close()
         End Try
 
 
@@ -207,6 +211,8 @@ Partial Public Class sqliteDAL
         ' purchase_price for longs and sold_price for shorts, the same value get_mtm_trades
         ' returns as Buy price. The symbol is compared upper-cased, so sym must be upper case to
         ' match.
+        Dim prevCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+        System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
         If is_option = 0 Then
             If action = "Closed Long" Then
                 ' For a long, the year-end price replaces the sale side. For example, 100 shares
@@ -311,6 +317,7 @@ Partial Public Class sqliteDAL
             End If
 
         End If
+        System.Threading.Thread.CurrentThread.CurrentCulture = prevCulture
 
 
         Try
