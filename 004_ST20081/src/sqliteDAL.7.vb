@@ -52,11 +52,13 @@ Partial Public Class sqliteDAL
             Next
             ' No matching option row leaves action empty, so nothing is updated.
             If action = "" Then
+                conn.Close()
                 Return False
             End If
 
         Catch ex As Exception
             MessageBox.Show("Unsuccessful in assign_options ->" & ex.Message)
+            conn.Close()
             Return False
         End Try
         qty = 0
@@ -123,13 +125,13 @@ Partial Public Class sqliteDAL
             End If
         Else
 
-            ' Long put: the amount is taken off the proceeds of both the option and the stock.
+            ' Long put: the amount is taken off the option's cost basis and the stock's proceeds.
             ' Short put: it is taken off the option's proceeds and the stock's cost basis.
             If action = "Open Long" Or action = "Closed Long" Then
 
                 mysql = " update matched  " & _
-                                       " set   Sale_Proceeds = Sale_Proceeds - @qty , " & _
-                                          " Gain_Or_Loss = ( Sale_Proceeds - @qty)  -  Cost_basis   " & _
+                                       " set   Cost_basis = Cost_basis - @qty , " & _
+                                          " Gain_Or_Loss = Sale_Proceeds - ( Cost_basis - @qty )  " & _
                                       " where seq_num = @seq_num" & _
                                       " and is_option = 1" & _
                                       " and port_id =  @port_id"
