@@ -173,6 +173,7 @@ Partial Public Class sqliteDAL
       myComm.ExecuteNonQuery()
 
       create_new_file = True
+      myConn.Close()
 
     Catch ex As Exception
       myConn.Close()
@@ -326,6 +327,10 @@ Partial Public Class sqliteDAL
       myComm.CommandText = "Insert into [Stock_Trans] select * from  [Stock_Trans_Back] "
       myComm.ExecuteNonQuery()
     Catch ex As Exception
+      myConn.Close()
+      MessageBox.Show("unsuccessful in restoring backup " + ex.Message)
+      migrate_db = False
+      Exit Function
     End Try
 
 
@@ -381,6 +386,7 @@ Partial Public Class sqliteDAL
       myComm.CommandText = "insert into dbversion values('" + stcommonf.st_version + "')"
       myComm.ExecuteNonQuery()
       migrate_db = True
+      myConn.Close()
 
     Catch ex As Exception
       myConn.Close()
@@ -432,7 +438,7 @@ Partial Public Class sqliteDAL
       dedupport = True
     Catch ex As Exception
       myConn.Close()
-      Return True
+      Return False
 
     End Try
 
@@ -506,7 +512,7 @@ Partial Public Class sqliteDAL
       deleteport = True
     Catch ex As Exception
       myConn.Close()
-      Return True
+      Return False
 
     End Try
 
@@ -862,6 +868,7 @@ Partial Public Class sqliteDAL
       myComm.ExecuteNonQuery()
 
       create_sample_portfolio = True
+      myConn.Close()
 
     Catch ex As Exception
       myConn.Close()
@@ -945,6 +952,8 @@ Partial Public Class sqliteDAL
       MessageBox.Show("Unsuccessful in getting portfolio names ->" & ex.Message)
       ' On failure, callers get Nothing rather than an empty table.
       Return Nothing
+    Finally
+      myconn.Close()
     End Try
 
   End Function
@@ -984,6 +993,7 @@ Partial Public Class sqliteDAL
 
     Dim dt As New DataTable("trans")
     dbAdapter.Fill(dt)
+    myconn.Close()
     Return dt
 
   End Function
