@@ -98,14 +98,13 @@ Public Class streports
             temp = temp & ports(i) & "','"
         Next
         temp = temp.Remove(temp.Length - 2)
-        ' Replace writes back into the field, so the placeholder is gone after the first call.
-        ' Later calls on the same instance keep the first portfolio list.
-        query_gl_no_wash = query_gl_no_wash.Replace("PORTS", temp)
+        ' Replace works on a local copy, so the field keeps its placeholders for later calls.
+        Dim query As String = query_gl_no_wash.Replace("PORTS", temp)
         ' '0','1' keeps both stocks and options.
         temp = "'0','1'"
-        query_gl_no_wash = query_gl_no_wash.Replace("OPTION", temp)
+        query = query.Replace("OPTION", temp)
         Try
-            dt1 = sqliteDAL.gl_no_wash(stcommonf.dbFile, query_gl_no_wash, -1.0)
+            dt1 = sqliteDAL.gl_no_wash(stcommonf.dbFile, query, -1.0)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -166,7 +165,7 @@ Public Class streports
             temp = temp & ports(i) & "','"
         Next
         temp = temp.Remove(temp.Length - 2)
-        query_gl_no_wash = query_gl_no_wash.Replace("PORTS", temp)
+        Dim query As String = query_gl_no_wash.Replace("PORTS", temp)
         temp_opt = "'"
         ' inc_stoc wins over inc_opt. With neither set, both stocks ('0') and options ('1') are
         ' kept.
@@ -178,13 +177,13 @@ Public Class streports
             temp_opt = "'0','1'"
         End If
         temp = temp.Remove(temp.Length - 2)
-        query_gl_no_wash = query_gl_no_wash.Replace("PORTS", temp)
+        query = query.Replace("PORTS", temp)
 
 
 
-        query_gl_no_wash = query_gl_no_wash.Replace("OPTION", temp_opt)
+        query = query.Replace("OPTION", temp_opt)
         Try
-            dt1 = sqliteDAL.gl_no_wash(stcommonf.dbFile, query_gl_no_wash, 0.0)
+            dt1 = sqliteDAL.gl_no_wash(stcommonf.dbFile, query, 0.0)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -200,9 +199,9 @@ Public Class streports
             temp = temp & ports(i) & "','"
         Next
         temp = temp.Remove(temp.Length - 2)
-        query_gl_no_wash_mtm481 = query_gl_no_wash_mtm481.Replace("PORTS", temp)
+        Dim query As String = query_gl_no_wash_mtm481.Replace("PORTS", temp)
         Try
-            dt1 = sqliteDAL.gl_no_wash(stcommonf.dbFile, query_gl_no_wash_mtm481, 0.0)
+            dt1 = sqliteDAL.gl_no_wash(stcommonf.dbFile, query, 0.0)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -242,7 +241,7 @@ Public Class streports
         End If
         ' Long term needs more than 365 days, so a closed long held exactly 365 days lands in the
         ' short schedule.
-        dv1 = New DataView(dt1, "days_held > 365 and Action <> 'Closed Short'", "", DataViewRowState.CurrentRows)
+        dv1 = New DataView(dt1, "days_held > 365 and Action <> 'Closed Short' and Action <> 'Open Short'", "", DataViewRowState.CurrentRows)
         dt2 = dv1.ToTable("schd_wash_long", False)
         Return dt2
 
@@ -257,9 +256,9 @@ Public Class streports
             temp = temp & ports(i) & "','"
         Next
         temp = temp.Remove(temp.Length - 2)
-        query_gl_month = query_gl_month.Replace("PORTS", temp)
+        Dim query As String = query_gl_month.Replace("PORTS", temp)
         Try
-            dt1 = sqliteDAL.runquery(stcommonf.dbFile, query_gl_month)
+            dt1 = sqliteDAL.runquery(stcommonf.dbFile, query)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -276,9 +275,9 @@ Public Class streports
             temp = temp & ports(i) & "','"
         Next
         temp = temp.Remove(temp.Length - 2)
-        query_sum_month = query_sum_month.Replace("PORTS", temp)
+        Dim query As String = query_sum_month.Replace("PORTS", temp)
         Try
-            dt1 = sqliteDAL.runquery(stcommonf.dbFile, query_sum_month)
+            dt1 = sqliteDAL.runquery(stcommonf.dbFile, query)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -344,9 +343,9 @@ Public Class streports
         dv.Table = dt2
         ' Closed longs are picked by sale date and closed shorts by acquisition date, the closing
         ' side of each. Both bounds are inclusive, and open shorts never pass this filter.
-        dv.RowFilter = "( Action = 'Closed Long' and  ( Date_Sold >= #" & sdate & _
-                                               "# and Date_Sold <= #" & edate & "# ) ) or ( Action = 'Closed Short' " & _
-                                               "and  ( Date_Aquired >= #" & sdate & "# and Date_Aquired <= #" & edate & "# ) ) "
+        dv.RowFilter = "( Action = 'Closed Long' and  ( Date_Sold >= #" & int_where_long & _
+                                               "# and Date_Sold <= #" & int_where_short & "# ) ) or ( Action = 'Closed Short' " & _
+                                               "and  ( Date_Aquired >= #" & int_where_long & "# and Date_Aquired <= #" & int_where_short & "# ) ) "
         dt3 = dv.ToTable("wash_bydate", False)
         Return dt3
 
@@ -374,9 +373,9 @@ Public Class streports
             ' When dowash returns Nothing, Nothing is returned without filtering.
             If Not temp_dt1 Is Nothing Then
                 dv = New DataView(temp_dt1, _
-                                               "( Action = 'Closed Long' and  ( Date_Sold >= #" & sdate & _
-                                               "# and Date_Sold <= #" & edate & "# ) ) or ( Action = 'Closed Short' " & _
-                                               "and  ( Date_Aquired >= #" & sdate & "# and Date_Aquired <= #" & edate & "# ) ) ", "Seq_num", DataViewRowState.CurrentRows)
+                                               "( Action = 'Closed Long' and  ( Date_Sold >= #" & sdate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & _
+                                               "# and Date_Sold <= #" & edate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# ) ) or ( Action = 'Closed Short' " & _
+                                               "and  ( Date_Aquired >= #" & sdate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and Date_Aquired <= #" & edate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# ) ) ", "Seq_num", DataViewRowState.CurrentRows)
                 dt2 = dv.ToTable("wash_bydate", False)
                 temp_dt1 = dt2
             End If
@@ -396,11 +395,11 @@ Public Class streports
             temp = temp & ports(i) & "','"
         Next
         temp = temp.Remove(temp.Length - 2)
-        ' This runs the monthly detail query and shares the query_gl_month field, so whichever of
-        ' this and gen_gl_monthly runs first fixes the portfolio list for both.
-        query_gl_month = query_gl_month.Replace("PORTS", temp)
+        ' This runs the monthly detail query and shares the query_gl_month template with
+        ' gen_gl_monthly.
+        Dim query As String = query_gl_month.Replace("PORTS", temp)
         Try
-            dt1 = sqliteDAL.runquery(stcommonf.dbFile, query_gl_month)
+            dt1 = sqliteDAL.runquery(stcommonf.dbFile, query)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -417,11 +416,11 @@ Public Class streports
             temp = temp & ports(i) & "','"
         Next
         temp = temp.Remove(temp.Length - 2)
-        query_1099 = query_1099.Replace("PORTS", temp)
+        Dim query As String = query_1099.Replace("PORTS", temp)
         Try
             ' query_1099 has no OPTION placeholder, so the 1099 rows always include both stocks
             ' and options.
-            dt1 = sqliteDAL.gl_no_wash_1099(stcommonf.dbFile, query_1099)
+            dt1 = sqliteDAL.gl_no_wash_1099(stcommonf.dbFile, query)
         Catch ex As Exception
             Return Nothing
         End Try

@@ -331,21 +331,20 @@ Public Class stwash
         Dim all_wash_output As New DataTable("all_wash_output")
         stcommonf.reset_debug()
         mydbfile = dbfile
-        ' The placeholders are replaced in the fields themselves, so an instance builds the right
-        ' queries only on its first dowash call. tempports is pasted in as a comma-separated id
-        ' list.
-        query_gl_no_wash = query_gl_no_wash.Replace("PORTS", tempports)
-        query_delete_wash = query_delete_wash.Replace("PORTS", tempports)
+        ' The placeholders are replaced in local copies, so the fields keep them for later calls.
+        ' tempports is pasted in as a comma-separated id list.
+        Dim query As String = query_gl_no_wash.Replace("PORTS", tempports)
+        Dim delete_query As String = query_delete_wash.Replace("PORTS", tempports)
         ' The default option list selects both stock (0) and option (1) rows.
-        query_gl_no_wash = query_gl_no_wash.Replace("OPTION", tmpopt)
+        query = query.Replace("OPTION", tmpopt)
 
         Try
 
             ' The matched rows are read before the old wash_out rows for the same portfolios are
             ' deleted.
-            Dim matched_dt As DataTable = sqliteDAL.runquery(dbfile, query_gl_no_wash)
+            Dim matched_dt As DataTable = sqliteDAL.runquery(dbfile, query)
 
-            sqliteDAL.rundml(dbfile, query_delete_wash)
+            sqliteDAL.rundml(dbfile, delete_query)
 
             Dim data_vw As New DataView
             data_vw.Table = matched_dt
