@@ -71,8 +71,8 @@ Public Class tradesopt
                     opt_type = "Bought"
                 End If
 
-                If sqliteDAL.ins1optTransaction(stcommonf.curr_port_index, stcommonf.dbFile, trx_id, x.sym, x.qty, x.bdate, opt_type, x.bprice, x.scommi, x.sfee,
-                                               x.option_type, x.dtexpire, x.strike, x.scommi, 100, x.sym) = False Then
+                If sqliteDAL.ins1optTransaction(stcommonf.curr_port_index, stcommonf.dbFile, trx_id, x.sym, x.qty, x.bdate, opt_type, x.bprice, x.bcommi, x.bfee,
+                                               x.option_type, x.dtexpire, x.strike, x.bcommi, 100, x.sym) = False Then
                     MessageBox.Show("Error in adding , Option Trade")
                 End If
             End If
