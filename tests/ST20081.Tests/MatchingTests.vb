@@ -171,6 +171,34 @@ Public Class MatchingTests
         Assert.Equal("Sold 2 2.5 CALL 150 2039-03-18", String.Join(" ", sale("Action"), sale("Qty"), sale("price"), sale("option_type"), sale("strike"), CDate(sale("dtexpire")).ToString("yyyy-MM-dd")))
     End Sub
 
+    <Fact>
+    Public Sub Close_The_Trade_covers_a_short_option_with_the_buy_side_costs()
+        If Elsewhere(AddressOf Close_The_Trade_covers_a_short_option_with_the_buy_side_costs) Then Return
+        NewDataFile()
+        Opt(1, 2, #1/5/2011#, "SHORT", 1.5, "CALL", #3/18/2039#)
+        Match()
+        Run(Sub()
+                Dim f As Form1 = MainForm()
+                f.Matchnav.SelectedIndex = 3
+                f.Matchnav2.SelectedIndex = 1
+            End Sub)
+        Run(Sub()
+                Dim f As Form1 = MainForm()
+                f.umoptgrid.Rows(0).Selected = True
+                f.CloseThisTradeToolStripMenuItem.PerformClick()
+            End Sub)
+        Run(Sub()
+                Dim d As tradesopt = CType(Application.OpenForms("tradesopt"), tradesopt)
+                d.bprisetxt.Text = "1"
+                d.bcommtxt.Text = "2"
+                d.bfeetxt.Text = "0.5"
+                d.bdate.Value = #6/1/2011#
+                d.KryptonButton34.PerformClick()
+            End Sub)
+        Dim cover As DataRow = sqliteDAL.GetoptTransaction(stcommonf.curr_port_index, stcommonf.dbFile).Select("Lot_num = 2")(0)
+        Assert.Equal("Cover 2 1 2 0.5", String.Join(" ", cover("Action"), cover("Qty"), cover("price"), cover("Commision"), cover("Fee")))
+    End Sub
+
     ''' <summary>IBM sold short 1/5/2011 and covered 2/5/2011, an IBM put sold and bought back on 1/5/2011: both matched rows Closed Short, Seq_Num 1.</summary>
     Private Shared Sub ShortStockAndOption()
         NewDataFile()
@@ -232,6 +260,7 @@ Public Class MatchingTests
     <InlineData("SHORT", "PUT", "200", "0:0:0", "29701:32000:2299")>
     <InlineData("SHORT", "CALL", "200", "0:0:0", "30000:32299:2299")>
     <InlineData("BOUGHT", "CALL", "150", "75.25:0:-75.25", "30225.75:32000:1774.25")>
+    <InlineData("BOUGHT", "PUT", "200", "0:0:0", "30000:31699:1699")>
     Public Sub Exercise_or_assignment_moves_the_premium_to_the_stock_trade(ByVal action As String, ByVal type As String, ByVal shares As String, ByVal optionAfter As String, ByVal stockAfter As String)
         If ElsewhereWith(Me, {action, type, shares, optionAfter, stockAfter}) Then Return
         NewDataFile()

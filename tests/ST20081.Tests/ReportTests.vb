@@ -213,6 +213,16 @@ Public Class ReportTests
         Assert.Equal({shortterm / 200, longterm / 200}, Run(Function() {New streports().gen_gl_nowash_short(Ports()).Rows.Count * 1.0, New streports().gen_gl_nowash_long(Ports()).Rows.Count * 1.0}))
     End Sub
 
+    ''' <summary>A short still open after more than 365 days stays in the short-term schedule alone.</summary>
+    <Fact>
+    Public Sub An_open_short_is_short_term_however_long_it_is_held()
+        If Elsewhere(AddressOf An_open_short_is_short_term_however_long_it_is_held) Then Return
+        NewDataFile()
+        Trade("GE", 100, #1/3/2006#, "SHORT", 12)
+        Run(Sub() MainForm().match_trades())
+        Assert.Equal({1, 0}, Run(Function() {New streports().gen_gl_nowash_short(Ports()).Rows.Count, New streports().gen_gl_nowash_long(Ports()).Rows.Count}))
+    End Sub
+
     Private Shared Sub SampleTrades()
         NewDataFile()
         Trade("IBM", 100, #1/10/2008#, "BOUGHT", 100)
