@@ -376,15 +376,15 @@ Partial Public Class Form1
                 ' Each row has its own Try, so a bad row shows a message, is not written, and the
                 ' export goes on with the next row.
                 Try
-                    act = dgv.Item(1, j).Value
-                    sym = dgv.Item(4, j).Value
+                    sym = dgv.Item(1, j).Value
+                    act = dgv.Item(4, j).Value
                     tdate = dgv.Item(3, j).Value
                     qty = dgv.Item(2, j).Value
                     price = dgv.Item(5, j).Value
                     comm = dgv.Item(6, j).Value
                     sfee = dgv.Item(7, j).Value
 
-                    s2 = tdate & "," & sym & "," & act & "," & qty & "," & price & "," & comm & "," & sfee
+                    s2 = tdate & "," & act & "," & sym & "," & qty & "," & price & "," & comm & "," & sfee
                     sw.WriteLine(s2)  'append data to end of line
                 Catch ex As Exception
                     MessageBox.Show("Error in exporting stock trades " & ex.Message)
@@ -400,18 +400,18 @@ Partial Public Class Form1
             ' Option trades follow the stock trades in the same file, under the same header line.
             For j = 0 To odgv.Rows.Count - 2
                 Try
-                    ' Builds the option description from the action, the column-3 date as a
+                    ' Builds the option description from the symbol, the column-3 date as a
                     ' three-letter month followed by a two-digit year, then columns 4 and 2, all
                     ' separated by spaces.
-                    act = odgv.Item(1, j).Value & " " & Format(odgv.Item(3, j).Value, "MMM") & Format(odgv.Item(3, j).Value, "yy") & " " & odgv.Item(4, j).Value & " " & odgv.Item(2, j).Value
-                    sym = odgv.Item(7, j).Value
+                    sym = odgv.Item(1, j).Value & " " & Format(odgv.Item(3, j).Value, "MMM") & Format(odgv.Item(3, j).Value, "yy") & " " & odgv.Item(4, j).Value & " " & odgv.Item(2, j).Value
+                    act = odgv.Item(7, j).Value
                     tdate = odgv.Item(6, j).Value
                     qty = odgv.Item(5, j).Value
                     price = odgv.Item(8, j).Value
                     comm = odgv.Item(9, j).Value
                     sfee = odgv.Item(10, j).Value
 
-                    s2 = tdate & "," & sym & "," & act & "," & qty & "," & price & "," & comm & "," & sfee
+                    s2 = tdate & "," & act & "," & sym & "," & qty & "," & price & "," & comm & "," & sfee
                     sw.WriteLine(s2)  'append data to end of line
                 Catch ex As Exception
                     MessageBox.Show("Error in exporting Option trades " & ex.Message)
