@@ -8,19 +8,18 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub KryptonButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton13.Click
 
-        Dim h As List(Of Integer)
+        Dim selected_ports As List(Of Integer)
         ' The report generator is created outside the Try, so a failure here is not passed to
         ' fill_error.
-        Dim i As streports
-        i = New streports
+        Dim generator As streports
+        generator = New streports
 
         ' The Finally restores the cursor on every way out of the Try, an Exit Sub included.
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor()
 
         Try
             Dim thisnode As TreeNode
-            Dim j As Integer
-            Dim k As DataTable
+            Dim report_data As DataTable
             Dim l As DataTable
             Dim m As Reports
             Dim n As DataTable
@@ -35,38 +34,15 @@ Partial Public Class Form1
             Dim t As Reports
             Dim u As Reports
             Dim v As DataTable
-            Dim v2 As Reports
             Dim v3 As Reports
             Dim v5 As DataTable
 
-            Dim w2 As Reports
             Dim frto As String
             Dim frto1 As String
-            Dim myt2 As DateTime
-            Dim myt3 As DateTime
-            Dim myt4 As DateTime
-            Dim yr_str() As String
-            Dim x As Reports
-            Dim x1 As Reports
-            Dim y As Reports
-            Dim z As Reports
 
-            Dim aa As Reports
-            Dim ab As Reports
-            Dim ac As Reports
-            Dim ad As Reports
-            Dim ae As Reports
-            Dim af As Reports
-            Dim ag As Reports
-            Dim ah As Reports
-            Dim ai As Reports
-            Dim aj As Reports
-            Dim ak As Reports
-            Dim e1 As Exception
             Dim al As DataTable
             Dim l1 As DataTable
             Dim am As Reports
-            Dim e2 As Exception
 
 
             Dim gLcommon As OneWayX.OneWay
@@ -75,34 +51,23 @@ Partial Public Class Form1
             Dim l2 As DataTable
             Dim v4 As DataTable
             Dim h3 As Reports
-            Dim h4 As Reports
-            Dim e3 As System.Exception
             Dim gLcommon1 As OneWayX.OneWay
             Dim l_str2() As String
             Dim l3 As DataTable
             Dim v6 As DataTable
             Dim h5 As Reports
 
-            Dim h6 As Reports
-            Dim e4 As System.Exception
-            Dim h7 As Reports
-            Dim h8 As Reports
-            Dim h9 As Reports
-            Dim i1 As Reports
             Dim l_str3() As String
             Dim l5 As DataTable
             Dim v7 As DataTable
             Dim h11 As Reports
-            Dim i2 As Reports
             Dim txf1 As TXF
-            Dim e5 As Exception
             Dim ga1 As DataTable
             Dim txf2 As TXF
             Dim gLcommon2 As OneWayX.OneWay
             Dim txf3 As TXF
             Dim gLcommon3 As OneWayX.OneWay
             Dim txf4 As TXF
-            Dim txf5 As TXF
             Dim v8 As DataTable
             Dim i3 As Reports
             Dim v9 As DataTable
@@ -116,9 +81,6 @@ Partial Public Class Form1
             Dim v13 As DataTable
             Dim i8 As Reports
             Dim v14 As DataTable
-            Dim i9 As Reports
-            Dim dtval As DateTime
-            Dim e6 As Exception
 
             ' The Select below reads TreeView1.SelectedNode directly. With no node selected, .Text
             ' throws, and the outer Catch reports the error.
@@ -135,10 +97,10 @@ Partial Public Class Form1
                 Case "Realized gains and losses"
                     ' get_port_selected returns Nothing when there is no usable selection. Every
                     ' case checks for that before calling the generator.
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_nowash(h, False, False)
-                        l = make_report_table(k, "Matched")
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_nowash(selected_ports, False, False)
+                        l = make_report_table(report_data, "Matched")
                         m = New Reports
 
                         ' The second argument selects the report layout. Within this method the
@@ -151,10 +113,10 @@ Partial Public Class Form1
                     End If
 
                 Case "Realized gains and losses by symbol"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_nowash_bysym(h)
-                        n = make_report_table(k, "Matched")
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_nowash_bysym(selected_ports)
+                        n = make_report_table(report_data, "Matched")
                         o = New Reports
 
                         o.Loadreport(n, 16, 2007, 0, "01/01/2008", "12/01/2008", "", "", "")
@@ -164,14 +126,14 @@ Partial Public Class Form1
                     End If
 
                 Case "Gains and losses by month no wash"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
                         ' Matches and monthly summaries come from two separate generator calls on
                         ' the same portfolio list. Loadreport1 takes both tables with layout 3.
-                        k = i.gen_gl_monthly(h)
-                        mth_match_table = make_report_table(k, "mth_matched")
-                        k = i.gen_sum_monthly(h)
-                        mth_sum_table = make_report_table(k, "mth_summary")
+                        report_data = generator.gen_gl_monthly(selected_ports)
+                        mth_match_table = make_report_table(report_data, "mth_matched")
+                        report_data = generator.gen_sum_monthly(selected_ports)
+                        mth_sum_table = make_report_table(report_data, "mth_summary")
                         p2 = New Reports
                         p2.Loadreport1(mth_match_table, mth_sum_table, 3)
                         p2.Show()
@@ -180,15 +142,15 @@ Partial Public Class Form1
                     End If
 
                 Case "Gains and losses by month"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
                         ' This uses the wash-adjusted table with layout 5, while the no-wash
                         ' monthly case uses layout 3 with two tables.
-                        k = i.gen_gl_wash(h, False, False)
-                        If k Is Nothing Then
+                        report_data = generator.gen_gl_wash(selected_ports, False, False)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in Monthly gains report generation")
                         Else
-                            l = make_report_table(k, "Wash_matched")
+                            l = make_report_table(report_data, "Wash_matched")
                             q = New Reports
                             q.Loadreport(l, 5, 2007, 0, "01/01/2008", "12/01/2008", "", "", "")
                             q.Show()
@@ -197,13 +159,13 @@ Partial Public Class Form1
 
                 Case "Realized gains and losses with wash"
                     gLcommon = New OneWayX.OneWayClass
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_wash(h, False, False)
-                        If k Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_wash(selected_ports, False, False)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                         Else
-                            l = make_report_table(k, "Wash_matched")
+                            l = make_report_table(report_data, "Wash_matched")
                             r = New Reports
                             r.Loadreport(l, 4, 2007, 0, "01/01/2008", "12/01/2008", "", "", "")
                             r.Show()
@@ -232,15 +194,15 @@ Partial Public Class Form1
                         End Select
                     End If
 
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
                         ' The picker values go to the generator as DateTime values, and the report
                         ' header gets them as text.
-                        k = i.gen_gl_wash_bydate(h, DateTimePicker6.Value, DateTimePicker7.Value)
-                        If k Is Nothing Then
+                        report_data = generator.gen_gl_wash_bydate(selected_ports, DateTimePicker6.Value, DateTimePicker7.Value)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                         Else
-                            l = make_report_table(k, "Wash_matched")
+                            l = make_report_table(report_data, "Wash_matched")
                             s = New Reports
                             ' This builds month/day/year with no zero padding. For example, March
                             ' 7 gives "3/7/" followed by the four-digit year, while the as-of
@@ -254,15 +216,15 @@ Partial Public Class Form1
                     End If
 
                 Case "Gains and losses by date range with nowash"
-                    h = get_port_selected()
+                    selected_ports = get_port_selected()
 
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_nowash_bydate(h, DateTimePicker6.Value, DateTimePicker7.Value)
-                        If k Is Nothing Then
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_nowash_bydate(selected_ports, DateTimePicker6.Value, DateTimePicker7.Value)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                             Exit Sub
                         End If
-                        l = make_report_table(k, "Matched")
+                        l = make_report_table(report_data, "Matched")
                         t = New Reports
                         frto = DateTimePicker6.Value.Month & "/" & DateTimePicker6.Value.Day & "/" & DateTimePicker6.Value.Year
                         frto1 = DateTimePicker7.Value.Month & "/" & DateTimePicker7.Value.Day & "/" & DateTimePicker7.Value.Year
@@ -275,14 +237,14 @@ Partial Public Class Form1
                 Case "Gains and losses by week"
                     MessageBox.Show("Do the Report for " & TreeView1.SelectedNode.Text)
                 Case "Gains and losses by quarter"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
                         ' This repeats the monthly calls and layout 3 exactly, so a change to the
                         ' monthly case does not carry over here.
-                        k = i.gen_gl_monthly(h)
-                        Dim mth_match_table1 As DataTable = make_report_table(k, "mth_matched")
-                        k = i.gen_sum_monthly(h)
-                        Dim mth_sum_table1 As DataTable = make_report_table(k, "mth_summary")
+                        report_data = generator.gen_gl_monthly(selected_ports)
+                        Dim mth_match_table1 As DataTable = make_report_table(report_data, "mth_matched")
+                        report_data = generator.gen_sum_monthly(selected_ports)
+                        Dim mth_sum_table1 As DataTable = make_report_table(report_data, "mth_summary")
                         w1 = New Reports
                         w1.Loadreport1(mth_match_table1, mth_sum_table1, 3)
                         w1.Show()
@@ -297,12 +259,12 @@ Partial Public Class Form1
                         fill_error("Error in Tax Year,Product only works with " & st_tax_year & " Tax year and all previous Tax years. Contact support@vendor.example for new product.")
                         Exit Sub
                     End If
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
                         ' The stock-only and option-only checkboxes filter the generated trades.
                         ' The TXF exports below pass False for both.
-                        k = i.gen_gl_nowash_short(h, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
-                        l1 = make_report_table(k, "Matched")
+                        report_data = generator.gen_gl_nowash_short(selected_ports, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
+                        l1 = make_report_table(report_data, "Matched")
                         ' A failure inside fix_short_sales is passed on to the outer Catch, and
                         ' no report is built from l1.
                         Try
@@ -329,10 +291,10 @@ Partial Public Class Form1
                         fill_error("Error in Tax Year,Product only works with " & st_tax_year & " Tax year and all previous Tax years. Contact support@vendor.example for new product.")
                         Exit Sub
                     End If
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_nowash_short(h, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
-                        l1 = make_report_table(k, "Matched")
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_nowash_short(selected_ports, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
+                        l1 = make_report_table(report_data, "Matched")
                         Try
                             fix_short_sales(l1, CDbl(taxTextBox.Text))
                         Catch ex As Exception
@@ -372,10 +334,10 @@ Partial Public Class Form1
                         fill_error("Error in Tax Year,Product only works with " & st_tax_year & " Tax year and all previous Tax years. Contact support@vendor.example for new product.")
                         Exit Sub
                     End If
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_wash(h, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
-                        If k Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_wash(selected_ports, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                         Else
                             ' Short-term rows are Closed Long lots held 365 days or less, plus
@@ -384,7 +346,7 @@ Partial Public Class Form1
                             ' their holding period. This filter and the long-term one must change
                             ' together, or shifted rows will be counted in both reports or in
                             ' neither.
-                            Dim dv As DataView = New DataView(k, "( ((Action = 'Closed Long' and days_held <= 365) or Action = 'Closed Short' or Action = 'Open Short' ) and Wash_shifted <> 1 )  ", "", DataViewRowState.CurrentRows)
+                            Dim dv As DataView = New DataView(report_data, "( ((Action = 'Closed Long' and days_held <= 365) or Action = 'Closed Short' or Action = 'Open Short' ) and Wash_shifted <> 1 )  ", "", DataViewRowState.CurrentRows)
                             ' New String(13) declares an upper bound of 13, so the array holds 14
                             ' column names. ToTable throws if any of these names is missing from
                             ' the generated table. Passing False keeps duplicate rows, so each
@@ -428,13 +390,13 @@ Partial Public Class Form1
                         fill_error("Error in Tax Year,Product only works with " & st_tax_year & " Tax year and all previous Tax years. Contact support@vendor.example for new product.")
                         Exit Sub
                     End If
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_wash(h, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
-                        If k Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_wash(selected_ports, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                         Else
-                            Dim dv As DataView = New DataView(k, "( ((Action = 'Closed Long' and days_held <= 365) or Action = 'Closed Short' or Action = 'Open Short' ) and Wash_shifted <> 1 )  ", "", DataViewRowState.CurrentRows)
+                            Dim dv As DataView = New DataView(report_data, "( ((Action = 'Closed Long' and days_held <= 365) or Action = 'Closed Short' or Action = 'Open Short' ) and Wash_shifted <> 1 )  ", "", DataViewRowState.CurrentRows)
                             ' An upper bound of 16 gives 17 columns. That is the D-1 set plus
                             ' Is_Option, Wash_shifted and Wash_adj_amount, which this 8949 layout
                             ' reads.
@@ -454,10 +416,10 @@ Partial Public Class Form1
                     End If
 
                 Case "Long term schedule D-1"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_nowash_long(h, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
-                        al = make_report_table(k, "Matched")
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_nowash_long(selected_ports, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
+                        al = make_report_table(report_data, "Matched")
                         am = New Reports
                         ' Layout 6 is the long-term D-1 without wash, and 7 is the version with
                         ' wash. The long-term cases do not call fix_short_sales.
@@ -469,10 +431,10 @@ Partial Public Class Form1
                     End If
 
                 Case "Long Term Form 8949"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_nowash_long(h, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
-                        ga1 = make_report_table(k, "Matched")
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_nowash_long(selected_ports, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
+                        ga1 = make_report_table(report_data, "Matched")
                         h3 = New Reports
                         h3.Loadreport(ga1, 51, CInt(taxTextBox.Text), 0, "01/01/2008", "12/01/2008", schdNametxt.Text, schdssntxt.Text, combo8949.Text)
                         h3.Show()
@@ -482,10 +444,10 @@ Partial Public Class Form1
                     End If
 
                 Case "Long Term Form 8949 with wash"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_wash(h, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
-                        If k Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_wash(selected_ports, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                         Else
                             Dim datatab3 As DataTable
@@ -494,7 +456,7 @@ Partial Public Class Form1
                             ' short term and one held 366 days is long term. This view uses LIKE
                             ' 'Closed Long%', while the short-term view matches 'Closed Long'
                             ' exactly.
-                            Dim dv As DataView = New DataView(k, " (Action  LIKE 'Closed Long%' and days_held > 365) or ( Wash_shifted = 1 )", "", DataViewRowState.CurrentRows)
+                            Dim dv As DataView = New DataView(report_data, " (Action  LIKE 'Closed Long%' and days_held > 365) or ( Wash_shifted = 1 )", "", DataViewRowState.CurrentRows)
                             l_str3 = New String(16) {"Symbol", "Shares", "Date_Aquired", "Date_Sold", "Sale_Proceeds", "Wash_Cost_Basis", "Gain_or_Loss", "Port_name", "days_held", "LT_Gain_or_Loss", "Wash_year", "Action", "is_expired", "Wash_sym", "Is_Option", "Wash_shifted", "Wash_adj_amount"}
                             datatab3 = dv.ToTable("schd_wash", False, l_str3)
                             Dim datatab4 As DataTable = make_report_table(datatab3, "Matched")
@@ -526,13 +488,13 @@ Partial Public Class Form1
                         End Select
                     End If
 
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_wash(h, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
-                        If k Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_wash(selected_ports, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                         Else
-                            Dim dv As DataView = New DataView(k, " (Action  LIKE 'Closed Long%' and days_held > 365) or ( Wash_shifted = 1 )", "", DataViewRowState.CurrentRows)
+                            Dim dv As DataView = New DataView(report_data, " (Action  LIKE 'Closed Long%' and days_held > 365) or ( Wash_shifted = 1 )", "", DataViewRowState.CurrentRows)
                             ' An upper bound of 14 gives 15 columns. That is the short-term D-1
                             ' set plus Wash_shifted, but without Is_Option or Wash_adj_amount.
                             l_str1 = New String(14) {"Symbol", "Shares", "Date_Aquired", "Date_Sold", "Sale_Proceeds", "Wash_Cost_Basis", _
@@ -564,12 +526,12 @@ Partial Public Class Form1
                         End Select
                     End If
 
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
                         ' Both flags are False, so the export includes stocks and options whatever
                         ' the checkboxes show.
-                        k = i.gen_gl_nowash_short(h, False, False)
-                        v8 = make_report_table(k, "Matched")
+                        report_data = generator.gen_gl_nowash_short(selected_ports, False, False)
+                        v8 = make_report_table(report_data, "Matched")
                         Try
                             fix_short_sales(v8, CDbl(taxTextBox.Text))
                         Catch ex As Exception
@@ -594,10 +556,10 @@ Partial Public Class Form1
                     End If
 
                 Case "Generate long term TXF file"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_nowash_long(h, False, False)
-                        v9 = make_report_table(k, "Matched")
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_nowash_long(selected_ports, False, False)
+                        v9 = make_report_table(report_data, "Matched")
                         txf2 = New TXF
                         txf2.exp_type = 2
                         txf2.tax_year = taxTextBox.Text
@@ -628,10 +590,10 @@ Partial Public Class Form1
                         End Select
                     End If
 
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_wash(h, False, False)
-                        If k Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_wash(selected_ports, False, False)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                         Else
                             txf3 = New TXF
@@ -641,7 +603,7 @@ Partial Public Class Form1
                             ' The full, unfiltered wash table is handed over without going through
                             ' make_report_table. Only exp_type 3 here and 4 in the long-term case
                             ' tells the writer which holding period to export.
-                            txf3.trades = k
+                            txf3.trades = report_data
                             txf3.f8949_box = combo8949.Text
                             ' A False return here shows an error message, unlike the no-wash
                             ' writers.
@@ -672,10 +634,10 @@ Partial Public Class Form1
                         End Select
                     End If
 
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_wash(h, False, False)
-                        If k Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_wash(selected_ports, False, False)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                         Else
                             Dim txf5_1 As TXF
@@ -684,7 +646,7 @@ Partial Public Class Form1
                             txf5_1.exp_type = 5
                             txf5_1.tax_year = taxTextBox.Text
                             txf5_1.outfile = KryptonTextBox20.Text
-                            txf5_1.trades = k
+                            txf5_1.trades = report_data
                             If txf5_1.write_to_csv_file_wash() Then
                                 MessageBox.Show("Generating TXF file is success, you can import this file into Tax software")
                             Else
@@ -697,17 +659,17 @@ Partial Public Class Form1
                     End If
 
                 Case "Generate long term TXF file with wash"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_wash(h, False, False)
-                        If k Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_wash(selected_ports, False, False)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                         Else
                             txf4 = New TXF
                             txf4.exp_type = 4
                             txf4.tax_year = taxTextBox.Text
                             txf4.outfile = KryptonTextBox20.Text
-                            txf4.trades = k
+                            txf4.trades = report_data
                             txf4.f8949_box = combo8949.Text
                             If txf4.write_to_txf_file_wash() Then
                                 MessageBox.Show("Generating TXF file is success, you can import this file into Tax software")
@@ -721,10 +683,10 @@ Partial Public Class Form1
                     End If
 
                 Case "Form 4797 Gains and Losses"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_nowash_short(h, False, False)
-                        v10 = make_report_table(k, "Matched")
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_nowash_short(selected_ports, False, False)
+                        v10 = make_report_table(report_data, "Matched")
                         i3 = New Reports
                         ' Layouts 9 and 10 are the Form 4797 reports for short and long term. They
                         ' reuse the no-wash generators with both filters off.
@@ -736,10 +698,10 @@ Partial Public Class Form1
 
 
                 Case "Form 4797 Gains and Losses - Long Term"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
-                        k = i.gen_gl_nowash_long(h, False, False)
-                        v11 = make_report_table(k, "Matched")
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.gen_gl_nowash_long(selected_ports, False, False)
+                        v11 = make_report_table(report_data, "Matched")
                         i4 = New Reports
                         i4.Loadreport(v11, 10, CInt(taxTextBox.Text), 0, "01/01/2008", "12/01/2008", "", "", "")
                         i4.Show()
@@ -748,12 +710,12 @@ Partial Public Class Form1
                     End If
 
                 Case "Securities Marked-to-Market report"
-                    h = get_port_selected()
+                    selected_ports = get_port_selected()
 
-                    If Not h Is Nothing Then
+                    If Not selected_ports Is Nothing Then
                         ' The mark-to-market report uses its own generator with layout 12.
-                        k = i.gen_gl_nowash_mtm481(h)
-                        v12 = make_report_table(k, "Matched")
+                        report_data = generator.gen_gl_nowash_mtm481(selected_ports)
+                        v12 = make_report_table(report_data, "Matched")
                         i5 = New Reports
                         i5.Loadreport(v12, 12, CInt(taxTextBox.Text), 0, "01/01/2008", "12/01/2008", "", "", "")
                         i5.Show()
@@ -763,14 +725,14 @@ Partial Public Class Form1
                     End If
 
                 Case "Unrealized Summary"
-                    h = get_port_selected()
+                    selected_ports = get_port_selected()
 
-                    If Not h Is Nothing Then
+                    If Not selected_ports Is Nothing Then
                         ' The second argument is 0 for the summary and 1 for the detailed listing.
                         ' The third argument is False, so the fixed date argument is passed
                         ' instead of a picker value.
-                        k = i.Unrealized_Summary(h, 0, False, #1/1/2010#)
-                        v13 = make_report_table(k, "Unrealized")
+                        report_data = generator.Unrealized_Summary(selected_ports, 0, False, #1/1/2010#)
+                        v13 = make_report_table(report_data, "Unrealized")
                         i6 = New Reports
                         i6.Loadreport(v13, 13, CInt(taxTextBox.Text), 0, "01/01/2008", "12/01/2008", "", "", "")
                         i6.Show()
@@ -780,11 +742,11 @@ Partial Public Class Form1
                     End If
 
                 Case "Unrealized Detailed"
-                    h = get_port_selected()
+                    selected_ports = get_port_selected()
 
-                    If Not h Is Nothing Then
-                        k = i.Unrealized_Summary(h, 1, False, #1/1/2010#)
-                        v14 = make_report_table(k, "Unrealized")
+                    If Not selected_ports Is Nothing Then
+                        report_data = generator.Unrealized_Summary(selected_ports, 1, False, #1/1/2010#)
+                        v14 = make_report_table(report_data, "Unrealized")
                         i7 = New Reports
                         i7.Loadreport(v14, 14, CInt(taxTextBox.Text), 0, "01/01/2008", "12/01/2008", "", "", "")
                         i7.Show()
@@ -793,11 +755,11 @@ Partial Public Class Form1
                         Call fill_error("you must select atleast one portfolio in right box")
                     End If
                 Case "Unrealized Asof Date"
-                    h = get_port_selected()
-                    If Not h Is Nothing Then
+                    selected_ports = get_port_selected()
+                    If Not selected_ports Is Nothing Then
                         ' True makes the generator use DateTimePicker6 as the as-of date.
-                        k = i.Unrealized_Summary(h, 1, True, DateTimePicker6.Value)
-                        Dim v15 As DataTable = make_report_table(k, "Unrealized")
+                        report_data = generator.Unrealized_Summary(selected_ports, 1, True, DateTimePicker6.Value)
+                        Dim v15 As DataTable = make_report_table(report_data, "Unrealized")
                         i8 = New Reports
                         ' The "/" in a custom format string is the culture's date separator, so
                         ' this text can differ from the frto strings, which always use a literal
@@ -815,12 +777,12 @@ Partial Public Class Form1
 
                     End If
                 Case "1099 Consolidation Report"
-                    h = get_port_selected()
+                    selected_ports = get_port_selected()
 
-                    If Not h Is Nothing Then
+                    If Not selected_ports Is Nothing Then
                         ' The 1099 consolidation has its own generator and uses layout 11.
-                        k = i.gen_gl_1099(h)
-                        v5 = make_report_table(k, "Matched")
+                        report_data = generator.gen_gl_1099(selected_ports)
+                        v5 = make_report_table(report_data, "Matched")
                         v3 = New Reports
                         v3.Loadreport(v5, 11, CInt(taxTextBox.Text), 0, "01/01/2008", "12/01/2008", "", "", "")
                         v3.Show()
@@ -830,20 +792,20 @@ Partial Public Class Form1
                     End If
 
                 Case "Unrealized with wash"
-                    h = get_port_selected
-                    If Not h Is Nothing Then
+                    selected_ports = get_port_selected
+                    If Not selected_ports Is Nothing Then
                         ' Quotes are refreshed before the wash table is built.
                         ' update_with_current_price then runs on that table before
                         ' make_report_table copies it, so the report shows the refreshed prices.
-                        i.update_stock_quotes(h, 0, False, #1/1/2010#)
-                        k = i.gen_gl_wash(h, False, False)
-                        If k Is Nothing Then
+                        generator.update_stock_quotes(selected_ports, 0, False, #1/1/2010#)
+                        report_data = generator.gen_gl_wash(selected_ports, False, False)
+                        If report_data Is Nothing Then
                             Call fill_error("Error in wash sale report generation")
                         Else
                             ' This must stay after the Nothing check and before make_report_table,
                             ' or the report would be built from prices that were never updated.
-                            update_with_current_price(k)
-                            v = make_report_table(k, "Wash_matched")
+                            update_with_current_price(report_data)
+                            v = make_report_table(report_data, "Wash_matched")
 
                             u = New Reports
                             ' Layout 20 shows the wash table after the price update.
