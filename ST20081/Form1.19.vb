@@ -15,7 +15,6 @@ Partial Public Class Form1
         Dim Rowindex As Integer
         Dim Colindex As Integer
         Dim currentRow As String
-        Dim currentCol As String
         ' Page 1 of impnav1 pastes into Optiongrid and page 0 into transgrid. The two blocks are
         ' otherwise the same.
         If impnav1.SelectedIndex = 1 Then
@@ -58,7 +57,6 @@ Partial Public Class Form1
                 Dim Rowindex2 As Integer
                 Dim Colindex2 As Integer
                 Dim currentRow2 As String
-                Dim currentCol2 As String
                 MyString2 = Clipboard.GetText
                 RowSplitter2 = MyString2.Split(vbLf)
                 Rowindex2 = transgrid.CurrentCell.RowIndex

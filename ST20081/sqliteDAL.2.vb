@@ -103,7 +103,6 @@ Partial Public Class sqliteDAL
         Try
             myconnection.ConnectionString = "Data Source=" & dbname & ";Pooling=False;password=YOUR_DB_PASSWORD"
             myconnection.Open()
-            Dim mytrans1 As DbTransaction
 
             Dim sqlcommand As String
             ' The price is the quantity-weighted average. For example, 100 at 10 plus 300 at 12

@@ -12,8 +12,6 @@ Partial Public Class sqliteDAL
         Dim trans As System.Data.Common.DbTransaction
         Dim cmd As System.Data.Common.DbCommand
 
-        Dim commi As Double
-        Dim fee As Double
         Dim qty As Double
         Dim bprice As Double
         Dim sprice As Double

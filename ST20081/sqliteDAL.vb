@@ -853,7 +853,6 @@ Partial Public Class sqliteDAL
 
   Public Shared Function create_sample_portfolio(ByVal dbname As String) As Boolean
     Dim myConn As New SQLiteConnection()
-    Dim sql As String
     Dim myComm As DbCommand
 
     Try

@@ -87,8 +87,6 @@ Public Class streports
     Public Function gen_gl_nowash_bysym(ByVal ports As List(Of Int32)) As DataTable
         Dim i As Integer
         Dim temp As String
-        Dim error_msg As String
-        Dim wash As stwash
         Dim dt1 As DataTable = Nothing
 
         ' This builds a quoted list: ports 3 and 7 give "'3','7','", and dropping the last two
@@ -114,8 +112,6 @@ Public Class streports
     Public Function Unrealized_Summary(ByVal ports As List(Of Int32), ByVal is_detailed As Integer, Optional ByVal bydate As Boolean = False, Optional ByVal enddate As Date = #1/1/2010#) As DataTable
         Dim i As Integer
         Dim temp As String
-        Dim error_msg As String
-        Dim wash As stwash
         Dim dt1 As DataTable = Nothing
 
         temp = "'"
@@ -156,8 +152,6 @@ Public Class streports
         Dim i As Integer
         Dim temp As String
         Dim temp_opt As String
-        Dim error_msg As String
-        Dim wash As stwash
         Dim dt1 As DataTable = Nothing
 
         temp = "'"
@@ -209,7 +203,6 @@ Public Class streports
 
     End Function
     Public Function gen_gl_nowash_short(ByVal ports As List(Of Int32), Optional ByVal inc_stoc As Boolean = False, Optional ByVal inc_opt As Boolean = False) As DataTable
-        Dim i As Integer
         Dim temp As String
         Dim dt1 As DataTable = Nothing
         Dim dv1 As DataView
@@ -228,7 +221,6 @@ Public Class streports
 
     End Function
     Public Function gen_gl_nowash_long(ByVal ports As List(Of Int32), Optional ByVal inc_stoc As Boolean = False, Optional ByVal inc_opt As Boolean = False) As DataTable
-        Dim i As Integer
         Dim temp As String
         Dim dt1 As DataTable = Nothing
         Dim dv1 As DataView
@@ -288,7 +280,6 @@ Public Class streports
         Dim i As Integer
         Dim temp As String
         Dim temp_opt As String
-        Dim error_msg As String
         Dim wash As stwash
         Dim dt1 As DataTable = Nothing
 
@@ -316,18 +307,13 @@ Public Class streports
         Return dt1
     End Function
     Public Function gen_gl_nowash_bydate(ByVal ports As List(Of Int32), ByVal sdate As Date, ByVal edate As Date) As DataTable
-        Dim i As Integer
         Dim temp As String
         Dim int_where_long As String
         Dim int_where_short As String
-        Dim error_msg As String
-        Dim wash As stwash
         Dim dt1 As DataTable = Nothing
         Dim dt2 As DataTable = Nothing
         Dim temp_dt2 As DataTable = Nothing
         Dim dv As DataView
-        Dim long_dv As DataView
-        Dim short_dv As DataView
         Dim dt3 As DataTable
 
         int_where_long = sdate.Month & "/" & sdate.Day & "/" & sdate.Year
@@ -430,8 +416,6 @@ Public Class streports
     Public Function update_stock_quotes(ByVal ports As List(Of Int32), ByVal is_detailed As Integer, Optional ByVal bydate As Boolean = False, Optional ByVal enddate As Date = #1/1/2010#) As Boolean
         Dim i As Integer
         Dim temp As String
-        Dim error_msg As String
-        Dim wash As stwash
         Dim dt1 As DataTable = Nothing
 
         temp = "'"

@@ -370,7 +370,6 @@ Public Class stwash
             build_wash_ddl(all_wash_output)
 
 
-            Dim rows As IList(Of stwash)
 
             Dim tmpview As DataView
             Dim tmpdt As DataTable
@@ -419,7 +418,6 @@ Public Class stwash
     End Function
     Private Sub merge_into_washout(ByVal tmptable As DataTable, ByRef mywashout As DataTable, ByVal tmpwashout As DataTable)
         Dim sprefix As String
-        Dim myview As DataView
         Dim row As DataRow
         Dim wash_row As DataRow
         Dim webinfo As wash_adjusted_info
@@ -683,7 +681,6 @@ Public Class stwash
         Dim time_span As TimeSpan
         Dim wash_record As DataRow
         Dim marr As List(Of stwash) = wash_input
-        Dim pdate As DateTime
 
         '''''''''''''''''''''''''''''''''''''''''''''''''''
         'Cycle 1: Check for wash sell forward 

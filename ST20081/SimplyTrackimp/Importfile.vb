@@ -123,13 +123,11 @@ Public Class Importfile
         Dim ahead_of_line As Boolean = False
         Dim i, id_start As Long
         Dim mystr As String
-        Dim file_tofix As String
         Dim txline As String = ""
         Dim errcnt As Long = 0
         Dim seq_num As Long = 0
         Dim purchase_date As Date
         Dim cost_basis As Double
-        Dim qty As Double
         Dim type As Integer
         Dim sold_date As Date
         Dim sales_proceeds As Double
@@ -394,18 +392,14 @@ CheckRecordEnd:
         Dim dtexpirebool As Boolean = False
         Dim strikebool As Boolean = False
         Dim optiontypebool As Boolean = False
-        Dim fee As Double
         Dim amt As Double
         Dim totqty As Double
-        Dim symname As String
         Dim seq_num As Long = 1
         Dim buydate, selldate As Date
-        Dim securtype As Short
         Dim sellline, buyline, totalline As opttrans
 
         Dim price As Double = 1
         Dim line As String
-        Dim postion As Int32
         ' step 1 open the file passed to us
         Dim num_records, tot_records As Int32
         tot_records = 0
@@ -797,14 +791,12 @@ NextRecord:
         Dim dtexpirebool As Boolean = False
         Dim strikebool As Boolean = False
         Dim optiontypebool As Boolean = False
-        Dim fee As Double
         Dim amt As Double
         Dim sales_proceeds As Double
         Dim totqty As Double
         Dim symname As String
         Dim seq_num As Long = 1
         Dim buydate, selldate As Date
-        Dim securtype As Short
         Dim sellline, buyline, totaline As opttrans
         Dim matched_data As DataTable
         Dim st As SThelper
@@ -1236,7 +1228,6 @@ NextRecord:
 
         Try
 
-            Dim myopt_type As String
             Dim opt_sym As String
             Dim posc As Integer
             opt_sym = sym.Trim.ToUpper
@@ -1323,7 +1314,6 @@ NextRecord:
 
         Try
             Dim edate, mytest As Date
-            Dim myopt_type As String
             Dim symchar As Object
             symchar = sym.Trim.ToUpper.Substring(sym.Trim.ToUpper.Length - 2, 1)
             edate = lookup_opt_letter(symchar, 2, , Year(tdate))
@@ -1501,7 +1491,6 @@ NextRecord:
         optlkp(25, 1) = "DEC"
         optlkp(25, 2) = "UNKNOWN"
         optlkp(25, 3) = "32.5"
-        Dim mystr_lkp As String
 
 
         For i = 0 To UBound(optlkp)
@@ -1524,7 +1513,6 @@ NextRecord:
     End Function
     Public Sub fix_ameri_option(ByRef sym As String)
         Dim ssym As String = sym
-        Dim ab As OFXIMP.opt_cusipinfo
         Dim newsym As String
         ' need to parse symbol, and see if this is an option?
         Dim arr() As String = ssym.Split(" ")
@@ -1627,7 +1615,6 @@ NextRecord:
         Dim exp_year As String
         Dim formatted_date As String
         Dim arr As String()
-        Dim newsym As String
         Dim retdate As Date
         Dim pos As Integer
 
@@ -1680,10 +1667,7 @@ NextRecord:
 
         Dim ab As New OFXIMP.opt_cusipinfo
         Dim exp_year As String
-        Dim formatted_date As String
         Dim arr As String()
-        Dim newsym As String
-        Dim retdate As Date
         Dim pos As Integer
 
         ' See if ' single quote in sym, if not we are outta her
@@ -1770,12 +1754,10 @@ NextRecord:
         Dim texcldr As OleDb.OleDbCommand
         Dim mdataset As DataSet
         Dim cstring As String
-        Dim csep As String
         Dim strgetsheets() As String
         Dim myadapter As OleDb.OleDbDataAdapter
         Dim mydatarec As DataRow
         Dim mydc As DataColumn
-        Dim cnt As Integer
 
         ' Jet's OLE DB provider is Windows only, and under Mono an OleDb object ends the process
         ' when it is collected, so there saveascsv_m1 (Excel) is the only way.
