@@ -60,7 +60,7 @@ Public Class Reports
     End Sub
 
     ''' <summary>
-    ''' The report names of the Reports page's tree for each layout (Form1.16.vb).
+    ''' The report names of the Reports page's tree for each layout (Form1.ReportGeneration.vb).
     ''' </summary>
     Private Function report_name(ByVal layout As Integer, ByVal n As Integer) As String
         Dim wash As String = ""
