@@ -7,7 +7,7 @@ Partial Public Class Form1
 
 #Region "Designer check"
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart13()
+    Private Sub InitializeCorporateActionsPages()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.KryptonNavigator3.Button.ContextButton.Text = ""
         Me.KryptonNavigator3.Button.ContextButton.UniqueName = "6ADF8CC6EC0A4FF26ADF8CC6EC0A4FF2"

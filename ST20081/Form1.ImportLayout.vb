@@ -18,7 +18,7 @@ Partial Public Class Form1
 
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeImportWizard()
         Me.KryptonLabel57.Values.Image = Nothing
         Me.KryptonLabel57.Values.Text = "Create new portfolio "
         '

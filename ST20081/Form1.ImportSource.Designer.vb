@@ -5,7 +5,7 @@ Partial Class Form1
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeImportSourcePages()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.KryptonPage21.StateCommon.RibbonTab.TabDraw.BackColor5 = System.Drawing.Color.Empty
         Me.KryptonPage21.StateCommon.RibbonTab.TabDraw.TextColor = System.Drawing.Color.Empty

@@ -13,7 +13,7 @@ Partial Public Class Form1
 
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart12()
+    Private Sub InitializePreferencesPage()
        
         '
         'allGridView_tot

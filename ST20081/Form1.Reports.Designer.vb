@@ -4,7 +4,7 @@ Partial Class Form1
     'NOTE: The following procedure is required by the Windows Form Designer
     'It should not be modified using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart10()
+    Private Sub InitializeReportsPage()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         '
         'umoptgrid

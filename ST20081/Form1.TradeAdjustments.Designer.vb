@@ -5,7 +5,7 @@ Partial Class Form1
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart16()
+    Private Sub InitializeTradeAdjustmentPages()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.KryptonLabel84.TabIndex = 18
         Me.KryptonLabel84.Text = resources.GetString("KryptonLabel84.Text")

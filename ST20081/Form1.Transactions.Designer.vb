@@ -5,7 +5,7 @@ Partial Class Form1
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart7()
+    Private Sub InitializeTransactionsPage()
         Me.impnav1.StatePressed.RibbonTab.TabDraw.TextColor = System.Drawing.Color.Empty
         Me.impnav1.StateSelected.RibbonTab.TabDraw.BackColor1 = System.Drawing.Color.Empty
         Me.impnav1.StateSelected.RibbonTab.TabDraw.BackColor2 = System.Drawing.Color.Empty
