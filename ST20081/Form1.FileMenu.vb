@@ -320,11 +320,9 @@ Partial Public Class Form1
     Private Function Getrtffile(ByVal strIdentifier As String) As String
         ' The resource name must be the full manifest name, including the namespace prefix. If no
         ' such resource exists the stream is Nothing and the StreamReader constructor throws.
-        Dim strReturn As String
         Using strmReader As StreamReader = New StreamReader(System.Reflection.Assembly.GetEntryAssembly.GetManifestResourceStream(strIdentifier))
-            strReturn = strmReader.ReadToEnd
+            Return strmReader.ReadToEnd
         End Using
-        Return strReturn
     End Function
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click

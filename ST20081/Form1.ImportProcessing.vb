@@ -31,7 +31,7 @@ Partial Public Class Form1
                 ' the grid row index. If two rows pick the same field, NameValueCollection.Add
                 ' joins both indexes with a comma, e.g. "2,5".
                 If mapgrid.Rows(i).Cells(3).Value <> Nothing Then
-                    If mapgrid.Rows(i).Cells(3).Value.ToString() <> "Ignore".ToString() Then
+                    If mapgrid.Rows(i).Cells(3).Value.ToString() <> "Ignore" Then
                         sc.Add(mapgrid.Rows(i).Cells(3).Value.ToString.ToUpper(), i)
                     End If
                 End If
@@ -140,7 +140,7 @@ Partial Public Class Form1
             Dim i As Integer
             For i = 0 To mapgrid2.RowCount - 1
                 If mapgrid2.Rows(i).Cells(3).Value <> Nothing Then
-                    If mapgrid2.Rows(i).Cells(3).Value.ToString() <> "Ignore".ToString() Then
+                    If mapgrid2.Rows(i).Cells(3).Value.ToString() <> "Ignore" Then
                         sc.Add(mapgrid2.Rows(i).Cells(3).Value.ToString.ToUpper(), i)
                     End If
                 End If

@@ -26,7 +26,7 @@ Partial Public Class Form1
                         ' Rows are collected first and removed afterwards because removing a row
                         ' changes SelectedRows while it is being indexed. The new-row placeholder
                         ' is skipped because the grid does not allow it to be removed.
-                        Dim dvr = CType(transgrid.SelectedRows(i), DataGridViewRow)
+                        Dim dvr = transgrid.SelectedRows(i)
                         If Not dvr.IsNewRow Then
                             rows.Add(dvr)
                         End If
@@ -53,7 +53,7 @@ Partial Public Class Form1
                 If rtot > 0 Then
                     Dim sb As New Text.StringBuilder()
                     For i As Integer = 0 To rtot - 1
-                        Dim dvr = CType(Optiongrid.SelectedRows(i), DataGridViewRow)
+                        Dim dvr = Optiongrid.SelectedRows(i)
                         If Not dvr.IsNewRow Then
                             rows.Add(dvr)
                         End If

@@ -859,7 +859,7 @@ Public Class OFXIMP
 
         For Each aval In myallsyms
 
-            If cusip.Trim.ToString = aval.cusip.Trim.ToString Then Return aval
+            If cusip.Trim = aval.cusip.Trim Then Return aval
 
         Next
 
@@ -870,7 +870,7 @@ Public Class OFXIMP
 
         For Each aval In myalloptsyms
 
-            If cusip.Trim.ToString = aval.cusip.Trim.ToString Then
+            If cusip.Trim = aval.cusip.Trim Then
                 Return aval
             End If
 

@@ -160,7 +160,7 @@ Partial Public Class sqliteDAL
                             ' the stored symbol matches matched.symbol in the joins of
                             ' get_open_trades and the report queries. Symbols of two characters or
                             ' fewer are stored as received.
-                            If dr(1).ToString.Trim.Substring(dr(1).ToString.Trim.Length - 2).ToString.ToUpper = ".X" Then
+                            If dr(1).ToString.Trim.Substring(dr(1).ToString.Trim.Length - 2).ToUpper = ".X" Then
                                 mys = dr(1).ToString.Replace(".X", "")
                             Else
                                 mys = dr(1)

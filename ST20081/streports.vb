@@ -206,7 +206,6 @@ Public Class streports
         Dim temp As String
         Dim dt1 As DataTable = Nothing
         Dim dv1 As DataView
-        Dim dt2 As DataTable
 
         temp = "'"
         dt1 = gen_gl_nowash(ports, inc_stoc, inc_opt)
@@ -216,15 +215,13 @@ Public Class streports
         ' Short term covers closed longs held 365 days or fewer, plus every closed and open short
         ' whatever its days_held.
         dv1 = New DataView(dt1, "(Action = 'Closed Long' and days_held <= 365) or Action = 'Closed Short' or  Action = 'Open Short' ", "", DataViewRowState.CurrentRows)
-        dt2 = dv1.ToTable("schd_wash_short", False)
-        Return dt2
+        Return dv1.ToTable("schd_wash_short", False)
 
     End Function
     Public Function gen_gl_nowash_long(ByVal ports As List(Of Int32), Optional ByVal inc_stoc As Boolean = False, Optional ByVal inc_opt As Boolean = False) As DataTable
         Dim temp As String
         Dim dt1 As DataTable = Nothing
         Dim dv1 As DataView
-        Dim dt2 As DataTable
 
         temp = "'"
         dt1 = gen_gl_nowash(ports, inc_stoc, inc_opt)
@@ -234,8 +231,7 @@ Public Class streports
         ' Long term needs more than 365 days, so a closed long held exactly 365 days lands in the
         ' short schedule.
         dv1 = New DataView(dt1, "days_held > 365 and Action <> 'Closed Short' and Action <> 'Open Short'", "", DataViewRowState.CurrentRows)
-        dt2 = dv1.ToTable("schd_wash_long", False)
-        Return dt2
+        Return dv1.ToTable("schd_wash_long", False)
 
     End Function
     Public Function gen_gl_monthly(ByVal ports As List(Of Int32)) As DataTable

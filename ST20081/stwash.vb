@@ -547,7 +547,7 @@ Public Class stwash
         Dim r As DataRow
         seq_no = 0
         For Each r In tmptable.Rows
-            If r.Item(0).ToString.ToUpper.Trim = sym.ToString.ToUpper.Trim Then
+            If r.Item(0).ToString.ToUpper.Trim = sym.ToUpper.Trim Then
                 wash_rec = New stwash
                 seq_no = seq_no + 1
                 wash_rec.wash_sid = r.Item(14)

@@ -45,8 +45,7 @@ Public Class cDownloadYahooData
             ' table by position, so editing it shifts every column.
             Dim strurl As String = strstart & tickers & "&f=nsabd1t1mwl1vopyerj1a2"
 
-            Dim data As DataTable = GetYahooData(strurl)
-            Return data
+            Return GetYahooData(strurl)
         Catch ex As Exception
             MessageBox.Show("Error in retrieving market index data ")
             Return Nothing
@@ -76,8 +75,7 @@ Public Class cDownloadYahooData
 
             End If
         End Using
-        Dim result As DataTable = ParseCSV(html)
-        Return result
+        Return ParseCSV(html)
     End Function
     Public Function get_mtm_info_from_yahoo(ByVal sym As String, ByVal enddate As Date) As MTM_prices
         Dim strstartdate As String

@@ -1592,8 +1592,7 @@ NextRecord:
         ' "JUL08" becomes "JUL 1,08", the first day of that month.
         Dim mydate As String = opt_sym.Substring(0, 3) + " 1," + opt_sym.Substring(3)
         Dim newdate As Date = CDate(mydate)
-        Dim thedate As Date = get_3rd_friday(newdate)
-        Return thedate
+        Return get_3rd_friday(newdate)
     End Function
     Function get_3rd_friday(ByVal in_date As Date) As Date
         Dim cur_date As Date = in_date
