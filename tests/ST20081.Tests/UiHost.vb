@@ -61,7 +61,9 @@ Public Module UiHost
             If Now > limit Then Throw New TimeoutException("the main window did not open")
             Thread.Sleep(100)
         Loop
-        Thread.Sleep(500)
+        ' Mono saves registry changes about three seconds after they are made; the first start's keys are
+        ' left to reach the disk before a test writes the same keys (else Set Password's test read a stale "0").
+        Thread.Sleep(4000)
         Run(Sub()
                 Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
                 AddHandler t.Tick, AddressOf AnswerDialogs
