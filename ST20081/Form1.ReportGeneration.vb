@@ -267,12 +267,7 @@ Partial Public Class Form1
                         l1 = make_report_table(report_data, "Matched")
                         ' A failure inside fix_short_sales is passed on to the outer Catch, and
                         ' no report is built from l1.
-                        Try
-                            fix_short_sales(l1, CDbl(taxTextBox.Text))
-                        Catch ex As Exception
-                            Throw
-
-                        End Try
+                        fix_short_sales(l1, CDbl(taxTextBox.Text))
                         am = New Reports
                         ' Layout 50 is the short-term 8949 and 51 is the long-term 8949. Both take
                         ' the combo8949 box text, and the schedule D-1 layouts pass an empty
@@ -295,12 +290,7 @@ Partial Public Class Form1
                     If Not selected_ports Is Nothing Then
                         report_data = generator.gen_gl_nowash_short(selected_ports, stkonlyCheckBox.Checked, optonlyCheckBox.Checked)
                         l1 = make_report_table(report_data, "Matched")
-                        Try
-                            fix_short_sales(l1, CDbl(taxTextBox.Text))
-                        Catch ex As Exception
-                            Throw
-
-                        End Try
+                        fix_short_sales(l1, CDbl(taxTextBox.Text))
                         am = New Reports
                         ' Layout 2 is the short-term D-1. The wash version passes 1 as the fourth
                         ' argument with the same layout.
@@ -354,12 +344,7 @@ Partial Public Class Form1
                             l_str2 = New String(13) {"Symbol", "Shares", "Date_Aquired", "Date_Sold", "Sale_Proceeds", "Wash_Cost_Basis", "Gain_or_Loss", "Port_name", "days_held", "LT_Gain_or_Loss", "Wash_year", "Action", "is_expired", "Wash_sym"}
                             v6 = dv.ToTable("schd_wash", False, l_str2)
                             l3 = make_report_table(v6, "Matched")
-                            Try
-                                fix_short_sales(l3, CDbl(taxTextBox.Text))
-                            Catch ex As Exception
-                                Throw
-
-                            End Try
+                            fix_short_sales(l3, CDbl(taxTextBox.Text))
                             h5 = New Reports
                             ' The filtered, short-sale-adjusted table goes to layout 2 with the
                             ' wash flag set.
@@ -403,12 +388,7 @@ Partial Public Class Form1
                             l_str3 = New String(16) {"Symbol", "Shares", "Date_Aquired", "Date_Sold", "Sale_Proceeds", "Wash_Cost_Basis", "Gain_or_Loss", "Port_name", "days_held", "LT_Gain_or_Loss", "Wash_year", "Action", "is_expired", "Wash_sym", "Is_Option", "Wash_shifted", "Wash_adj_amount"}
                             v7 = dv.ToTable("schd_wash", False, l_str3)
                             l5 = make_report_table(v7, "Matched")
-                            Try
-                                fix_short_sales(l5, CDbl(taxTextBox.Text))
-                            Catch ex As Exception
-                                Throw
-
-                            End Try
+                            fix_short_sales(l5, CDbl(taxTextBox.Text))
                             h11 = New Reports
                             h11.Loadreport(l5, 50, CInt(taxTextBox.Text), 1, "01/01/2008", "12/01/2008", schdNametxt.Text, schdssntxt.Text, combo8949.Text)
                             h11.Show()
@@ -532,12 +512,7 @@ Partial Public Class Form1
                         ' the checkboxes show.
                         report_data = generator.gen_gl_nowash_short(selected_ports, False, False)
                         v8 = make_report_table(report_data, "Matched")
-                        Try
-                            fix_short_sales(v8, CDbl(taxTextBox.Text))
-                        Catch ex As Exception
-                            Throw
-
-                        End Try
+                        fix_short_sales(v8, CDbl(taxTextBox.Text))
                         txf1 = New TXF
                         ' exp_type chooses the export: 1 is short term without wash, 2 is long
                         ' term without wash, 3 is short term with wash, 4 is long term with wash,
@@ -817,16 +792,12 @@ Partial Public Class Form1
 
             End Select
 
-            Me.Cursor = System.Windows.Forms.Cursors.Default
-
 
         Catch ex As Exception
 
             ' Any exception from a generator, a conversion or a report window ends up here as a
             ' single message.
             fill_error("Error in producing report " & ex.Message)
-
-            Me.Cursor = System.Windows.Forms.Cursors.Default
 
         Finally
             Me.Cursor = System.Windows.Forms.Cursors.Default
