@@ -563,11 +563,7 @@ Public Class OFXIMP
 
                     ' Same as for stocks: an unknown CUSIP, or a file with no OPTINFO blocks so
                     ' that myalloptsyms is Nothing, leaves the option details unset.
-                    If Not myalloptsyms Is Nothing Then
-                        mycusipdet = get_opt_cusip_info(cusip)
-                    Else
-                        mycusipdet = Nothing
-                    End If
+                    mycusipdet = get_opt_cusip_info(cusip)
                     If Not mycusipdet Is Nothing Then
                         mytran.Symbol = mycusipdet.symbol
                         mytran.Name = mycusipdet.name
@@ -868,6 +864,7 @@ Public Class OFXIMP
 
     Public Function get_opt_cusip_info(ByVal cusip As String) As opt_cusipinfo
 
+        If myalloptsyms Is Nothing Then Return Nothing
         For Each aval In myalloptsyms
 
             If cusip.Trim = aval.cusip.Trim Then
