@@ -108,8 +108,8 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub Copies_pastes_selects_and_deletes_rows_of_the_grid()
-        If Elsewhere(AddressOf Copies_pastes_selects_and_deletes_rows_of_the_grid) Then Return
+    Public Sub Copies_pastes_cuts_and_selects_rows_of_the_grid()
+        If Elsewhere(AddressOf Copies_pastes_cuts_and_selects_rows_of_the_grid) Then Return
         NewDataFile()
         RecordStock("IBM", "100", "10", "03/15/2008")
         RecordStock("MSFT", "50", "30", "03/16/2008")
@@ -124,14 +124,16 @@ Public Class TransactionTests
                                        f.transgrid.CurrentCell = f.transgrid(0, 0)
                                        f.PasteToolStripMenuItem.PerformClick()
                                        f.transgrid.CurrentCell = f.transgrid(0, 2)
-                                       f.ToolStripMenuItem9.PerformClick()
+                                       f.CutToolStripMenuItem.PerformClick()
+                                       text &= "|" & Clipboard.GetText()
                                        f.SelectAllToolStripMenuItem.PerformClick()
                                        f.CopyToolStripMenuItem.PerformClick()
                                        f.btnsavetrans.PerformClick()
                                        Return text & "|" & Clipboard.GetText()
                                    End Function)
         Assert.Matches("^1\tMSFT\t50\t2008-03-16\tBought\t30\t[^\t]*5\.0+\t", copied)
-        Assert.Equal(3, copied.Split("|"c)(1).Trim().Split(ChrW(10)).Length)
+        Assert.Matches("^2\tAAPL\t10\t", copied.Split("|"c)(1))
+        Assert.Equal(3, copied.Split("|"c)(2).Trim().Split(ChrW(10)).Length)
         Dim rows As DataRowCollection = sqliteDAL.GetTransaction(curr_port_index, dbFile).Rows
         Assert.Equal({"MSFT 50 03/16/2008 BOUGHT 30 5", "MSFT 50 03/16/2008 BOUGHT 30 5"},
                      rows.Cast(Of DataRow)().Select(Function(r) Join(r, "Symbol", "Qty", "Tdate", "Action", "price", "Commision")))
