@@ -28,6 +28,9 @@ Partial Public Class Form1
                     ' Settings are saved before parsing, so the chosen broker, file type and path
                     ' persist even when the import fails.
                     save_import_settings()
+                    ' The OFX and TXF readers take the path from filename, so a typed path is read
+                    ' here, as pre_process does for the other file types.
+                    filename = KryptonTextBox2.Text
                     If ftypecombo.SelectedIndex = 3 Then
                         Me.Cursor = Cursors.WaitCursor
                         Dim found As Boolean = process_ofx_file()
@@ -40,6 +43,7 @@ Partial Public Class Form1
                             Impnav.SelectedIndex = Impnav.SelectedIndex + 1
                             btnnext.Enabled = True
                             impnav1.SelectedIndex = 0
+                            btnnext.Text = "Accept"
                             fill_message("OFX file import is success")
                         Else
 
@@ -57,6 +61,7 @@ Partial Public Class Form1
                             Impnav.SelectedIndex = Impnav.SelectedIndex + 1
                             btnnext.Enabled = True
                             impnav1.SelectedIndex = 0
+                            btnnext.Text = "Accept"
                             fill_message("TXF file import is success")
                         Else
 

@@ -44,15 +44,15 @@ Public Class ImportTests
         c.GetType().GetMethod("On" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Import page, step 1: the file type, the broker layout, the file through Open, then Next.</summary>
-    Private Shared Sub ImportStep1(ByVal ftype As Integer, ByVal btype As Integer, ByVal file As String)
+    ''' <summary>Import page, step 1: the file type, the broker layout, the file through Open (or typed), then Next.</summary>
+    Private Shared Sub ImportStep1(ByVal ftype As Integer, ByVal btype As Integer, ByVal file As String, Optional ByVal typed As Boolean = False)
         Files.Enqueue(file)
         Run(Sub()
                 Dim f As Form1 = MainForm()
                 UserEvent(f.btmimport)
                 f.ftypecombo.SelectedIndex = ftype
                 f.btypecombo.SelectedIndex = btype
-                If IO.File.Exists(file) Then f.KryptonButton7.PerformClick() Else f.KryptonTextBox2.Text = file    ' typed, as Open takes no missing file
+                If IO.File.Exists(file) AndAlso Not typed Then f.KryptonButton7.PerformClick() Else f.KryptonTextBox2.Text = file    ' typed when asked, and as Open takes no missing file
                 f.btnnext.PerformClick()
             End Sub)
     End Sub
@@ -158,8 +158,9 @@ Public Class ImportTests
             "<UNITS>100<UNITPRICE>120.5<COMMISSION>7.95<TOTAL>-12057.95</INVBUY><BUYTYPE>BUY</BUYSTOCK>",
             "<SELLOPT><INVSELL><INVTRAN><FITID>2<DTTRADE>20200302100000</INVTRAN><SECID><UNIQUEID>IBM200320C130<UNIQUEIDTYPE>OTHER</SECID>" &
             "<UNITS>-2<UNITPRICE>1.5<COMMISSION>1.30<FEES>0.04<TOTAL>298.66</INVSELL><OPTSELLTYPE>SELLTOOPEN<SHPERCTRCT>100</SELLOPT>")
-        ImportStep1(3, 6, file)     ' OFX/QFX file
+        ImportStep1(3, 6, file, True)     ' OFX/QFX file
         Assert.Equal("OFX file import is success", Run(Function() MainForm().helptext.Text))
+        Assert.Equal("Accept", Run(Function() MainForm().btnnext.Text))
         Assert.Equal(1, GridRows(MainForm().transgrid))
         Assert.Equal(1, GridRows(MainForm().Optiongrid))
         Run(Sub() MainForm().btnnext.PerformClick())    ' Accept
@@ -192,8 +193,9 @@ Public Class ImportTests
         NewDataFile()
         Dim txf As String = TempFile("tax.txf", "V042", "AMy tax program", "D01/15/2021", "^", "TD", "N321", "C1", "L1", "P100 IBM", "D01/15/2019", "D03/02/2020",
             "$12050.00", "$13,025.00", "^", "TD", "N323", "C1", "L1", "P10 XYZ", "DVARIOUS", "D06/01/2020", "$900", "$1000", "^")
-        ImportStep1(5, 6, txf)      ' TXF file
+        ImportStep1(5, 6, txf, True)      ' TXF file
         Assert.Equal("TXF file import is success", Run(Function() MainForm().helptext.Text))
+        Assert.Equal("Accept", Run(Function() MainForm().btnnext.Text))
         Assert.Equal(4, GridRows(MainForm().transgrid))
         Run(Sub() MainForm().btnnext.PerformClick())    ' Accept
         Assert.Equal({"BOUGHT", "SOLD", "BOUGHT", "SOLD"}, StockRows().Select(Function(r) CStr(r("Action"))).ToArray())
