@@ -583,13 +583,14 @@ Public Class SThelper
         Dim bcount As Long = 0
         Dim scount As Long = 0
         Try
-            ' Unlike Matchtrades, the symbol is not built into a contract key here, and origsymbol
-            ' stays unset. Option trades therefore pair on the bare underlying and atype only,
-            ' whatever their strike or expiry.
+            ' As in Matchtrades, an option's symbol is made a contract key of the underlying, the
+            ' expiry, the strike and the type, so only the same contract pairs; origsymbol keeps the
+            ' bare underlying for the output rows.
             For Each mrow As DataRowView In buy_dv
                 Dim nrow As New maptrades
                 nrow.tdate = CDate(mrow("tdate"))
                 nrow.symbol = mrow("symbol").ToString.ToUpper
+                nrow.origsymbol = mrow("symbol").ToString.ToUpper
                 nrow.action = mrow("action").ToString
                 If Not mrow("price") Is DBNull.Value Then
                     nrow.price = Convert.ToDouble(Convert.ToDecimal(mrow("price")))
@@ -605,6 +606,7 @@ Public Class SThelper
                 End If
                 '' make the symbol to match short options
                 If match_type = 1 Then ' If matching options make sybols match for short positions
+                    nrow.symbol = mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
 
                     nrow.nshars = CDbl(mrow("qty") * 100)
                     nrow.option_type = CStr(mrow("option_type"))
@@ -656,6 +658,7 @@ Public Class SThelper
                 Dim nrow As New maptrades
                 nrow.tdate = CDate(mrow("tdate"))
                 nrow.symbol = mrow("symbol").ToString.ToUpper
+                nrow.origsymbol = mrow("symbol").ToString.ToUpper
                 nrow.action = mrow("action").ToString
                 If Not mrow("price") Is DBNull.Value Then
                     nrow.price = Convert.ToDouble(Convert.ToDecimal(mrow("price")))
@@ -671,6 +674,7 @@ Public Class SThelper
                 End If
                 '' make the symbol to match short options
                 If match_type = 1 Then ' If matching options make sybols match for short positions
+                    nrow.symbol = mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
 
                     nrow.nshars = CDbl(mrow("qty") * 100)
                     nrow.option_type = CStr(mrow("option_type"))
@@ -868,7 +872,7 @@ Public Class SThelper
                             nrow("Sell Lot") = sell_trades(j).seqnum
                             nrow("Is_Option") = match_type
                             nrow("is_expired") = 0
-                            nrow("Symbol") = sell_trades(j).symbol
+                            nrow("Symbol") = sell_trades(j).origsymbol
                             Dim buy_cost, sale_proceeds As Double
                             buy_cost = 0
                             sale_proceeds = 0
@@ -923,7 +927,7 @@ Public Class SThelper
                     nrow2("Sbroker Cost") = s_broker_cost
                     nrow2("Buy Lot") = -1
                     nrow2("Sell Lot") = sell_trades(j).seqnum
-                    nrow2("Symbol") = sell_trades(j).symbol
+                    nrow2("Symbol") = sell_trades(j).origsymbol
 
                     nrow2("Cost Basis") = 0
                     nrow2("Sale Proceeds") = sell_trades(j).mapleft * sell_trades(j).price - (s_broker_cost + sell_trades(j).fee)
@@ -990,7 +994,7 @@ Public Class SThelper
                     nrow31("Sbroker Cost") = 0
                     nrow31("Buy Lot") = buy_trades(j).seqnum
                     nrow31("Sell Lot") = -1
-                    nrow31("Symbol") = buy_trades(j).symbol
+                    nrow31("Symbol") = buy_trades(j).origsymbol
                     nrow31("Cost Basis") = buy_trades(j).mapleft * buy_trades(j).price + (b_broker_cost + buy_trades(j).fee)
                     nrow31("Sale Proceeds") = 0
                     nrow31("Gain or Loss") = 0
@@ -1044,6 +1048,7 @@ Public Class SThelper
                 Dim nrow As New maptrades
                 nrow.tdate = CDate(mrow("tdate"))
                 nrow.symbol = mrow("symbol").ToString.ToUpper
+                nrow.origsymbol = mrow("symbol").ToString.ToUpper
                 nrow.action = mrow("action").ToString
                 If Not mrow("price") Is DBNull.Value Then
                     nrow.price = Convert.ToDouble(Convert.ToDecimal(mrow("price")))
@@ -1059,6 +1064,7 @@ Public Class SThelper
                 End If
                 '' make the symbol to match short options
                 If match_type = 1 Then ' If matching options make symbols match for short positions
+                    nrow.symbol = mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
 
                     nrow.nshars = CDbl(mrow("qty") * 100)
                     nrow.option_type = CStr(mrow("option_type"))
@@ -1113,6 +1119,7 @@ Public Class SThelper
                 Dim nrow As New maptrades
                 nrow.tdate = CDate(mrow("tdate"))
                 nrow.symbol = mrow("symbol").ToString.ToUpper
+                nrow.origsymbol = mrow("symbol").ToString.ToUpper
                 nrow.action = mrow("action").ToString
                 If Not mrow("price") Is DBNull.Value Then
                     nrow.price = Convert.ToDouble(Convert.ToDecimal(mrow("price")))
@@ -1128,6 +1135,7 @@ Public Class SThelper
                 End If
                 '' make the symbol to match short options
                 If match_type = 1 Then ' If matching options make sybols match for short positions
+                    nrow.symbol = mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
 
                     nrow.nshars = CDbl(mrow("qty") * 100)
                     nrow.option_type = CStr(mrow("option_type"))
@@ -1299,7 +1307,7 @@ Public Class SThelper
                             nrow("Sell Lot") = buy_trades(i).seqnum
                             nrow("Is_Option") = match_type
                             nrow("is_expired") = 0
-                            nrow("Symbol") = sell_trades(j).symbol
+                            nrow("Symbol") = sell_trades(j).origsymbol
                             Dim buy_cost, sale_proceeds As Double
                             buy_cost = 0
                             sale_proceeds = 0
@@ -1355,7 +1363,7 @@ Public Class SThelper
                     nrow2("Sbroker Cost") = s_broker_cost
                     nrow2("Buy Lot") = sell_trades(j).seqnum
                     nrow2("Sell Lot") = sell_trades(j).seqnum
-                    nrow2("Symbol") = sell_trades(j).symbol
+                    nrow2("Symbol") = sell_trades(j).origsymbol
                     '### flip the prices and dates
                     nrow2("Cost Basis") = sell_trades(j).mapleft * sell_trades(j).price + (s_broker_cost + sell_trades(j).fee)
                     nrow2("Sale Proceeds") = sell_trades(j).mapleft * sell_trades(j).price - (s_broker_cost + sell_trades(j).fee)
@@ -1427,7 +1435,7 @@ Public Class SThelper
                     nrow31("Sbroker Cost") = b_broker_cost
                     nrow31("Buy Lot") = buy_trades(j).seqnum
                     nrow31("Sell Lot") = buy_trades(j).seqnum
-                    nrow31("Symbol") = buy_trades(j).symbol
+                    nrow31("Symbol") = buy_trades(j).origsymbol
                     nrow31("Cost Basis") = 0
                     nrow31("Sale Proceeds") = buy_trades(j).mapleft * buy_trades(j).price - (b_broker_cost + buy_trades(j).fee)
                     nrow31("Gain or Loss") = 0

@@ -333,6 +333,20 @@ Public Class MatchingTests
         Assert.Equal(expected, Held(1))
     End Sub
 
+    ' Two calls of one underlying bought, expiring in March (at 1.5) and in April (at 3), then the March one sold at 2:
+    ' the sale closes the contract it sells, not the newest buy.
+    <Fact>
+    Public Sub LIFO_closes_an_option_only_with_the_same_contract()
+        If Elsewhere(AddressOf LIFO_closes_an_option_only_with_the_same_contract) Then Return
+        NewDataFile()
+        Opt(1, 2, #1/3/2011#, "BOUGHT", 1.5, "CALL", #3/15/2041#)
+        Opt(2, 2, #1/4/2011#, "BOUGHT", 3, "CALL", #4/19/2041#)
+        Opt(3, 2, #2/1/2011#, "SOLD", 2, "CALL", #3/15/2041#)
+        Match("LIFO")
+        Assert.Equal("Closed Long:2:301:399:2011-01-03:2011-02-01 Open Long:2:601:0", Held(1))
+        Assert.Equal({"IBM"}, sqliteDAL.GetMatchedTransaction(stcommonf.curr_port_index, stcommonf.dbFile, 1).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Symbol"))).Distinct())
+    End Sub
+
     ' 100 bought at 50 on 1/3/2011 and sold on 6/1/2011: a split between them multiplies the shares and divides
     ' the price; one after the sale only the lot still open; none without the split box checked.
     <Theory>
