@@ -24,28 +24,29 @@ Partial Public Class sqliteDAL
             ' on or before that date, a closed long's acquired-to-sold span includes it, an open
             ' short was sold on or before it, or a closed short's sold-to-acquired span includes
             ' it. The dates are compared as text against 'yyyy-MM-dd', so stored dates must use
-            ' that format to sort correctly. For open shorts the sale side (Sold_price, Date_Sold,
-            ' Sale_Proceeds) is treated as the entry. Market value is close × shares, times 100
-            ' for options, so 2 contracts at 1.50 give 300. A symbol with no Market_data row gets
-            ' price 0 and value 0. Closed longs held on the date are shown as Open Long.
+            ' that format to sort correctly. For shorts, open or covered after asofdte, the sale
+            ' side (Sold_price, Date_Sold, Sale_Proceeds) is treated as the entry. Market value is
+            ' close × shares, times 100 for options, so 2 contracts at 1.50 give 300. A symbol with
+            ' no Market_data row gets price 0 and value 0. Closed longs held on the date are shown
+            ' as Open Long.
             mdb_q = "create temp table mytemp" & _
                       " as select a.symbol as 'Symbol' , shares" & _
-                      " , case when Action = 'Open Short' then Sold_price" & _
+                      " , case when Action like '%Short' then Sold_price" & _
                       " else Purchase_price end as 'Buy price'" & _
-                      ", strftime('%m/%d/%Y', case when Action = 'Open Short' then Date_Sold else Date_Aquired end ) as 'Date Aquired'" & _
+                      ", strftime('%m/%d/%Y', case when Action like '%Short' then Date_Sold else Date_Aquired end ) as 'Date Aquired'" & _
                       ", case when b.close is null " & _
                       " then 0 " & _
                       " else b.close end as 'Current price'" & _
-                      ", case when Action = 'Open Short' then Sale_Proceeds " & _
+                      ", case when Action like '%Short' then Sale_Proceeds " & _
                       "      else Cost_Basis end  as 'Cost Basis'" & _
                       ", case when b.close is null " & _
                       " then 0 " & _
                       " else b.close * ( case when is_option = 1 then shares * 100 " & _
                       "else shares end ) end as 'Marker Value'" & _
-                      ", round(julianday ( 'now')- julianday(case when Action = 'Open Short' then Date_Sold else Date_Aquired end) ) as 'days heald'" & _
+                      ", round(julianday ( 'now')- julianday(case when Action like '%Short' then Date_Sold else Date_Aquired end) ) as 'days heald'" & _
                       ", case when (Action = 'Closed Long' or Action = 'Open Long' ) then 'Open Long' else 'Open Short' end as 'Action'" & _
                       ", case when is_option = 1 then 'Option' else 'Stock' end as 'Type' " & _
-                      ", strftime('%m/%d/%Y', case when Action = 'Open Short' then Date_Aquired  else Date_Sold end ) as 'Date Sold'" & _
+                      ", strftime('%m/%d/%Y', case when Action like '%Short' then Date_Aquired  else Date_Sold end ) as 'Date Sold'" & _
                       ", case when (( Action = 'Open Long'  and Date_aquired <= '" & asofdte.ToString("yyyy-MM-dd") & "'" & _
                       ") or ( Action = 'Closed Long' " & _
                       " and '" & asofdte.ToString("yyyy-MM-dd") & "'" & _

@@ -91,6 +91,23 @@ Public Class MarketTests
         Assert.Equal(495.0, CDbl(lot("Gain or Loss")), 6)
     End Sub
 
+    ''' <summary>The older holdings queries value a short by its opening sale: open, or covered after the as-of date.</summary>
+    <Fact>
+    Public Sub The_older_holdings_queries_value_a_short_by_its_opening_sale()
+        If Elsewhere(AddressOf The_older_holdings_queries_value_a_short_by_its_opening_sale) Then Return
+        NewDataFile()
+        Trade("IBM", 100, "06/03/2024", "Sell Short", 30)
+        Using QuoteServer(Prices)
+            Run(Sub() sqliteDAL.update_stock_quotes_fromyahoo(stcommonf.dbFile, stcommonf.curr_port_index))
+        End Using
+        Dim lots = Function(t As DataTable) String.Join(" ", t.Rows.Cast(Of DataRow)().Select(
+            Function(r) String.Join(":", r("Action"), r("Aquired price"), r("Date Aquired"), r("Cost Basis"), r("Net G/L"), Math.Round(CDbl(r("Net G/L%")), 2))))
+        ' sold at 30 and quoted at 26: 3000 - 2600 = 400, or 13.33%
+        Assert.Equal("Open Short:30:06/03/2024:3000:400:13.33", lots(Run(Function() sqliteDAL.get_all_trades_old(stcommonf.dbFile, stcommonf.curr_port_index))))
+        Trade("IBM", 100, "01/02/2025", "Cover Short", 26)
+        Assert.Equal("Closed Short:30:06/03/2024:3000:400:13.33", lots(Run(Function() sqliteDAL.get_all_trades_asof_old(stcommonf.dbFile, stcommonf.curr_port_index, #12/31/2024#))))
+    End Sub
+
     <Fact>
     Public Sub Corporate_actions_list_a_symbols_splits_and_save_them()
         If Elsewhere(AddressOf Corporate_actions_list_a_symbols_splits_and_save_them) Then Return

@@ -26,7 +26,7 @@ Public Class ReportTests
     <InlineData("1099 Consolidation Report", 4, "Sale_Proceeds", 13200)>
     <InlineData("Securities Marked-to-Market report", 1, "Gain_or_Loss", 200)>
     <InlineData("Unrealized Summary", 1, "Cost_basis", 9500)>
-    <InlineData("Unrealized Asof Date", 3, "Cost_basis", 13000)>
+    <InlineData("Unrealized Asof Date", 3, "Cost_basis", 13200)>
     <InlineData("Unrealized with wash", 5, "Wash_Cost_Basis", 22500)>
     Public Sub Run_the_report_opens_the_Reports_window_with_the_rows_computed(ByVal report As String, ByVal rows As Integer, ByVal column As String, ByVal total As Double)
         If ElsewhereWith(Me, {report, rows, column, total}) Then Return
