@@ -119,7 +119,7 @@ Public Class SThelper
                     ' expiry month and two-digit year, the strike and the option type, so only the
                     ' same contract pairs. origsymbol keeps the bare underlying for the output
                     ' rows.
-                    nrow.symbol = mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
+                    nrow.symbol = contract_key(mrow)
                     ' Contracts are converted to shares at 100 per contract, for example 3
                     ' contracts become 300. Output rows divide by 100 again.
                     nrow.nshars = CDbl(mrow("qty") * 100)
@@ -606,7 +606,7 @@ Public Class SThelper
                 End If
                 '' make the symbol to match short options
                 If match_type = 1 Then ' If matching options make sybols match for short positions
-                    nrow.symbol = mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
+                    nrow.symbol = contract_key(mrow)
 
                     nrow.nshars = CDbl(mrow("qty") * 100)
                     nrow.option_type = CStr(mrow("option_type"))
@@ -674,7 +674,7 @@ Public Class SThelper
                 End If
                 '' make the symbol to match short options
                 If match_type = 1 Then ' If matching options make sybols match for short positions
-                    nrow.symbol = mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
+                    nrow.symbol = contract_key(mrow)
 
                     nrow.nshars = CDbl(mrow("qty") * 100)
                     nrow.option_type = CStr(mrow("option_type"))
@@ -1064,7 +1064,7 @@ Public Class SThelper
                 End If
                 '' make the symbol to match short options
                 If match_type = 1 Then ' If matching options make symbols match for short positions
-                    nrow.symbol = mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
+                    nrow.symbol = contract_key(mrow)
 
                     nrow.nshars = CDbl(mrow("qty") * 100)
                     nrow.option_type = CStr(mrow("option_type"))
@@ -1135,7 +1135,7 @@ Public Class SThelper
                 End If
                 '' make the symbol to match short options
                 If match_type = 1 Then ' If matching options make sybols match for short positions
-                    nrow.symbol = mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
+                    nrow.symbol = contract_key(mrow)
 
                     nrow.nshars = CDbl(mrow("qty") * 100)
                     nrow.option_type = CStr(mrow("option_type"))
@@ -1552,7 +1552,7 @@ Public Class SThelper
 
                 '' make the symbol to match short options 
                 If match_type = 1 Then ' If matching options make sybols match for short positions
-                    nrow.symbol = mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
+                    nrow.symbol = contract_key(mrow)
                     nrow.nshars = CDbl(mrow("qty") * 100)
                     nrow.option_type = CStr(mrow("option_type"))
                     nrow.dtexpire = CDate(mrow("dtexpire"))
@@ -1906,6 +1906,14 @@ Public Class SThelper
 
         Return mappedtrades
 
+    End Function
+
+    ''' <summary>
+    ''' The key an option trade is matched on: the underlying, the expiry month and two-digit year,
+    ''' the strike and the option type, e.g. "IBM Mar41 150 CALL".
+    ''' </summary>
+    Private Function contract_key(ByVal mrow As DataRowView) As String
+        Return mrow("symbol").ToString.ToUpper + " " + Format(mrow("dtexpire"), "MMM") + Format(mrow("dtexpire"), "yy") + " " & mrow("strike") & " " & mrow("option_type")
     End Function
 
     ''' <summary>
