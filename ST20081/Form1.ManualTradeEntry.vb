@@ -618,18 +618,9 @@ Partial Public Class Form1
     Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click
 
         ' Cut copies the selected rows, as the grid's Copy does, then deletes them, as its Delete
-        ' Selected does.
-        If impnav1.SelectedIndex = 0 Then
-            If transgrid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
-                ToolStripMenuItem6_Click(sender, e)
-                ToolStripMenuItem9_Click(sender, e)
-            End If
-        Else
-            If Optiongrid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
-                ToolStripMenuItem6_Click(sender, e)
-                ToolStripMenuItem9_Click(sender, e)
-            End If
-        End If
+        ' Selected does. Both pick the grid of the active impnav1 tab and act only on a selection.
+        ToolStripMenuItem6_Click(sender, e)
+        ToolStripMenuItem9_Click(sender, e)
 
 
     End Sub
